@@ -1,0 +1,66 @@
+Partial Class frmDRADETOWalkUp
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents cmdOK As System.Windows.Forms.Button
+    Friend WithEvents cmdNext As System.Windows.Forms.Button
+    Friend WithEvents cmdBack As System.Windows.Forms.Button
+    Friend WithEvents panelMain As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbACReturn As System.Windows.Forms.RadioButton
+    Friend WithEvents rbACSingle As System.Windows.Forms.RadioButton
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents panelLuggage As System.Windows.Forms.Panel
+    Friend WithEvents panelTravel As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtMeetAndGreet As System.Windows.Forms.TextBox
+    Friend WithEvents labInfants As System.Windows.Forms.Label
+    Friend WithEvents txtInfants As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtChildren As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtAdults As System.Windows.Forms.TextBox
+    Friend WithEvents GroupReturn As System.Windows.Forms.GroupBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtFlightTime2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtFlightNumber2 As System.Windows.Forms.TextBox
+    Friend WithEvents comTerminal2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtTravelDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents panelAccommodation As System.Windows.Forms.Panel
+    Friend WithEvents panelPassengers As System.Windows.Forms.Panel
+    Friend WithEvents panelConfirmation As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupReturnAddress As System.Windows.Forms.GroupBox
+    Friend WithEvents labAccommodation1 As System.Windows.Forms.Label
+    Friend WithEvents comAccommodation1 As System.Windows.Forms.ComboBox
+    Friend WithEvents labSuburb2 As System.Windows.Forms.Label
+    Friend WithEvents comSuburb2 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtAddress4 As System.Windows.Forms.TextBox
+    Friend WithEvents labStreetAddress2 As System.Windows.Forms.Label
+    Friend WithEvents txtAddress3 As System.Windows.Forms.TextBox
+    Friend WithEvents labAccommodation2 As System.Windows.Forms.Label
+    Friend WithEvents comAccommodation2 As System.Windows.Forms.ComboBox
+    Friend WithEvents chkUseSameAddress As System.Windows.Forms.CheckBox
+    Friend WithEvents labSuburb1 As System.Windows.Forms.Label
+    Friend WithEvents comSuburb1 As System.Windows.Forms.ComboBox
+    Friend WithEvents labStreetAddress1 As System.Windows.Forms.Label
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtMobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhone As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+
+End Class

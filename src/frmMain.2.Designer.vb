@@ -1,0 +1,61 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents labStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents sbpg As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents tbMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tbMenuContacts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbMenuTimetable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbMenuReservations As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbMenuJalnoniaConnect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tb As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents tbContacts As System.Windows.Forms.ToolStrip
+    Friend WithEvents tbTimetable As System.Windows.Forms.ToolStrip
+    Friend WithEvents tbReservations As System.Windows.Forms.ToolStrip
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReservationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimetableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFares As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolbarsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTBContacts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTBReservations As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTBTimetable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CascadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TileVerticalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TileHorizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ObtanixITHomePageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JalnoniaHomePageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents mnuDataWarehouseTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQRStationsSep As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents mnuNewContact As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbNewContact As ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents SearchToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents mnuReactivateContact As ToolStripMenuItem
+    Friend WithEvents NameSearchToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ClassSearchToolStripMenuItem1 As ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents KeywordSearchToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnySearchToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBuckets As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ByNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClassSearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KeywordSearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnySearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBulkEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SuburbanStationFaresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTicketBookFare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TodaysScheduleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReloadScheduleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NewReservationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ManifestToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripButton6 As ToolStripButton
+    Friend WithEvents ToolStripSeparator26 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator27 As ToolStripSeparator
+    Friend WithEvents ToolStripButton7 As ToolStripButton
+    Friend WithEvents SearchToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ReservationNumberToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As ToolStripSeparator
+    Friend WithEvents PassengerNameToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TravelAgentToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As ToolStripSeparator
+    Friend WithEvents ForwardDateToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BookingDateToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator28 As ToolStripSeparator
+    Friend WithEvents ToolStripButton8 As ToolStripButton
+    Friend WithEvents ToolStripButton9 As ToolStripButton
+    Friend WithEvents ToolStripButton10 As ToolStripButton
+    Friend WithEvents mnuSuburbanBaseFare As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As ToolStripSeparator
+    Friend WithEvents mnuConferences As ToolStripMenuItem
+    Friend WithEvents tsConferences As ToolStripButton
+    Friend WithEvents ToolStripSeparator35 As ToolStripSeparator
+    Friend WithEvents ConferenceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripButton12 As ToolStripButton
+    Friend WithEvents VoucherNumberToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuTrackworkSep As System.Windows.Forms.ToolStripSeparator
+End Class

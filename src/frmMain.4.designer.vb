@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuEndOfMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents thread As System.ComponentModel.BackgroundWorker
+    Friend WithEvents sd As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents TodaysArrivalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FullTimetableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents timerAlert As System.Windows.Forms.Timer
+    Friend WithEvents tray As System.Windows.Forms.NotifyIcon
+    Friend WithEvents menuAlerts As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuViewAlerts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CheckConnectivityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReloadReservation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTicketBooks As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTicketBookSale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator55 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MonthlyProgressToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator56 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsTicketBookSale As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsTicketBookSep As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsTicketBookMonthlyProgress As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuUserAdmin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator57 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDeleteTicketbook As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContactsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReservationsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TicketBooksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbDWT As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton24 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbMenuDWT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTBDWT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMarketSegments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator62 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ItemisedListingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthlyTotalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItemisedListingToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthlyTotalsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton27 As System.Windows.Forms.ToolStripButton
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator66 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton29 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SwapUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConferencesSep As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuStopSell As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarketSegmentTripsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveReport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomerSalesAnalysisToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CBDTicketBooksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator75 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents JalnoniaConnectToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmartPassToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator76 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BrisbanePassToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VouchersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator78 As ToolStripSeparator
+    Friend WithEvents ToolStripButton26 As ToolStripButton
+    Friend WithEvents QRFareCalculatorToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator64 As ToolStripSeparator
+    Friend WithEvents qrfilethread As System.ComponentModel.BackgroundWorker
+    Friend WithEvents SmartPassToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QRTicketsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HourlyTotalsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DailyTotalsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MonthlyTotalsToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator68 As ToolStripSeparator
+    Friend WithEvents DailyListingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As ToolStripSeparator
+    Friend WithEvents ToolStripButton28 As ToolStripButton
+    Friend WithEvents ToolStripButton33 As ToolStripButton
+    Friend WithEvents mnuQRStations As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQRStationList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator82 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuQRSuburbanLines As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQRStationClasses As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPlasmaManifestSep As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFinance As ToolStripMenuItem
+    Friend WithEvents tbFinance As ToolStrip
+    Friend WithEvents ToolStripLabel6 As ToolStripLabel
+    Friend WithEvents ToolStripButton36 As ToolStripButton
+    Friend WithEvents tbMenuFinance As ToolStripMenuItem
+    Friend WithEvents mnuTBFinance As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents QRReimbursementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TravelByLineToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator83 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Button1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsNonTicketedTransfers As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator86 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator90 As System.Windows.Forms.ToolStripSeparator
+End Class
