@@ -189,7 +189,7 @@ Public Class frmDRADETOJobs
         Me.Cursor = Cursors.WaitCursor
         ' The picked date becomes an offset from today, e.g. a date three days ahead gives 3 and
         ' yesterday gives -1.
-        daysMoved = DateDiff(DateInterval.Day, Today.Date, stringDate)
+        daysMoved = DateDiff(DateInterval.Day, Today.Date, CDate(stringDate))
         setDateLabel()
         loadManifest()
         Me.Cursor = Cursors.Default

@@ -1,7 +1,4 @@
-Partial Public Class frmDRADETOWalkUp
-    Inherits System.Windows.Forms.Form
-
-#Region "Structures"
+' Fares of one product, shared by the reservation and walk-up forms.
     Public Structure FareType
         Dim adult1Single As Double
         Dim adult1Return As Double
@@ -14,8 +11,15 @@ Partial Public Class frmDRADETOWalkUp
 
         Dim firstSegmentExtra As Double
         Dim returnSegmentExtra As Double
+
+        Dim concession1Single As Double
+        Dim concession1Return As Double
     End Structure
 
+Partial Public Class frmDRADETOWalkUp
+    Inherits System.Windows.Forms.Form
+
+#Region "Structures"
     Private Enum JourneyType As Integer
         JalnoniaConnectSingleAirport = 0
         JalnoniaConnectReturnAirport = 1

@@ -88,4 +88,72 @@ Partial Public Class frmDRADETOWalkUp
     ''' </summary>
     Private voucherID As String
 
+    ''' <summary>
+    ''' Fetches today's Jalnonia Connect fares for the chosen suburbs and special into myFares and
+    ''' shows the party's fare on the confirmation panel. Infants travel free.
+    ''' </summary>
+    Private Sub retrieveFares()
+
+        If comSuburb1.Text = "" Then Exit Sub
+
+        Dim suburb2 As String = comSuburb1.Text
+        If chkUseSameAddress.Checked = False And comSuburb2.Text <> "" Then
+            suburb2 = comSuburb2.Text
+        End If
+
+        ' The specials list is filtered by party size, so the special is found by its name.
+        Dim fareID As String = ""
+        If comSpecials.SelectedIndex > 0 Then
+            For i As Integer = 0 To specialCount - 1
+                If allSpecials(i).specialName = comSpecials.Text Then
+                    fareID = allSpecials(i).fareID
+                    Exit For
+                End If
+            Next
+        End If
+
+        Dim myWeb As New Web
+        myWeb.Action = "JalnoniaConnectFares"
+        myWeb.ExtraArgs = "&ACAction=WalkUpFares&TravelDate=" & Today.ToString("dd/MM/yyyy") & _
+                          "&Suburb1=" & comSuburb1.Text.Replace("&", "|") & _
+                          "&Suburb2=" & suburb2.Replace("&", "|") & _
+                          "&FareID=" & fareID
+        myWeb.ConnectToWebServer()
+
+        If myWeb.result = False Then
+            MsgBox(myWeb.serverMessage, MsgBoxStyle.Exclamation)
+            myWeb = Nothing
+            Exit Sub
+        End If
+
+        ' One line, split on "|", in FareType order: adult, child and family single and return,
+        ' then the first and return segment extras.
+        Dim f() As String = myWeb.serverMessage.Split("|"c)
+        myWeb = Nothing
+
+        myFares.adult1Single = CDbl(f(0))
+        myFares.adult1Return = CDbl(f(1))
+        myFares.child1Single = CDbl(f(2))
+        myFares.child1Return = CDbl(f(3))
+        myFares.family1Single = CDbl(f(4))
+        myFares.family1Return = CDbl(f(5))
+        myFares.firstSegmentExtra = CDbl(f(6))
+        myFares.returnSegmentExtra = CDbl(f(7))
+
+        Dim adults As Integer = 0
+        Dim children As Integer = 0
+        If txtAdults.Text <> "" Then adults = CInt(txtAdults.Text)
+        If txtChildren.Text <> "" Then children = CInt(txtChildren.Text)
+
+        Dim fare As Double
+        If myJourneyType = JourneyType.JalnoniaConnectReturnAirport Then
+            fare = adults * myFares.adult1Return + children * myFares.child1Return + myFares.firstSegmentExtra + myFares.returnSegmentExtra
+        Else
+            fare = adults * myFares.adult1Single + children * myFares.child1Single + myFares.firstSegmentExtra
+        End If
+
+        labConFareAmount.Text = "$ " & fare.ToString("0.00")
+
+    End Sub
+
 End Class

@@ -359,7 +359,7 @@ Public Class frmDWTQRListing
                 xls.SetMargin(Excel.MarginTypes.xlsRightMargin, 1.5)
                 xls.SetMargin(Excel.MarginTypes.xlsBottomMargin, 1.5)
                 xls.SetFont("Arial", 9, Excel.FontFormatting.xlsNoFormat)
-                xls.SetFont("Arial", 9, Excel.FontFormatting.xlsBoldText)
+                xls.SetFont("Arial", 9, Excel.FontFormatting.xlsBold)
                 xls.SetColumnWidth(1, 11, 18)
                 xls.SetFooter("Created using TABS")
 

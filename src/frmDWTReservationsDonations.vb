@@ -159,7 +159,7 @@ Public Class frmDWTReservationsDonations
             excelFile.SetMargin(Excel.MarginTypes.xlsBottomMargin, 1.5)
 
             excelFile.SetFont("Arial", 9, Excel.FontFormatting.xlsNoFormat)
-            excelFile.SetFont("Arial", 9, Excel.FontFormatting.xlsBoldFont)
+            excelFile.SetFont("Arial", 9, Excel.FontFormatting.xlsBold)
             ' This sets one width of 18 for columns 1 to the header count, which is 1 to 4 here.
             excelFile.SetColumnWidth(1, CByte(headers.GetUpperBound(0) + 1), 18)
 

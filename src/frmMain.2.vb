@@ -37,7 +37,7 @@ Partial Public Class frmMain
     ''' The keys saved here are the ones frmMain_Load reads back. A toolbar added to one method
     ''' needs the matching setting in the other.
     ''' </summary>
-    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.mainLeft = Me.Left
         My.Settings.mainTop = Me.Top
         My.Settings.mainWidth = Me.Width
@@ -49,7 +49,7 @@ Partial Public Class frmMain
         My.Settings.financeToolbar = tbFinance.Visible
     End Sub
 
-    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' Bounds are restored before the title and toolbars are set, so the window opens at the
         ' saved size and position.
         Me.Left = My.Settings.mainLeft

@@ -198,7 +198,7 @@ End Class
 ''' Posts the user's credentials and an action to the web server, then keeps the status and message
 ''' for the caller to read.
 ''' </summary>
-Public Class WebPost
+Public Class Web
     Private tabs_Action As String
     Private tabs_ExtraArgs As String
     Private tabs_Status As Boolean

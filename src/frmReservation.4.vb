@@ -492,7 +492,7 @@ Partial Public Class frmReservation
         Dim document As PdfSharp.Pdf.PdfDocument
         document = New PdfSharp.Pdf.PdfDocument
 
-        Dim fn8 As New PdfSharp.Drawing.XFont("Arial", 10, PdfSharp.Drawing.XFontStyle.Regular)
+        Dim fn8 As New PdfSharp.Drawing.XFont("Arial", 10, PdfSharp.Drawing.XFontStyleEx.Regular)
 
         ' Create PDF page
 
@@ -504,36 +504,40 @@ Partial Public Class frmReservation
         Dim gfx As PdfSharp.Drawing.XGraphics
         gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
 
-        gfx.DrawString("Bill To:", fn8, Brushes.Black, 30 * myPenWidth, 56 * myPenHeight)
+        gfx.DrawString("Bill To:", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 56 * myPenHeight)
 
-        gfx.DrawImage(My.Resources.Resource1.invoicetop, 10 * myPenWidth, 10 * myPenHeight, 190 * myPenWidth, 36 * myPenHeight)
+        ' PDFsharp 6 draws only its own XImage, so the banner bitmap goes through a PNG stream.
+        Dim bannerStream As New System.IO.MemoryStream
+        My.Resources.Resource1.invoicetop.Save(bannerStream, System.Drawing.Imaging.ImageFormat.Png)
+        bannerStream.Position = 0
+        gfx.DrawImage(PdfSharp.Drawing.XImage.FromStream(bannerStream), 10 * myPenWidth, 10 * myPenHeight, 190 * myPenWidth, 36 * myPenHeight)
 
 
-        fn8 = New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyle.Bold)
+        fn8 = New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyleEx.Bold)
 
-        gfx.DrawString(frmReservationInvoice.txtName.Text.Trim, fn8, Brushes.Black, 30 * myPenWidth, 63 * myPenHeight)
-        gfx.DrawString(frmReservationInvoice.txtAddress.Text.Trim, fn8, Brushes.Black, 30 * myPenWidth, 68 * myPenHeight)
-        gfx.DrawString(frmReservationInvoice.txtSuburb.Text.Trim & " " & frmReservationInvoice.txtState.Text.Trim, fn8, Brushes.Black, 30 * myPenWidth, (73 * myPenHeight))
-        gfx.DrawString(frmReservationInvoice.txtPostcode.Text.Trim, fn8, Brushes.Black, 30 * myPenWidth, 78 * myPenHeight)
+        gfx.DrawString(frmReservationInvoice.txtName.Text.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 63 * myPenHeight)
+        gfx.DrawString(frmReservationInvoice.txtAddress.Text.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 68 * myPenHeight)
+        gfx.DrawString(frmReservationInvoice.txtSuburb.Text.Trim & " " & frmReservationInvoice.txtState.Text.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, (73 * myPenHeight))
+        gfx.DrawString(frmReservationInvoice.txtPostcode.Text.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 78 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 16, System.Drawing.FontStyle.Bold)
 
-        gfx.DrawString("Tax Invoice", fn8, Brushes.Black, 78 * myPenWidth, 95 * myPenHeight)
+        gfx.DrawString("Tax Invoice", fn8, PdfSharp.Drawing.XBrushes.Black, 78 * myPenWidth, 95 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 10, System.Drawing.FontStyle.Bold)
 
 
-        gfx.DrawString("Invoice#:", fn8, Brushes.Black, 78 * myPenWidth, 102 * myPenHeight)
-        gfx.DrawString("Date:", fn8, Brushes.Black, 78 * myPenWidth, 106 * myPenHeight)
-        gfx.DrawString("ABN:", fn8, Brushes.Black, 78 * myPenWidth, 110 * myPenHeight)
-        gfx.DrawString("Order#:", fn8, Brushes.Black, 78 * myPenWidth, 114 * myPenHeight)
+        gfx.DrawString("Invoice#:", fn8, PdfSharp.Drawing.XBrushes.Black, 78 * myPenWidth, 102 * myPenHeight)
+        gfx.DrawString("Date:", fn8, PdfSharp.Drawing.XBrushes.Black, 78 * myPenWidth, 106 * myPenHeight)
+        gfx.DrawString("ABN:", fn8, PdfSharp.Drawing.XBrushes.Black, 78 * myPenWidth, 110 * myPenHeight)
+        gfx.DrawString("Order#:", fn8, PdfSharp.Drawing.XBrushes.Black, 78 * myPenWidth, 114 * myPenHeight)
 
-        gfx.DrawString("R" & labNumber.Text, fn8, Brushes.Black, 104 * myPenWidth, 102 * myPenHeight)
-        gfx.DrawString(Now.ToString("dd/MM/yyyy"), fn8, Brushes.Black, 104 * myPenWidth, 106 * myPenHeight)
-        gfx.DrawString("00 000 000 000", fn8, Brushes.Black, 104 * myPenWidth, 110 * myPenHeight)
-        gfx.DrawString(frmReservationInvoice.txtOrderNumber.Text.Trim, fn8, Brushes.Black, 104 * myPenWidth, 114 * myPenHeight)
+        gfx.DrawString("R" & labNumber.Text, fn8, PdfSharp.Drawing.XBrushes.Black, 104 * myPenWidth, 102 * myPenHeight)
+        gfx.DrawString(Now.ToString("dd/MM/yyyy"), fn8, PdfSharp.Drawing.XBrushes.Black, 104 * myPenWidth, 106 * myPenHeight)
+        gfx.DrawString("00 000 000 000", fn8, PdfSharp.Drawing.XBrushes.Black, 104 * myPenWidth, 110 * myPenHeight)
+        gfx.DrawString(frmReservationInvoice.txtOrderNumber.Text.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 104 * myPenWidth, 114 * myPenHeight)
 
-        gfx.DrawRectangle(Pens.Black, 26 * myPenWidth, 124 * myPenHeight, 145 * myPenWidth, 29 * myPenHeight)
+        gfx.DrawRectangle(PdfSharp.Drawing.XPens.Black, 26 * myPenWidth, 124 * myPenHeight, 145 * myPenWidth, 29 * myPenHeight)
 
         'Lines
 
@@ -554,7 +558,7 @@ Partial Public Class frmReservation
 
             If theArr(intCount) = "^^^^^" Then
                 'force caridge return
-                gfx.DrawString(strSentence.Trim, fn8, Brushes.Black, 28 * myPenWidth, 132 * myPenHeight + (intLineCount * 4 * myPenHeight))
+                gfx.DrawString(strSentence.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 28 * myPenWidth, 132 * myPenHeight + (intLineCount * 4 * myPenHeight))
                 intLineCount = intLineCount + 1
                 strSentence = ""
             Else
@@ -562,7 +566,7 @@ Partial Public Class frmReservation
 
                 If (gfx.MeasureString(strSentence + " " + theArr(intCount), fn8).Width > (myPenWidth * 141)) Then
                     'wrapping code
-                    gfx.DrawString(strSentence.Trim, fn8, Brushes.Black, 28 * myPenWidth, 132 * myPenHeight + (intLineCount * 4 * myPenHeight))
+                    gfx.DrawString(strSentence.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 28 * myPenWidth, 132 * myPenHeight + (intLineCount * 4 * myPenHeight))
                     intLineCount = intLineCount + 1
                     strSentence = theArr(intCount)
                 Else
@@ -574,23 +578,23 @@ Partial Public Class frmReservation
 
         Next
 
-        gfx.DrawString(strSentence.Trim, fn8, Brushes.Black, 28 * myPenWidth, 132 * myPenHeight + (intLineCount * 4 * myPenHeight))
+        gfx.DrawString(strSentence.Trim, fn8, PdfSharp.Drawing.XBrushes.Black, 28 * myPenWidth, 132 * myPenHeight + (intLineCount * 4 * myPenHeight))
 
-        gfx.DrawRectangle(Pens.Black, 120 * myPenWidth, 153 * myPenHeight, 51 * myPenWidth, 28 * myPenHeight)
+        gfx.DrawRectangle(PdfSharp.Drawing.XPens.Black, 120 * myPenWidth, 153 * myPenHeight, 51 * myPenWidth, 28 * myPenHeight)
 
         Dim intRightMargin As Single = 0
         intRightMargin = 0
         intRightMargin = gfx.MeasureString("Amount:", fn8).Width
-        gfx.DrawString("Amount:", fn8, Brushes.Black, (146 * myPenWidth) - intRightMargin, 160 * myPenHeight)
+        gfx.DrawString("Amount:", fn8, PdfSharp.Drawing.XBrushes.Black, (146 * myPenWidth) - intRightMargin, 160 * myPenHeight)
         intRightMargin = gfx.MeasureString("GST:", fn8).Width
-        gfx.DrawString("GST:", fn8, Brushes.Black, (146 * myPenWidth) - intRightMargin, 166 * myPenHeight)
+        gfx.DrawString("GST:", fn8, PdfSharp.Drawing.XBrushes.Black, (146 * myPenWidth) - intRightMargin, 166 * myPenHeight)
 
         intRightMargin = gfx.MeasureString("Total inc GST:", fn8).Width
-        gfx.DrawString("Total inc GST:", fn8, Brushes.Black, (146 * myPenWidth) - intRightMargin, 172 * myPenHeight)
+        gfx.DrawString("Total inc GST:", fn8, PdfSharp.Drawing.XBrushes.Black, (146 * myPenWidth) - intRightMargin, 172 * myPenHeight)
         intRightMargin = gfx.MeasureString("Balance Due:", fn8).Width
-        gfx.DrawString("Balance Due:", fn8, Brushes.Black, (146 * myPenWidth) - intRightMargin, 178.5 * myPenHeight)
+        gfx.DrawString("Balance Due:", fn8, PdfSharp.Drawing.XBrushes.Black, (146 * myPenWidth) - intRightMargin, 178.5 * myPenHeight)
         intRightMargin = gfx.MeasureString("Terms:", fn8).Width
-        gfx.DrawString("Terms:", fn8, Brushes.Black, (146 * myPenWidth) - intRightMargin, 186 * myPenHeight)
+        gfx.DrawString("Terms:", fn8, PdfSharp.Drawing.XBrushes.Black, (146 * myPenWidth) - intRightMargin, 186 * myPenHeight)
 
         Dim dubTotal As Double = txtNett.Text
         ' Same GST split as the printed invoice. A total of 110.00 gives GST 10.00 and amount
@@ -602,43 +606,43 @@ Partial Public Class frmReservation
 
         strValue = "$" & dubAmount.ToString("0.00")
         intRightMargin = gfx.MeasureString(strValue, fn8).Width
-        gfx.DrawString(strValue, fn8, Brushes.Black, 168 * myPenWidth - intRightMargin, 160 * myPenHeight)
+        gfx.DrawString(strValue, fn8, PdfSharp.Drawing.XBrushes.Black, 168 * myPenWidth - intRightMargin, 160 * myPenHeight)
 
         strValue = "$" & dubGST.ToString("0.00")
         intRightMargin = gfx.MeasureString(strValue, fn8).Width
-        gfx.DrawString(strValue, fn8, Brushes.Black, 168 * myPenWidth - intRightMargin, 166 * myPenHeight)
+        gfx.DrawString(strValue, fn8, PdfSharp.Drawing.XBrushes.Black, 168 * myPenWidth - intRightMargin, 166 * myPenHeight)
 
         strValue = "$" & dubTotal.ToString("0.00")
         intRightMargin = gfx.MeasureString(strValue, fn8).Width
-        gfx.DrawString(strValue, fn8, Brushes.Black, 168 * myPenWidth - intRightMargin, 172 * myPenHeight)
+        gfx.DrawString(strValue, fn8, PdfSharp.Drawing.XBrushes.Black, 168 * myPenWidth - intRightMargin, 172 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 12, System.Drawing.FontStyle.Bold)
         intRightMargin = gfx.MeasureString(strValue, fn8).Width
-        gfx.DrawString(strValue, fn8, Brushes.Black, 168 * myPenWidth - intRightMargin, 178 * myPenHeight)
+        gfx.DrawString(strValue, fn8, PdfSharp.Drawing.XBrushes.Black, 168 * myPenWidth - intRightMargin, 178 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 10, System.Drawing.FontStyle.Bold)
         intRightMargin = gfx.MeasureString("Net 14", fn8).Width
-        gfx.DrawString("Net 14", fn8, Brushes.Black, 168 * myPenWidth - intRightMargin, 186 * myPenHeight)
+        gfx.DrawString("Net 14", fn8, PdfSharp.Drawing.XBrushes.Black, 168 * myPenWidth - intRightMargin, 186 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 12, System.Drawing.FontStyle.Bold)
-        gfx.DrawString("Payment Options:", fn8, Brushes.Black, 30 * myPenWidth, 207 * myPenHeight)
-        gfx.DrawString("Payment Terms: 14 Days", fn8, Brushes.Black, 30 * myPenWidth, 253 * myPenHeight)
+        gfx.DrawString("Payment Options:", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 207 * myPenHeight)
+        gfx.DrawString("Payment Terms: 14 Days", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 253 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 10, System.Drawing.FontStyle.Bold)
-        gfx.DrawString("(Please quote the Tax Invoice Number with all payments)", fn8, Brushes.Black, 30 * myPenWidth, 212 * myPenHeight)
+        gfx.DrawString("(Please quote the Tax Invoice Number with all payments)", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 212 * myPenHeight)
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 10, System.Drawing.FontStyle.Regular)
-        gfx.DrawString("# Pay by Cheque:", fn8, Brushes.Black, 30 * myPenWidth, 216 * myPenHeight)
-        gfx.DrawString("# Direct Deposit:", fn8, Brushes.Black, 30 * myPenWidth, 224 * myPenHeight)
-        gfx.DrawString("# Pay by Credit Card:", fn8, Brushes.Black, 30 * myPenWidth, 240 * myPenHeight)
-        gfx.DrawString("Card Number: ________________________________  Expiry Date: ___/___", fn8, Brushes.Black, 30 * myPenWidth, 246 * myPenHeight)
+        gfx.DrawString("# Pay by Cheque:", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 216 * myPenHeight)
+        gfx.DrawString("# Direct Deposit:", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 224 * myPenHeight)
+        gfx.DrawString("# Pay by Credit Card:", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 240 * myPenHeight)
+        gfx.DrawString("Card Number: ________________________________  Expiry Date: ___/___", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 246 * myPenHeight)
 
-        gfx.DrawString("Made payable to Example Transit Ltd", fn8, Brushes.Black, 70 * myPenWidth, 216 * myPenHeight)
+        gfx.DrawString("Made payable to Example Transit Ltd", fn8, PdfSharp.Drawing.XBrushes.Black, 70 * myPenWidth, 216 * myPenHeight)
 
-        gfx.DrawString("Account Name (Example Transit)", fn8, Brushes.Black, 70 * myPenWidth, 224 * myPenHeight)
-        gfx.DrawString("BSB: 000 000", fn8, Brushes.Black, 70 * myPenWidth, 228 * myPenHeight)
-        gfx.DrawString("Account: 0000 00000", fn8, Brushes.Black, 70 * myPenWidth, 232 * myPenHeight)
-        gfx.DrawString("Please Fax back on (07) 5550 0199", fn8, Brushes.Black, 70 * myPenWidth, 240 * myPenHeight)
+        gfx.DrawString("Account Name (Example Transit)", fn8, PdfSharp.Drawing.XBrushes.Black, 70 * myPenWidth, 224 * myPenHeight)
+        gfx.DrawString("BSB: 000 000", fn8, PdfSharp.Drawing.XBrushes.Black, 70 * myPenWidth, 228 * myPenHeight)
+        gfx.DrawString("Account: 0000 00000", fn8, PdfSharp.Drawing.XBrushes.Black, 70 * myPenWidth, 232 * myPenHeight)
+        gfx.DrawString("Please Fax back on (07) 5550 0199", fn8, PdfSharp.Drawing.XBrushes.Black, 70 * myPenWidth, 240 * myPenHeight)
 
         fn8 = Nothing
 

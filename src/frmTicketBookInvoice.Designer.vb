@@ -37,6 +37,9 @@ Partial Class frmTicketBookInvoice
         Me.txtSuburb = New System.Windows.Forms.TextBox()
         Me.txtAddress = New System.Windows.Forms.TextBox()
         Me.txtName = New System.Windows.Forms.TextBox()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
+        Me.myob = New System.ComponentModel.BackgroundWorker()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -213,6 +216,14 @@ Partial Class frmTicketBookInvoice
         Me.txtName.Size = New System.Drawing.Size(247, 21)
         Me.txtName.TabIndex = 1
         '
+        'PrintDocument1
+        '
+        Me.PrintDocument1.DocumentName = "Ticket Book Invoice"
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
         'frmTicketBookInvoice
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -254,4 +265,7 @@ Partial Class frmTicketBookInvoice
     Friend WithEvents txtSuburb As System.Windows.Forms.TextBox
     Friend WithEvents txtAddress As System.Windows.Forms.TextBox
     Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents myob As System.ComponentModel.BackgroundWorker
 End Class

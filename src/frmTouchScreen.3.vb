@@ -1,3 +1,5 @@
+Imports TABS.Utility.Constants
+
 Partial Public Class frmTouchScreen
     Inherits System.Windows.Forms.Form
 

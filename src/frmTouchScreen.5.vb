@@ -2,6 +2,7 @@ Imports PdfSharp
 Imports PdfSharp.Drawing
 Imports PdfSharp.Fonts
 Imports PdfSharp.Pdf
+Imports TABS.Utility.Enumerations
 
 Partial Public Class frmTouchScreen
     Inherits System.Windows.Forms.Form
@@ -421,6 +422,7 @@ Partial Public Class frmTouchScreen
             End If
         Next
         GroupSpecials.Visible = False
+        selectedSpecial = -1
 
         accommodationName = ""
         accommodationAddress = ""

@@ -1,3 +1,5 @@
+Imports TABS.Utility.Enumerations
+
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmTouchScreen
     Inherits System.Windows.Forms.Form

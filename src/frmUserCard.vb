@@ -1,6 +1,8 @@
 Imports PdfSharp
 Imports PdfSharp.Pdf
 Imports PdfSharp.Drawing
+' PDFsharp 6 calls the style enum XFontStyleEx; its own XFontStyle, imported above, is another type.
+Imports XFontStyle = PdfSharp.Drawing.XFontStyleEx
 Imports System.IO
 
 Public Class frmUserCard
@@ -556,7 +558,7 @@ Public Class frmUserCard
 
         ' Draw header image
         Dim h As New Rectangle(CInt(10 * InchesConvert), CInt(10 * millimeter), CInt(189 * InchesConvert), CInt(70 * millimeter))
-        gfx.DrawImage(My.Resources.Resource1.CO2Header, h)
+        gfx.DrawImage(pdfImage(My.Resources.Resource1.CO2Header), h.X, h.Y, h.Width, h.Height)
 
         If labIndividual.Text <> "" Then
             gfx.DrawString(labIndividual.Text, pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
@@ -634,7 +636,7 @@ Public Class frmUserCard
 
         ' Draw footer image
         Dim f As New Rectangle(CInt(13 * InchesConvert), CInt(229 * millimeter), CInt(187 * InchesConvert), CInt(40 * millimeter))
-        gfx.DrawImage(My.Resources.Resource1.CO2Footer, f)
+        gfx.DrawImage(pdfImage(My.Resources.Resource1.CO2Footer), f.X, f.Y, f.Width, f.Height)
 
         pdfFont = Nothing
 
@@ -643,6 +645,15 @@ Public Class frmUserCard
 
         document.Dispose()
     End Sub
+    ''' <summary>
+    ''' PDFsharp 6 takes no GDI+ image, so the bitmap goes in as PNG.
+    ''' </summary>
+    Private Function pdfImage(ByVal picture As Image) As XImage
+        Dim ms As New MemoryStream
+        picture.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+        ms.Position = 0
+        Return XImage.FromStream(ms)
+    End Function
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ' The scale factors below assume portrait A4, so portrait is forced before any page is

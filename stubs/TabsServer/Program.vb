@@ -1,0 +1,103 @@
+' Stand-in for the TABS web server (tabs9.0/start.php), which can't be had here. It answers the
+' calls the TABS client makes, one Action a file, from SQLite databases in a data folder.
+' Usage: mono TabsServer.exe [port] [data folder]
+Imports System.IO
+Imports System.Net
+Imports System.Text
+Imports Mono.Data.Sqlite
+
+Public Class Program
+
+    ' Each Action's handler; the Login action is the only one answered without a known user.
+    Private Shared ReadOnly actions As New Dictionary(Of String, Func(Of Request, String)) From {
+        {"Login", AddressOf Login.Handle},
+        {"Files", AddressOf Files.Handle},
+        {"CheckConnectivity", AddressOf Connectivity.Handle}
+    }
+
+    ' Each Action file's tables.
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables}
+
+    Private listener As HttpListener
+    Private ReadOnly dataFolder As String
+
+    Public Shared Sub Main(ByVal args() As String)
+        Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8080)
+        Dim server As New Program(port, If(args.Length > 1, args(1), "tabs-data"))
+        Console.WriteLine("TABS stand-in server on http://localhost:" & port & "/tabs9.0/start.php")
+        Threading.Thread.Sleep(Threading.Timeout.Infinite)
+    End Sub
+
+    Public Sub New(ByVal port As Integer, ByVal folder As String)
+        dataFolder = folder
+        Directory.CreateDirectory(dataFolder)
+        listener = New HttpListener()
+        listener.Prefixes.Add("http://localhost:" & port & "/")
+        listener.Start()
+        Dim worker As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+        worker.Start()
+    End Sub
+
+    Public Sub [Stop]()
+        listener.Close()
+    End Sub
+
+    ' One request at a time, so the databases see one writer.
+    Private Sub Serve()
+        While listener.IsListening
+            Dim context As HttpListenerContext
+            Try
+                context = listener.GetContext()
+            Catch ex As Exception
+                Exit While
+            End Try
+            Dim reply As String
+            Try
+                reply = Answer(context.Request)
+            Catch ex As Exception
+                reply = Request.Failed(ex.Message)
+            End Try
+            Dim bytes = Encoding.ASCII.GetBytes(reply)
+            context.Response.ContentType = "text/plain"
+            context.Response.ContentLength64 = bytes.Length
+            context.Response.OutputStream.Write(bytes, 0, bytes.Length)
+            context.Response.Close()
+        End While
+    End Sub
+
+    Private Function Answer(ByVal http As HttpListenerRequest) As String
+        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
+        Dim values = Request.ParseForm(http.Url.Query.TrimStart("?"c))
+        If http.HasEntityBody Then
+            Using reader As New StreamReader(http.InputStream, http.ContentEncoding)
+                For Each pair In Request.ParseForm(reader.ReadToEnd())
+                    values(pair.Key) = pair.Value
+                Next
+            End Using
+        End If
+        Dim req As New Request(values)
+        Dim handler As Func(Of Request, String) = Nothing
+        If Not actions.TryGetValue(req("Action"), handler) Then Return Request.Failed("Unknown action " & req("Action"))
+        Using db = Open(req("Training") = "Yes")
+            req.Db = db
+            If req("Action") <> "Login" AndAlso Login.UserID(req) Is Nothing Then
+                Return Request.Failed("Invalid TABS user name or password!")
+            End If
+            Return handler(req)
+        End Using
+    End Function
+
+    ' The live database, or the training one; a new one gets every table and the seed rows.
+    Private Function Open(ByVal training As Boolean) As SqliteConnection
+        Dim file = Path.Combine(dataFolder, If(training, "training.db", "tabs.db"))
+        Dim db As New SqliteConnection("Data Source=" & file)
+        db.Open()
+        Using cmd = db.CreateCommand()
+            cmd.CommandText = String.Join(vbLf, tables) & vbLf &
+                IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql"))
+            cmd.ExecuteNonQuery()
+        End Using
+        Return db
+    End Function
+
+End Class

@@ -1,0 +1,80 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+' Runs a test's body as a user would meet the program: on one UI thread with the forms' own message
+' pump, the stand-in server on a free port, and message boxes closed and their text recorded.
+Public Class UI
+    Public Shared ReadOnly Messages As New List(Of String)
+    Public Shared Server As TabsServer.Program
+    Public Shared ServerAddress As String
+
+    ' A fresh stand-in server with an empty data folder for each test.
+    Public Shared Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Dim folder = Path.Combine(Path.GetTempPath(), "tabs-test-" & Guid.NewGuid().ToString("N"))
+        Server = New TabsServer.Program(port, folder)
+        ServerAddress = "http://localhost:" & port
+        Messages.Clear()
+        Dim done As New ManualResetEvent(False)
+        Work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                         form.Dispose()
+                     Next
+                     done.Set()
+                 End Sub)
+        done.WaitOne()
+        Server.Stop()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ' Mono's forms keep their message queue on the thread that made the first one, so every test's
+    ' body runs on this one thread.
+    Private Shared ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Shared Sub New()
+        Dim thread As New Thread(
+            Sub()
+                SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                Dim closer As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler closer.Tick, AddressOf CloseMessageBoxes
+                closer.Start()
+                For Each body In Work.GetConsumingEnumerable()
+                    body()
+                Next
+            End Sub)
+        thread.IsBackground = True
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+    End Sub
+
+    ' Pumps events until the condition holds, or fails after the timeout.
+    Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20)
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        While Not condition()
+            If DateTime.Now > until Then Throw New TimeoutException("Condition not met in " & seconds & " s; forms: " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & "/" & f.Visible)) & "; messages: " & String.Join("|", Messages))
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    Private Shared Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each form In Application.OpenForms.Cast(Of Form).ToList()
+            Dim text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then
+                Messages.Add(CStr(text.GetValue(form)))
+                form.Close()
+            End If
+        Next
+    End Sub
+End Class
