@@ -33,7 +33,6 @@ Partial Class frmDRADETOUnscheduledTransfers
         Me.cmdThisWeek = New System.Windows.Forms.Button()
         Me.cmdNextWeek = New System.Windows.Forms.Button()
         Me.cmdDate = New System.Windows.Forms.Button()
-        Me.cmdLuggage = New System.Windows.Forms.Button()
         Me.cmdSchedule = New System.Windows.Forms.Button()
         Me.cmdClose = New System.Windows.Forms.Button()
         Me.labDate = New System.Windows.Forms.Label()
@@ -139,16 +138,6 @@ Partial Class frmDRADETOUnscheduledTransfers
         Me.cmdDate.Text = "Date"
         Me.cmdDate.UseVisualStyleBackColor = True
         '
-        'cmdLuggage
-        '
-        Me.cmdLuggage.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmdLuggage.Location = New System.Drawing.Point(436, 249)
-        Me.cmdLuggage.Name = "cmdLuggage"
-        Me.cmdLuggage.Size = New System.Drawing.Size(58, 50)
-        Me.cmdLuggage.TabIndex = 5
-        Me.cmdLuggage.Text = "Luggage"
-        Me.cmdLuggage.UseVisualStyleBackColor = True
-        '
         'cmdSchedule
         '
         Me.cmdSchedule.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -207,7 +196,6 @@ Partial Class frmDRADETOUnscheduledTransfers
         Me.Controls.Add(Me.cmdThisWeek)
         Me.Controls.Add(Me.cmdNextWeek)
         Me.Controls.Add(Me.cmdDate)
-        Me.Controls.Add(Me.cmdLuggage)
         Me.Controls.Add(Me.cmdSchedule)
         Me.Controls.Add(Me.cmdClose)
         Me.Controls.Add(Me.labDate)
@@ -236,7 +224,6 @@ Partial Class frmDRADETOUnscheduledTransfers
     Friend WithEvents cmdThisWeek As System.Windows.Forms.Button
     Friend WithEvents cmdNextWeek As System.Windows.Forms.Button
     Friend WithEvents cmdDate As System.Windows.Forms.Button
-    Friend WithEvents cmdLuggage As System.Windows.Forms.Button
     Friend WithEvents cmdSchedule As System.Windows.Forms.Button
     Friend WithEvents cmdClose As System.Windows.Forms.Button
     Friend WithEvents labDate As System.Windows.Forms.Label

@@ -206,17 +206,6 @@ Public Class frmDRADETOUnscheduledTransfers
         scheduleTransfer()
     End Sub
 
-    Private Sub cmdLuggage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLuggage.Click
-        If lv.SelectedItems.Count = 0 Then Exit Sub
-
-        Dim v() As String = lv.SelectedItems(0).Tag
-        ' frmDRADETOChangeLuggage reads the trip ID from remoteName.
-        remoteName = v(1)
-        If frmDRADETOChangeLuggage.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            loadManifest()
-        End If
-    End Sub
-
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub

@@ -7,6 +7,9 @@ Public Module Files
                 Return Request.Ok(req.Query("SELECT fullname FROM users WHERE id = @p0", id)(0)(0).ToString())
             Case "GetUserRole"
                 Return Request.Ok(req.Query("SELECT role FROM users WHERE id = @p0", id)(0)(0).ToString())
+            Case "ChangePassword"
+                req.Execute("UPDATE users SET password = @p0 WHERE id = @p1", req("NewPassword"), id)
+                Return Request.Ok("")
         End Select
         Return Request.Failed("Unknown Files sub-action " & req("SubAction"))
     End Function

@@ -12,11 +12,13 @@ Public Class Program
     Private Shared ReadOnly actions As New Dictionary(Of String, Func(Of Request, String)) From {
         {"Login", AddressOf Login.Handle},
         {"Files", AddressOf Files.Handle},
-        {"CheckConnectivity", AddressOf Connectivity.Handle}
+        {"CheckConnectivity", AddressOf Connectivity.Handle},
+        {"Notifications", AddressOf Notifications.Handle},
+        {"Alerts", AddressOf Alerts.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
