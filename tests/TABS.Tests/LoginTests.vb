@@ -1,12 +1,13 @@
 ' The login job: frmLogin asks the server, then opens the main window for the user's level.
 Public Class LoginTests
 
-    Private Shared Function SubmitLogin(ByVal user As String, ByVal password As String) As frmLogin
+    Private Shared Function SubmitLogin(ByVal user As String, ByVal password As String, Optional ByVal training As Boolean = False) As frmLogin
         Dim form = Global.TABS.My.MyProject.Forms.frmLogin
         form.Show()
         form.txtUserName.Text = user
         form.txtPassword.Text = password
         form.txtWebServer.Text = UI.ServerAddress
+        form.chkTestDatabase.Checked = training
         form.OK.PerformClick()
         Return form
     End Function
@@ -42,6 +43,17 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub TrainingDatabaseIsMarkedAndUsed()
+        UI.Run(Sub()
+                   Dim login = SubmitLogin("admin", "admin123", training:=True)
+                   UI.WaitFor(Function() login.IsDisposed)
+                   Assert.Equal("TABS 9.0.3 - Hello Alice Admin (Training Database)", Global.TABS.My.MyProject.Forms.frmMain.Text)
+                   Assert.True(IO.File.Exists(IO.Path.Combine(UI.DataFolder, "training.db")))
+                   Assert.False(IO.File.Exists(IO.Path.Combine(UI.DataFolder, "tabs.db")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordIsRefusedWithServerMessage()
         UI.Run(Sub()
                    Dim login = SubmitLogin("admin", "wrongpass")
@@ -65,6 +77,59 @@ Public Class LoginTests
                    Assert.Equal({message}, UI.Messages.ToArray())
                    Assert.True(login.OK.Enabled)
                    Assert.False(login.BackgroundWorker1.IsBusy)
+               End Sub)
+    End Sub
+End Class
+
+' The main window's own dialogs, opened from its menus after a login.
+Public Class MainWindowTests
+
+    Private Shared Function LoggedIn() As frmMain
+        Dim login = Global.TABS.My.MyProject.Forms.frmLogin
+        login.Show()
+        login.txtUserName.Text = "admin"
+        login.txtPassword.Text = "admin123"
+        login.txtWebServer.Text = UI.ServerAddress
+        login.OK.PerformClick()
+        UI.WaitFor(Function() login.IsDisposed)
+        Return Global.TABS.My.MyProject.Forms.frmMain
+    End Function
+
+    <Fact>
+    Public Sub ChangePasswordIsKeptByTheServer()
+        UI.Run(Sub()
+                   Dim main = LoggedIn()
+                   UI.Dialogs(GetType(frmChangePassword)) =
+                       Sub(f)
+                           Dim dialog = CType(f, frmChangePassword)
+                           dialog.txtCurrentPassword.Text = "admin123"
+                           dialog.txtNewPassword.Text = "admin456"
+                           dialog.txtConfirmPassword.Text = "admin456"
+                           dialog.cmdOK.PerformClick()
+                       End Sub
+                   main.ChangePasswordToolStripMenuItem.PerformClick()
+                   Assert.Contains("Your TABS password has been changed!", UI.Messages)
+                   ' Every later call signs in with the new password.
+                   Dim myWeb As New Web
+                   myWeb.Action = "Files"
+                   myWeb.ExtraArgs = "&SubAction=GetUserName"
+                   myWeb.ConnectToWebServer()
+                   Assert.True(myWeb.result, myWeb.serverMessage)
+                   Assert.Equal("admin456", tabsPassword)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensFromHelpMenu()
+        UI.Run(Sub()
+                   Dim main = LoggedIn()
+                   Dim shown = False
+                   UI.Dialogs(GetType(frmAbout)) = Sub(f)
+                                                       shown = True
+                                                       f.Close()
+                                                   End Sub
+                   main.AboutToolStripMenuItem.PerformClick()
+                   Assert.True(shown)
                End Sub)
     End Sub
 End Class

@@ -4,12 +4,18 @@ Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
 
+' One program, one server: the tests take turns.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Runs a test's body as a user would meet the program: on one UI thread with the forms' own message
 ' pump, the stand-in server on a free port, and message boxes closed and their text recorded.
 Public Class UI
     Public Shared ReadOnly Messages As New List(Of String)
     Public Shared Server As TabsServer.Program
     Public Shared ServerAddress As String
+    Public Shared DataFolder As String
+    ' What a user does in a dialog of a given type once it opens; each is done once.
+    Public Shared ReadOnly Dialogs As New Dictionary(Of Type, Action(Of Form))
 
     ' A fresh stand-in server with an empty data folder for each test.
     Public Shared Sub Run(ByVal body As Action)
@@ -18,10 +24,11 @@ Public Class UI
         probe.Start()
         Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
         probe.Stop()
-        Dim folder = Path.Combine(Path.GetTempPath(), "tabs-test-" & Guid.NewGuid().ToString("N"))
-        Server = New TabsServer.Program(port, folder)
+        DataFolder = Path.Combine(Path.GetTempPath(), "tabs-test-" & Guid.NewGuid().ToString("N"))
+        Server = New TabsServer.Program(port, DataFolder)
         ServerAddress = "http://localhost:" & port
         Messages.Clear()
+        Dialogs.Clear()
         Dim done As New ManualResetEvent(False)
         Work.Add(Sub()
                      Try
@@ -71,9 +78,14 @@ Public Class UI
     Private Shared Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each form In Application.OpenForms.Cast(Of Form).ToList()
             Dim text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim act As Action(Of Form) = Nothing
             If text IsNot Nothing Then
                 Messages.Add(CStr(text.GetValue(form)))
                 form.Close()
+            ElseIf form.Visible AndAlso Dialogs.TryGetValue(form.GetType(), act) Then
+                Dialogs.Remove(form.GetType())
+                ' After this tick, so that this timer can close the message boxes the action opens.
+                form.BeginInvoke(act, form)
             End If
         Next
     End Sub
