@@ -792,8 +792,8 @@ Public Class frmUserAdd
                 theWindow = My.Application.OpenForms.Item(i)
                 If chkExternalProduct.Checked = False Then theWindow.removeRemoteExternalProduct(cName)
 
-                'if this contact is an external product holder, rename it in the external
-                'product list (if its card is open)
+                'if this contact is an external product holder, update the travel agent list
+                'that is attached to it (if the agent in question is open)
                 If chkExternalProduct.Checked = True Then
                     ' This looks for an open frmUserCard for this contact. Its label text is
                     ' passed to the update together with the new name, and if no such card is
@@ -804,7 +804,7 @@ Public Class frmUserAdd
                             Dim openFrmUserCard As frmUserCard
                             openFrmUserCard = My.Application.OpenForms.Item(k)
                             If openFrmUserCard.contactID = contactID Then
-                                If chkExternalProduct.Checked = True Then
+                                If chkTravelAgent.Checked = True Then
                                     theWindow.updateRemoteExternalProduct(openFrmUserCard.labContact.Text, cName)
                                 End If
                                 Exit For
