@@ -4,6 +4,10 @@
 ''' </summary>
 Public Class frmDWTTranslinkFareGap
 
+    ' frmDWTTranslinkOffpeakGap asks for the off-peak gap instead.
+    Protected Overridable ReadOnly Property gapSubAction As String = "TranslinkFareGap"
+    Protected Overridable ReadOnly Property gapHeaders As String = "Translink Fare|Fare Gap"
+
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -147,7 +151,7 @@ Public Class frmDWTTranslinkFareGap
         Me.Refresh()
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
 
-        Dim query As String = "&SubAction=TranslinkFareGap"
+        Dim query As String = "&SubAction=" & gapSubAction
         ' An "&" in a station name would start a new argument, so it is sent as "|".
         If comOriginStation.Text <> "Select One" Then query &= "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
         If comDestinationStation.Text <> "Select One" Then query &= "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
@@ -156,7 +160,7 @@ Public Class frmDWTTranslinkFareGap
         query &= "&EndDate=" & txtTravelDate2.Text
 
         Dim headers As String = "Start Date|Start Time|Origin Station|Destination Station|Passenger Type"
-        headers &= "|Full Fare|Translink Fare|Fare Gap|Trip Count"
+        headers &= "|Full Fare|" & gapHeaders & "|Trip Count"
 
         ' DoWork reads this array by position: 0 the query, 1 the header, 2 the file path.
         Dim args(2) As String
