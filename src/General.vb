@@ -786,4 +786,14 @@ Module General
         Call MsgBox("Uploaded " & ticketRecords & " QR tickets into TABS!", MsgBoxStyle.Information)
 
     End Sub
+    ''' <summary>
+    ''' PDFsharp 6 draws only its own XImage, so a bitmap goes in as PNG.
+    ''' </summary>
+    Function pdfImage(ByVal picture As Image) As PdfSharp.Drawing.XImage
+        Dim ms As New IO.MemoryStream
+        picture.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+        ms.Position = 0
+        Return PdfSharp.Drawing.XImage.FromStream(ms)
+    End Function
+
 End Module

@@ -506,11 +506,7 @@ Partial Public Class frmReservation
 
         gfx.DrawString("Bill To:", fn8, PdfSharp.Drawing.XBrushes.Black, 30 * myPenWidth, 56 * myPenHeight)
 
-        ' PDFsharp 6 draws only its own XImage, so the banner bitmap goes through a PNG stream.
-        Dim bannerStream As New System.IO.MemoryStream
-        My.Resources.Resource1.invoicetop.Save(bannerStream, System.Drawing.Imaging.ImageFormat.Png)
-        bannerStream.Position = 0
-        gfx.DrawImage(PdfSharp.Drawing.XImage.FromStream(bannerStream), 10 * myPenWidth, 10 * myPenHeight, 190 * myPenWidth, 36 * myPenHeight)
+        gfx.DrawImage(pdfImage(My.Resources.Resource1.invoicetop), 10 * myPenWidth, 10 * myPenHeight, 190 * myPenWidth, 36 * myPenHeight)
 
 
         fn8 = New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyleEx.Bold)

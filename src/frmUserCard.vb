@@ -645,15 +645,6 @@ Public Class frmUserCard
 
         document.Dispose()
     End Sub
-    ''' <summary>
-    ''' PDFsharp 6 takes no GDI+ image, so the bitmap goes in as PNG.
-    ''' </summary>
-    Private Function pdfImage(ByVal picture As Image) As XImage
-        Dim ms As New MemoryStream
-        picture.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
-        ms.Position = 0
-        Return XImage.FromStream(ms)
-    End Function
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ' The scale factors below assume portrait A4, so portrait is forced before any page is
