@@ -84,21 +84,10 @@ End Class
 ' The main window's own dialogs, opened from its menus after a login.
 Public Class MainWindowTests
 
-    Private Shared Function LoggedIn() As frmMain
-        Dim login = Global.TABS.My.MyProject.Forms.frmLogin
-        login.Show()
-        login.txtUserName.Text = "admin"
-        login.txtPassword.Text = "admin123"
-        login.txtWebServer.Text = UI.ServerAddress
-        login.OK.PerformClick()
-        UI.WaitFor(Function() login.IsDisposed)
-        Return Global.TABS.My.MyProject.Forms.frmMain
-    End Function
-
     <Fact>
     Public Sub ChangePasswordIsKeptByTheServer()
         UI.Run(Sub()
-                   Dim main = LoggedIn()
+                   Dim main = UI.LogIn()
                    UI.Dialogs(GetType(frmChangePassword)) =
                        Sub(f)
                            Dim dialog = CType(f, frmChangePassword)
@@ -122,7 +111,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub AboutOpensFromHelpMenu()
         UI.Run(Sub()
-                   Dim main = LoggedIn()
+                   Dim main = UI.LogIn()
                    Dim shown = False
                    UI.Dialogs(GetType(frmAbout)) = Sub(f)
                                                        shown = True

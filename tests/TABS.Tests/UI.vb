@@ -65,6 +65,18 @@ Public Class UI
         thread.Start()
     End Sub
 
+    ' Logs in through frmLogin as a user does and returns the main window it opens.
+    Public Shared Function LogIn(Optional ByVal user As String = "admin", Optional ByVal password As String = "admin123") As frmMain
+        Dim form = Global.TABS.My.MyProject.Forms.frmLogin
+        form.Show()
+        form.txtUserName.Text = user
+        form.txtPassword.Text = password
+        form.txtWebServer.Text = ServerAddress
+        form.OK.PerformClick()
+        WaitFor(Function() form.IsDisposed)
+        Return Global.TABS.My.MyProject.Forms.frmMain
+    End Function
+
     ' Pumps events until the condition holds, or fails after the timeout.
     Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20)
         Dim until = DateTime.Now.AddSeconds(seconds)
