@@ -202,20 +202,21 @@ Partial Public Class frmReservation
     ''' Replaces typed text with the list entry's own casing when it matches regardless of case. The
     ''' first match wins.
     ''' </summary>
-    Private Sub comSuburb2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles comSuburb2.Enter
+    Private Sub comSuburb2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles comSuburb2.Enter, comSuburb1.Enter, comStation.Enter, comAccommodation1.Enter, comAccommodation2.Enter, comTravelAgent.Enter
 
         Dim i As Integer
         Dim theText As String
+        Dim box As ComboBox = sender
 
-        theText = comSuburb2.Text.ToUpper
+        theText = box.Text.ToUpper
 
         If theText = "" Then Exit Sub
 
-        For i = 0 To comSuburb2.AutoCompleteCustomSource.Count - 1
+        For i = 0 To box.AutoCompleteCustomSource.Count - 1
 
-            If theText = comSuburb2.AutoCompleteCustomSource(i).ToUpper Then
+            If theText = box.AutoCompleteCustomSource(i).ToUpper Then
 
-                comSuburb2.Text = comSuburb2.AutoCompleteCustomSource(i)
+                box.Text = box.AutoCompleteCustomSource(i)
                 Exit For
 
             End If
@@ -269,7 +270,7 @@ Partial Public Class frmReservation
     ''' <summary>
     ''' Selecting an affiliate clears the travel agent, refreshes fares and sets the method to Web.
     ''' </summary>
-    Private Sub comAffiliate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub comAffiliate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comAffiliate.SelectedIndexChanged
 
         ' Same guard as the travel agent handler. Clearing the agent must not trigger a second
         ' fare refresh.

@@ -9,7 +9,7 @@ Partial Public Class frmReservation
     'Name: 	frmReservation
     'Desc:	This form is used to take any Reservation of any passenger type for all service types
 
-    Private Sub anzEGate_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles anzEGate.DoWork
+    Private Sub anzEGate_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles anzEGate.DoWork, anzTransaction.DoWork
 
         Dim PostUrl As String = e.Argument
         ' This sets the protocol for every request made by this process, and it must be set before
@@ -17,7 +17,8 @@ Partial Public Class frmReservation
         System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12
         Dim vpcReq As HttpWebRequest
         Dim vpcRsp As HttpWebResponse
-        vpcReq = HttpWebRequest.Create("https://migs.mastercard.com.au/vpcdps")
+        ' The bank's address is a setting, so that runs and tests can point it at a stand-in.
+        vpcReq = HttpWebRequest.Create(My.Settings.paymentGateway)
         vpcReq.Method = "POST"
         ' ContentLength is the character count of the body, so the body must be ASCII-only for it
         ' to match the bytes the writer sends.

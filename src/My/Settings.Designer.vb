@@ -307,6 +307,18 @@ Namespace My
                 Me("salePoint") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://migs.mastercard.com.au/vpcdps")>  _
+        Public Property paymentGateway() As String
+            Get
+                Return CType(Me("paymentGateway"),String)
+            End Get
+            Set
+                Me("paymentGateway") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -15,11 +15,12 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
-        {"Reservations", AddressOf Reservations.Handle}
+        {"Reservations", AddressOf Reservations.Handle},
+        {"Email", AddressOf Email.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Email.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
@@ -69,7 +70,6 @@ Public Class Program
     End Sub
 
     Private Function Answer(ByVal http As HttpListenerRequest) As String
-        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim values = Request.ParseForm(http.Url.Query.TrimStart("?"c))
         If http.HasEntityBody Then
             Using reader As New StreamReader(http.InputStream, http.ContentEncoding)
@@ -78,6 +78,9 @@ Public Class Program
                 Next
             End Using
         End If
+        ' The card payment gateway's stand-in answers beside the server.
+        If http.Url.AbsolutePath.EndsWith("/vpcdps") Then Return Gateway.Answer(values)
+        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim req As New Request(values)
         Dim handler As Func(Of Request, String) = Nothing
         If Not actions.TryGetValue(req("Action"), handler) Then Return Request.Failed("Unknown action " & req("Action"))

@@ -39,6 +39,9 @@ Partial Public Class Reservations
             Case "SaveBooking" : Return SaveBooking(req)
             Case "LoadBooking" : Return LoadBooking(req)
             Case "Cancel" : Return Cancel(req)
+            Case "ListFares" : Return ListFares(req)
+            Case "AccommodationAddress" : Return AccommodationAddress(req)
+            Case "TravelAgentInvoice" : Return TravelAgentInvoice(req)
         End Select
         Return Request.Failed("Unknown Reservations action " & req("ResAction"))
     End Function
@@ -163,29 +166,144 @@ Partial Public Class Reservations
 
 #Region "Lists"
 
-    ' Each list is one line, its items joined with "|".
+    ' Each list is one line, its items joined with "|": the contacts of a class (Contacts.vb), the
+    ' conferences (Reservations.resv.vb), the stations and suburbs (QRStations.vb, Suburbs.vb).
     Private Shared Function TravelAgents(ByVal req As Request) As String
-        Return "None"
+        Return "None" & ContactNames(req, "travel_agent = 1")
     End Function
 
     Private Shared Function Affiliates(ByVal req As Request) As String
-        Return "None"
-    End Function
-
-    Private Shared Function Conferences(ByVal req As Request) As String
-        Return "None"
+        Return "None" & ContactNames(req, "afiliate_program = 1")
     End Function
 
     Private Shared Function Accommodation(ByVal req As Request) As String
-        Return "Unknown|Private Address"
+        Return "Unknown|Private Address" & ContactNames(req, "(accommodation_goldcoast1 = 1 OR accommodation_goldcoast2 = 1)")
+    End Function
+
+    Private Shared Function ContactNames(ByVal req As Request, ByVal inClass As String) As String
+        If Not Has(req, "contacts") Then Return ""
+        Return String.Concat(req.Query("SELECT contact_name FROM contacts WHERE active = 1 AND " & inClass & " ORDER BY contact_name").Select(Function(r) "|" & r(0).ToString()))
+    End Function
+
+    Private Shared Function Conferences(ByVal req As Request) As String
+        If Not Has(req, "conferences") Then Return "None"
+        Return "None" & String.Concat(req.Query("SELECT name FROM conferences ORDER BY name").Select(Function(r) "|" & r(0).ToString()))
     End Function
 
     Private Shared Function Stations(ByVal req As Request) As String
-        Return ""
+        If Not Has(req, "qr_stations") Then Return ""
+        Return String.Join("|", req.Query("SELECT StationName FROM qr_stations ORDER BY StationName").Select(Function(r) r(0).ToString()))
     End Function
 
     Private Shared Function Suburbs(ByVal req As Request) As String
-        Return ""
+        If Not Has(req, "suburbs") Then Return ""
+        Return String.Join("|", req.Query("SELECT Suburb FROM suburbs ORDER BY Suburb").Select(Function(r) r(0).ToString()))
+    End Function
+
+    ' Until the parts that keep these tables have landed.
+    Private Shared Function Has(ByVal req As Request, ByVal table As String) As Boolean
+        Return req.Query("SELECT 1 FROM sqlite_master WHERE type = 'table' AND name = @p0", table).Count > 0
+    End Function
+
+    ' An accommodation house's address: line 1, line 2 and suburb; empty for a house that is no contact.
+    Private Shared Function AccommodationAddress(ByVal req As Request) As String
+        Dim rows As New List(Of Object())
+        If Has(req, "contacts") Then rows = req.Query("SELECT location_streetaddress1, location_streetaddress2, location_suburb FROM contacts " &
+            "WHERE contact_name = @p0", Text(req, "Accommodation"))
+        If rows.Count = 0 Then Return Request.Ok(vbLf & vbLf)
+        Return Request.Ok(String.Join(vbLf, rows(0)))
+    End Function
+
+    ' Who an invoice goes to: address, suburb, state, postcode and MYOB name of the contact (its
+    ' accounts address where it has one), then the suburbs and states known, for the boxes to offer.
+    Private Shared Function TravelAgentInvoice(ByVal req As Request) As String
+        Dim known As New List(Of Object())
+        If Has(req, "contacts") Then known = req.Query("SELECT CASE WHEN ap_streetaddress1 <> '' THEN ap_streetaddress1 || ' ' || ap_streetaddress2 " &
+            "ELSE location_streetaddress1 || ' ' || location_streetaddress2 END, CASE WHEN ap_streetaddress1 <> '' THEN ap_suburb ELSE location_suburb END, " &
+            "CASE WHEN ap_streetaddress1 <> '' THEN ap_state ELSE location_state END, CASE WHEN ap_streetaddress1 <> '' THEN ap_postcode ELSE location_postcode END, " &
+            "myob_name FROM contacts WHERE contact_name = @p0", Text(req, "ContactName"))
+        Dim lines = If(known.Count = 0, {"", "", "", "", ""}, known(0).Select(Function(v) v.ToString().Trim()).ToArray())
+        Dim suburbs = "", states = ""
+        If Has(req, "contacts") Then
+            suburbs = String.Join("|", req.Query("SELECT DISTINCT location_suburb FROM contacts WHERE location_suburb <> '' ORDER BY 1").Select(Function(r) r(0).ToString()))
+            states = String.Join("|", req.Query("SELECT DISTINCT location_state FROM contacts WHERE location_state <> '' ORDER BY 1").Select(Function(r) r(0).ToString()))
+        End If
+        Return Request.Ok(String.Join(vbLf, lines) & vbLf & suburbs & vbLf & states)
+    End Function
+
+#End Region
+
+#Region "Fares"
+
+    ' The fares of a product (frmReservation's JourneyType name) for a travel agent, travel date and
+    ' station, one value a line: 0 fare ID, 1 fare name, 2 the agent's commission (%), 3 to 8 adult,
+    ' child and concession fares (single, return), 9 and 10 family fares, 11 and 12 the first and
+    ' return segment extras, 23 to 25 the adult, concession and child go card fares, 26 to 28 the
+    ' off-peak ones. A rail product's fare is its station's zone fare (QRFares.vb) in force that day,
+    ' the agent's sliding scale fare where it has one; a terminal transfer's is the airline transfer
+    ' fare. Products with no fare kept answer zeros under the name "None".
+    Private Shared Function ListFares(ByVal req As Request) As String
+        Dim day = StoredDate(req("TravelDate"))
+        If day Is Nothing Then Return Request.Failed("Invalid travel date " & req("TravelDate") & "!")
+        If day = "" Then day = Today.ToString("yyyy-MM-dd")
+        Dim agent = Text(req, "TravelAgent", "None")
+        Dim fares(28) As String
+        For i = 0 To 28
+            fares(i) = If(i >= 3 And i <= 12, "0.00", "")
+        Next
+        fares(1) = "None"
+        fares(2) = "0"
+        Dim inForce = "IFNULL(f.StartDate, '') <= @p1 AND IFNULL(f.EndDate, '9999') >= @p1"
+        Select Case req("Product")
+            Case "QRSingle", "QRReturn", "ETicketSingleAirport", "ETicketSingleCity", "ETicketReturnAirport", "ETicketReturnCity"
+                If Not Has(req, "qr_fares") Then Exit Select
+                Dim station = Text(req, "Station")
+                Dim base = req.Query("SELECT f.id, 'Base Fare', f.AdultSingle, f.AdultReturn, f.ChildSingle, f.ChildReturn, f.SeniorSingle, f.SeniorReturn, " &
+                    "f.AdultGoCard, f.SeniorGoCard, f.ChildGoCard, f.AdultOffPeak, f.SeniorOffPeak, f.ChildOffPeak FROM qr_fares f JOIN qr_stations s " &
+                    "ON s.ZoneID = f.ZoneID WHERE s.StationName = @p0 AND f.Kind = 'Base' AND " & inForce & " ORDER BY f.StartDate DESC", station, day)
+                Dim sliding = req.Query("SELECT f.id, f.FareName, f.Adult1Single, f.Adult1Return, f.Child1Single, f.Child1Return FROM qr_fares f " &
+                    "JOIN qr_stations s ON s.ZoneID = f.ZoneID JOIN qr_fare_contacts fc ON fc.FareID = f.id JOIN contacts c ON c.contact_id = fc.ContactID " &
+                    "WHERE s.StationName = @p0 AND f.Kind = 'Sliding' AND c.contact_name = @p2 AND " & inForce & " ORDER BY f.StartDate DESC", station, day, agent)
+                If base.Count > 0 Then
+                    fares(0) = base(0)(0).ToString()
+                    fares(1) = base(0)(1).ToString()
+                    For i = 2 To 7
+                        fares(i + 1) = Price(base(0)(i))
+                    Next
+                    For i = 8 To 13
+                        If Not IsDBNull(base(0)(i)) Then fares(i + 15) = Price(base(0)(i))
+                    Next
+                End If
+                If sliding.Count > 0 Then
+                    fares(0) = sliding(0)(0).ToString()
+                    fares(1) = sliding(0)(1).ToString()
+                    For i = 2 To 5
+                        fares(i + 1) = Price(sliding(0)(i))
+                    Next
+                End If
+            Case "TerminalTransferSingle", "TerminalTransferReturn"
+                If Not Has(req, "airline_transfer_fares") Then Exit Select
+                Dim transfer = req.Query("SELECT f.id, f.Amount FROM airline_transfer_fares f WHERE " & inForce & " ORDER BY f.StartDate DESC", "", day)
+                If transfer.Count > 0 Then
+                    fares(0) = transfer(0)(0).ToString()
+                    fares(1) = "Terminal Transfer"
+                    ' Each way is one transfer, for every passenger alike.
+                    For i = 3 To 8
+                        fares(i) = Price(CDbl(transfer(0)(1)) * If(i Mod 2 = 0, 2, 1))
+                    Next
+                End If
+        End Select
+        If Has(req, "agent_commissions") Then
+            Dim commission = req.Query("SELECT a.Commission FROM agent_commissions a JOIN contacts c ON c.contact_id = a.ContactID " &
+                "WHERE c.contact_name = @p0 AND a.Commission IS NOT NULL", agent)
+            If commission.Count > 0 Then fares(2) = CDbl(commission(0)(0)).ToString(CultureInfo.InvariantCulture)
+        End If
+        Return Request.Ok(String.Join(vbLf, fares))
+    End Function
+
+    Private Shared Function Price(ByVal value As Object) As String
+        If IsDBNull(value) Then Return "0.00"
+        Return Shown(value)
     End Function
 
 #End Region
