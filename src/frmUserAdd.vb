@@ -830,7 +830,7 @@ Public Class frmUserAdd
                 If chkGoldCoast.Checked = False Then theWindow.removeRemoteAccommodation(cName)
 
                 'if this contact is a travel agent, assign it to a bucket
-                If chkTravelAgent.Checked = True Or chkGoldCoast.Checked = True Then
+                If chkTravelAgent.Checked = True Or chkAffiliateProgram.Checked = True Or chkGoldCoast.Checked = True Then
                     ' This uses the same card search as above. Each class that is still ticked is
                     ' pushed to the reservation window.
                     Dim k As Integer

@@ -13,8 +13,8 @@ Public Class Request
     Default Public ReadOnly Property Item(ByVal name As String) As String
         Get
             Dim value As String = ""
-            Values.TryGetValue(name, value)
-            Return value
+            If Values.TryGetValue(name, value) Then Return value
+            Return ""
         End Get
     End Property
 
