@@ -15,11 +15,12 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
-        {"Reservations", AddressOf Reservations.Handle}
+        {"Reservations", AddressOf Reservations.Handle},
+        {"Contacts", AddressOf Contacts.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
