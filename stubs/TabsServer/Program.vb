@@ -18,7 +18,8 @@ Public Class Program
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables,
+        QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
