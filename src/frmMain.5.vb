@@ -629,6 +629,36 @@ Partial Public Class frmMain
         frmFaresTramGap.BringToFront()
     End Sub
 
+    Private Sub mnuExternalProductCommissions_Click(sender As Object, e As EventArgs) Handles mnuExternalProductCommissions.Click
+        frmExternalCommissions.MdiParent = Me
+        frmExternalCommissions.Show()
+        frmExternalCommissions.BringToFront()
+    End Sub
+
+    Private Sub mnuAirlineTransfers_Click(sender As Object, e As EventArgs) Handles mnuAirlineTransfers.Click
+        frmFaresTerminalTransfers.MdiParent = Me
+        frmFaresTerminalTransfers.Show()
+        frmFaresTerminalTransfers.BringToFront()
+    End Sub
+
+    Private Sub mnuQRStationList_Click(sender As Object, e As EventArgs) Handles mnuQRStationList.Click
+        frmFaresStations.MdiParent = Me
+        frmFaresStations.Show()
+        frmFaresStations.BringToFront()
+    End Sub
+
+    Private Sub mnuQRSuburbanLines_Click(sender As Object, e As EventArgs) Handles mnuQRSuburbanLines.Click
+        frmQRLines.MdiParent = Me
+        frmQRLines.Show()
+        frmQRLines.BringToFront()
+    End Sub
+
+    Private Sub mnuQRStationClasses_Click(sender As Object, e As EventArgs) Handles mnuQRStationClasses.Click
+        frmQRClasses.MdiParent = Me
+        frmQRClasses.Show()
+        frmQRClasses.BringToFront()
+    End Sub
+
     Private Sub GoExploreCardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GoExploreCardToolStripMenuItem.Click
         frmDWTTranslinkGoExplore.MdiParent = Me
         frmDWTTranslinkGoExplore.Show()

@@ -14,7 +14,10 @@ Public Class Program
         {"Files", AddressOf Files.Handle},
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
-        {"Alerts", AddressOf Alerts.Handle}
+        {"Alerts", AddressOf Alerts.Handle},
+        {"QRStations", AddressOf QRStations.Handle}, {"QRFares", AddressOf QRFares.Handle}, {"QRSpecials", AddressOf QRSpecials.Handle},
+        {"TravelAgentFares", AddressOf TravelAgentFares.Handle}, {"Suburbs", AddressOf Suburbs.Handle},
+        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle}
     }
 
     ' Each Action file's tables.
