@@ -16,11 +16,17 @@ Public Class Program
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
         {"Reservations", AddressOf Reservations.Handle},
-        {"Contacts", AddressOf Contacts.Handle}
+        {"Contacts", AddressOf Contacts.Handle},
+        {"QRStations", AddressOf QRStations.Handle},
+        {"QRFares", AddressOf QRFares.Handle},
+        {"QRSpecials", AddressOf QRSpecials.Handle},
+        {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
+        {"Suburbs", AddressOf Suburbs.Handle},
+        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
