@@ -1,6 +1,6 @@
 ' Stand-in for the TABS web server (tabs9.0/start.php), which can't be had here. It answers the
 ' calls the TABS client makes, one Action a file, from SQLite databases in a data folder.
-' Usage: mono TabsServer.exe [port] [data folder]
+' Usage: mono TabsServer.exe [port] [data folder] [seed file ...]
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -14,11 +14,13 @@ Public Class Program
         {"Files", AddressOf Files.Handle},
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
-        {"Alerts", AddressOf Alerts.Handle}
+        {"Alerts", AddressOf Alerts.Handle},
+        {"Timetable", AddressOf Timetable.Handle},
+        {"ReloadTrains", AddressOf ReloadTrains.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Timetable.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
@@ -26,6 +28,9 @@ Public Class Program
     Public Shared Sub Main(ByVal args() As String)
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8080)
         Dim server As New Program(port, If(args.Length > 1, args(1), "tabs-data"))
+        For Each file In args.Skip(2)
+            server.Seed(file)
+        Next
         Console.WriteLine("TABS stand-in server on http://localhost:" & port & "/tabs9.0/start.php")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
@@ -88,6 +93,18 @@ Public Class Program
             Return handler(req)
         End Using
     End Function
+
+    ' Loads a file of plain rows that reach the real server from other systems (timetable.sql,
+    ' alerts.sql) into both databases; a name alone is looked for beside the server.
+    Public Sub Seed(ByVal file As String)
+        If Not IO.File.Exists(file) Then file = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, file)
+        For Each training In {False, True}
+            Using db = Open(training), cmd = db.CreateCommand()
+                cmd.CommandText = IO.File.ReadAllText(file)
+                cmd.ExecuteNonQuery()
+            End Using
+        Next
+    End Sub
 
     ' The live database, or the training one; a new one gets every table and the seed rows.
     Private Function Open(ByVal training As Boolean) As SqliteConnection
