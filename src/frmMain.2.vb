@@ -136,6 +136,28 @@ Partial Public Class frmMain
         Process.Start("http://www.operator-home.example")
     End Sub
 
+    ''' <summary>
+    ''' Another user signs in: the login window opens first, so that the program goes on when this
+    ''' window closes, and a good login opens a new main window for that user. A child window that
+    ''' refuses to close keeps this user signed in.
+    ''' </summary>
+    Private Sub SwapUserToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwapUserToolStripMenuItem.Click
+        My.Forms.frmLogin.Show()
+        Me.Close()
+        If Not Me.IsDisposed Then
+            My.Forms.frmLogin.Close()
+        Else
+            ' The alerts held belong to the user who left.
+            General.tabsAlerts = New Alerts
+        End If
+    End Sub
+
+    Private Sub mnuUserAdmin_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuUserAdmin.Click
+        My.Forms.frmUserAdmin.MdiParent = Me
+        My.Forms.frmUserAdmin.Show()
+        My.Forms.frmUserAdmin.BringToFront()
+    End Sub
+
     Private Sub ChangePasswordToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChangePasswordToolStripMenuItem.Click
         My.Forms.frmChangePassword.ShowDialog()
     End Sub
@@ -159,6 +181,16 @@ Partial Public Class frmMain
         tbMenuTimetable.Checked = tbTimetable.Visible
     End Sub
 
+    Private Sub mnuTBDWT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTBDWT.Click
+        tbDWT.Visible = Not tbDWT.Visible
+        tbMenuDWT.Checked = tbDWT.Visible
+    End Sub
+
+    Private Sub mnuTBFinance_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTBFinance.Click
+        tbFinance.Visible = Not tbFinance.Visible
+        tbMenuFinance.Checked = tbFinance.Visible
+    End Sub
+
     Private Sub tbMenuContacts_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tbMenuContacts.Click
         tbContacts.Visible = Not tbContacts.Visible
         mnuTBContacts.Checked = tbContacts.Visible
@@ -172,6 +204,16 @@ Partial Public Class frmMain
     Private Sub tbMenuTimetable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tbMenuTimetable.Click
         tbTimetable.Visible = Not tbTimetable.Visible
         mnuTBTimetable.Checked = tbTimetable.Visible
+    End Sub
+
+    Private Sub tbMenuDWT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tbMenuDWT.Click
+        tbDWT.Visible = Not tbDWT.Visible
+        mnuTBDWT.Checked = tbDWT.Visible
+    End Sub
+
+    Private Sub tbMenuFinance_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tbMenuFinance.Click
+        tbFinance.Visible = Not tbFinance.Visible
+        mnuTBFinance.Checked = tbFinance.Visible
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick

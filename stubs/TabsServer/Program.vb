@@ -16,7 +16,8 @@ Public Class Program
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
         {"Timetable", AddressOf Timetable.Handle},
-        {"ReloadTrains", AddressOf ReloadTrains.Handle}
+        {"ReloadTrains", AddressOf ReloadTrains.Handle},
+        {"Users", AddressOf Users.Handle}
     }
 
     ' Each Action file's tables.

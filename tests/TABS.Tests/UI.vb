@@ -87,6 +87,18 @@ Public Class UI
         End While
     End Sub
 
+    ' What a user does in the next file dialog (Save to Spreadsheet, a Browse button): types the file
+    ' name and presses Save or Open.
+    Public Shared Sub AnswerFileDialog(ByVal fileName As String)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim formType = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+        Dialogs(formType) = Sub(f)
+                                Dim dialog = formType.GetField("owner", flags).GetValue(f)
+                                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = fileName
+                                CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                            End Sub
+    End Sub
+
     Private Shared Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each form In Application.OpenForms.Cast(Of Form).ToList()
             Dim text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
