@@ -37,13 +37,27 @@ Public Class UI
                          failure = ex
                      End Try
                      For Each form In Application.OpenForms.Cast(Of Form).ToList()
-                         form.Dispose()
+                         Close(form)
+                     Next
+                     ' Hidden default instances too.
+                     Dim forms = Global.TABS.My.MyProject.Forms
+                     For Each field In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Where(Function(f) f.GetValue(forms) IsNot Nothing)
+                         Close(CType(field.GetValue(forms), Form))
+                         field.SetValue(forms, Nothing)
                      Next
                      done.Set()
                  End Sub)
         done.WaitOne()
         Server.Stop()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ' Disposes a form with its timers: frmMain has no Dispose of its own that would stop them, and
+    ' they would call a later test's server.
+    Private Shared Sub Close(ByVal form As Form)
+        Dim components = form.GetType().GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If components IsNot Nothing Then CType(components.GetValue(form), IDisposable)?.Dispose()
+        form.Dispose()
     End Sub
 
     ' Mono's forms keep their message queue on the thread that made the first one, so every test's
