@@ -29,6 +29,7 @@ Partial Class frmAffiliateEOM
         Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader
         Me.cmdClose = New System.Windows.Forms.Button
         Me.cmdOpen = New System.Windows.Forms.Button
+        Me.labTotal = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.comMonth = New System.Windows.Forms.ComboBox
         Me.udYear = New System.Windows.Forms.NumericUpDown
@@ -108,6 +109,15 @@ Partial Class frmAffiliateEOM
         Me.cmdOpen.Text = "Open"
         Me.cmdOpen.UseVisualStyleBackColor = True
         '
+        'labTotal
+        '
+        Me.labTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.labTotal.AutoSize = True
+        Me.labTotal.Location = New System.Drawing.Point(12, 420)
+        Me.labTotal.Name = "labTotal"
+        Me.labTotal.Size = New System.Drawing.Size(0, 13)
+        Me.labTotal.TabIndex = 12
+        '
         'Label1
         '
         Me.Label1.AutoSize = True
@@ -147,6 +157,7 @@ Partial Class frmAffiliateEOM
         Me.Controls.Add(Me.udYear)
         Me.Controls.Add(Me.lv)
         Me.Controls.Add(Me.cmdOpen)
+        Me.Controls.Add(Me.labTotal)
         Me.Controls.Add(Me.cmdClose)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MinimumSize = New System.Drawing.Size(600, 300)
@@ -169,6 +180,7 @@ Partial Class frmAffiliateEOM
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
     Friend WithEvents cmdClose As System.Windows.Forms.Button
     Friend WithEvents cmdOpen As System.Windows.Forms.Button
+    Friend WithEvents labTotal As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents comMonth As System.Windows.Forms.ComboBox
     Friend WithEvents udYear As System.Windows.Forms.NumericUpDown

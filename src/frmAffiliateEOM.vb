@@ -43,6 +43,7 @@ Public Class frmAffiliateEOM
     Public Sub loadBookings()
 
         lv.Items.Clear()
+        labTotal.Text = ""
         If comMonth.SelectedIndex < 0 Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
@@ -78,13 +79,27 @@ Public Class frmAffiliateEOM
         End If
 
         w = Nothing
+        showTotal()
         Me.Cursor = Cursors.Default
 
     End Sub
 
+    ''' <summary>
+    ''' The listed bookings' count and totals, shown below the list and saved with it.
+    ''' </summary>
+    Private Sub showTotal()
+        Dim amount As Double = 0
+        Dim last As Double = 0
+        For Each li As ListViewItem In lv.Items
+            amount += Val(li.SubItems(5).Text)
+            last += Val(li.SubItems(6).Text)
+        Next
+        labTotal.Text = lv.Items.Count.ToString & " bookings, amount $" & amount.ToString("0.00") & ", commission $" & last.ToString("0.00")
+    End Sub
+
     Public Sub saveEOM(ByVal fileName As String)
         Me.Cursor = Cursors.WaitCursor
-        General.saveListViewContents(lv, fileName, "Affiliate Program - " & comMonth.Text & " " & udYear.Value.ToString)
+        General.saveListViewContents(lv, fileName, "Affiliate Program - " & comMonth.Text & " " & udYear.Value.ToString & " - " & labTotal.Text)
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -26,6 +26,7 @@ Partial Class frmConferences
         Me.lv = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.cmdChange = New System.Windows.Forms.Button
         Me.cmdDelete = New System.Windows.Forms.Button
         Me.cmdClose = New System.Windows.Forms.Button
         Me.GroupBox1.SuspendLayout()
@@ -102,6 +103,16 @@ Partial Class frmConferences
         Me.ColumnHeader2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ColumnHeader2.Width = 70
         '
+        'cmdChange
+        '
+        Me.cmdChange.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdChange.Location = New System.Drawing.Point(175, 339)
+        Me.cmdChange.Name = "cmdChange"
+        Me.cmdChange.Size = New System.Drawing.Size(75, 23)
+        Me.cmdChange.TabIndex = 2
+        Me.cmdChange.Text = "Change"
+        Me.cmdChange.UseVisualStyleBackColor = True
+        '
         'cmdDelete
         '
         Me.cmdDelete.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -130,6 +141,7 @@ Partial Class frmConferences
         Me.ClientSize = New System.Drawing.Size(424, 374)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.lv)
+        Me.Controls.Add(Me.cmdChange)
         Me.Controls.Add(Me.cmdDelete)
         Me.Controls.Add(Me.cmdClose)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -150,6 +162,7 @@ Partial Class frmConferences
     Friend WithEvents lv As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cmdChange As System.Windows.Forms.Button
     Friend WithEvents cmdDelete As System.Windows.Forms.Button
     Friend WithEvents cmdClose As System.Windows.Forms.Button
 End Class

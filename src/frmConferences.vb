@@ -103,6 +103,49 @@ Public Class frmConferences
 
     End Sub
 
+    ''' <summary>
+    ''' Renames the selected conference to the name in the box; its bookings take the new name.
+    ''' </summary>
+    Private Sub cmdChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChange.Click
+
+        If lv.SelectedItems.Count = 0 Then
+            MsgBox("Select the conference to change in the list!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        Dim conference As String = txtConference.Text.Trim
+
+        If conference = "" Then
+            MsgBox("A conference name has not been entered!", MsgBoxStyle.Exclamation)
+            txtConference.Focus()
+            Exit Sub
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+
+        Dim w As New Web
+        w.Action = "Reservations"
+        w.ExtraArgs = "&ResAction=ChangeConference&ConferenceID=" & CStr(lv.SelectedItems(0).Tag) & "&Conference=" & Uri.EscapeDataString(conference)
+        w.ConnectToWebServer()
+
+        If w.result = False Then
+            MsgBox(w.serverMessage, MsgBoxStyle.Exclamation)
+            w = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
+        w = Nothing
+        lv.SelectedItems(0).Text = conference
+        txtConference.Text = ""
+        Me.Cursor = Cursors.Default
+
+    End Sub
+
+    Private Sub lv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv.SelectedIndexChanged
+        If lv.SelectedItems.Count > 0 Then txtConference.Text = lv.SelectedItems(0).Text
+    End Sub
+
     Private Sub deleteConference()
 
         If lv.SelectedItems.Count = 0 Then Exit Sub

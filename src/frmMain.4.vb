@@ -427,6 +427,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub mnuAffiliateProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAffiliateProgram.Click
+        frmAffiliateEOM.MdiParent = Me
+        frmAffiliateEOM.Show()
+        frmAffiliateEOM.BringToFront()
+    End Sub
+
     Private Sub LaunchTouchscreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         frmTouchScreen.Show()
         frmTouchScreen.BringToFront()

@@ -497,6 +497,12 @@ Partial Public Class frmMain
         frmFaresCBDGroup.BringToFront()
     End Sub
 
+    Private Sub mnuStopSell_Click(sender As Object, e As EventArgs) Handles mnuStopSell.Click
+        frmReservationsBlackListedTravel.MdiParent = Me
+        frmReservationsBlackListedTravel.Show()
+        frmReservationsBlackListedTravel.BringToFront()
+    End Sub
+
     Private Sub mnuTrackworkDates_Click(sender As Object, e As EventArgs) Handles mnuTrackworkDates.Click
         frmTimetablePublicHolidays.MdiParent = Me
         frmTimetablePublicHolidays.Show()

@@ -29,6 +29,7 @@ Partial Class frmReservationEOM
         Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader
         Me.cmdClose = New System.Windows.Forms.Button
         Me.cmdOpen = New System.Windows.Forms.Button
+        Me.labTotal = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.labMonth = New System.Windows.Forms.Label
         Me.SuspendLayout()
@@ -106,6 +107,15 @@ Partial Class frmReservationEOM
         Me.cmdOpen.Text = "Open"
         Me.cmdOpen.UseVisualStyleBackColor = True
         '
+        'labTotal
+        '
+        Me.labTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.labTotal.AutoSize = True
+        Me.labTotal.Location = New System.Drawing.Point(12, 420)
+        Me.labTotal.Name = "labTotal"
+        Me.labTotal.Size = New System.Drawing.Size(0, 13)
+        Me.labTotal.TabIndex = 12
+        '
         'Label1
         '
         Me.Label1.AutoSize = True
@@ -133,6 +143,7 @@ Partial Class frmReservationEOM
         Me.Controls.Add(Me.labMonth)
         Me.Controls.Add(Me.lv)
         Me.Controls.Add(Me.cmdOpen)
+        Me.Controls.Add(Me.labTotal)
         Me.Controls.Add(Me.cmdClose)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MinimumSize = New System.Drawing.Size(600, 300)
@@ -154,6 +165,7 @@ Partial Class frmReservationEOM
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
     Friend WithEvents cmdClose As System.Windows.Forms.Button
     Friend WithEvents cmdOpen As System.Windows.Forms.Button
+    Friend WithEvents labTotal As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents labMonth As System.Windows.Forms.Label
 End Class

@@ -4,6 +4,14 @@ Public Class frmReservationsBlackListedTravel
         Me.Close()
     End Sub
 
+    Private Sub frmReservationsBlackListedTravel_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        frmMain.mnuSave.Enabled = True
+    End Sub
+
+    Private Sub frmReservationsBlackListedTravel_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
+        frmMain.mnuSave.Enabled = False
+    End Sub
+
     ''' <summary>
     ''' Both lists are cleared before the request, so a failed request leaves the window empty
     ''' rather than showing stale rows.

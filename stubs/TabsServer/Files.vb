@@ -10,6 +10,8 @@ Public Module Files
             Case "ChangePassword"
                 req.Execute("UPDATE users SET password = @p0 WHERE id = @p1", req("NewPassword"), id)
                 Return Request.Ok("")
+            Case "ListSMSWelcome" : Return SMS.ListWelcome(req)
+            Case "SaveSMSWelcome" : Return SMS.SaveWelcome(req)
         End Select
         Return Request.Failed("Unknown Files sub-action " & req("SubAction"))
     End Function

@@ -14,11 +14,14 @@ Public Class Program
         {"Files", AddressOf Files.Handle},
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
-        {"Alerts", AddressOf Alerts.Handle}
+        {"Alerts", AddressOf Alerts.Handle},
+        {"ReservationUtils", AddressOf ReservationUtils.Handle},
+        {"Manifest", AddressOf Manifest.Handle},
+        {"SMS", AddressOf SMS.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String

@@ -62,6 +62,8 @@ Public Class UI
             End Sub)
         thread.IsBackground = True
         thread.SetApartmentState(ApartmentState.STA)
+        ' Dates are typed and read as dd/mm/yyyy, the program's regional settings.
+        thread.CurrentCulture = New Globalization.CultureInfo("en-AU")
         thread.Start()
     End Sub
 
