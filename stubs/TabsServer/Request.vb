@@ -14,7 +14,8 @@ Public Class Request
         Get
             Dim value As String = ""
             Values.TryGetValue(name, value)
-            Return value
+            ' TryGetValue leaves Nothing for a value that was not sent.
+            Return If(value, "")
         End Get
     End Property
 

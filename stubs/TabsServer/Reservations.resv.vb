@@ -15,6 +15,11 @@ Partial Public Class Reservations
         Select Case req("ResAction")
             Case "SearchNumber"
                 Return Request.Ok(If(req.Query("SELECT id FROM bookings WHERE id = @p0", req("BookingNumber")).Count = 0, "0", req("BookingNumber")))
+            Case "SearchETicket"
+                ' E-tickets reach the server from the web booking site (DWTETicket.vb's dwt_etickets).
+                Dim ticket = req.Query("SELECT bookingid FROM dwt_etickets WHERE ticketnumber = @p0 AND bookingid <> ''", req("TicketNumber"))
+                If ticket.Count = 0 Then Return Request.Failed("This e-ticket number does not exist!")
+                Return Request.Ok(ticket(0)(0).ToString())
             Case "SearchName"
                 Return Matches(req, "(b.partyname LIKE '%' || @p0 || '%' OR EXISTS (SELECT 1 FROM passengers p WHERE p.bookingid = b.id " &
                     "AND p.name LIKE '%' || @p0 || '%'))" & Between(req), req("Name"))

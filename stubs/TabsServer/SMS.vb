@@ -9,13 +9,29 @@ Partial Public Class SMS
         "CREATE TABLE IF NOT EXISTS smswelcome (id INTEGER PRIMARY KEY CHECK (id = 1), cbd TEXT NOT NULL, airport TEXT NOT NULL, " &
         "jalnoniaconnect TEXT NOT NULL, messagestatus TEXT NOT NULL);"
 
-    ' The services of the Gold Coast connection; every other service is train only.
+    ' The services of the Gold Coast connection, the train only services to and from a station, and
+    ' those of these whose first trip leaves the airport.
     Private Const ConnectServices As String = "(0, 1, 2, 3)"
+    Private Const TrainServices As String = "(4, 5, 6, 7, 8, 9, 31, 32, 33, 34)"
+    Private Const FromAirport As String = "(4, 6, 8, 9, 31, 33)"
 
     Public Shared Function Handle(ByVal req As Request) As String
         Select Case req("SubAction")
             Case "ListIndividual"
                 Return Request.Ok(String.Join(vbLf, Bookings(req, "b.id = @p0", req("BookingID"))))
+            Case "ListBookings"
+                ' The trips of TravelDate through the checked stations (Timetable.vb's stations), in
+                ' TravelDirection (1 from the airport, 2 to it, 0 either way).
+                Dim direction = "CASE WHEN (b.servicetype IN " & FromAirport & ") = (t.leg = 1) THEN 1 ELSE 2 END"
+                Return Request.Ok(String.Join(vbLf, Bookings(req, "b.servicetype IN " & If(req("ProductType") = "1", TrainServices, ConnectServices) &
+                    " AND t.traveldate = @p0 AND instr('|' || @p1 || '|', '|' || (SELECT id FROM stations WHERE name = t.station) || '|') > 0" &
+                    If(req("TravelDirection") = "1" Or req("TravelDirection") = "2", " AND " & direction & " = " & req("TravelDirection"), "") &
+                    If(req("CompletedTravel") = "1", " AND t.taken = 'N'", "") & If(req("RemoveBlanks") = "1", " AND b.mobile <> ''", ""),
+                    ReservationUtils.Stored(req("TravelDate")), req("StationIDs"))))
+            Case "ListLine"
+                ' The stations of a QR suburban line (QRStations.vb), as the timetable numbers them.
+                Return Request.Ok(String.Join("|", req.Query("SELECT s.id FROM stations s JOIN qr_stations q ON q.StationName = s.name " &
+                    "JOIN qr_lines l ON l.id = q.LineID WHERE l.LineName = @p0 ORDER BY s.id", req("SuburbanLine")).Select(Function(r) r(0).ToString())))
             Case "IndividualSMS"
                 ' 0 sent; 1 and the reason on the next line; 2 not sent from the training database.
                 If req("Training") = "Yes" Then Return Request.Ok("2")
