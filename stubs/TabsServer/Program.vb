@@ -25,11 +25,14 @@ Public Class Program
         {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
         {"Timetable", AddressOf Timetable.Handle},
         {"ReloadTrains", AddressOf ReloadTrains.Handle},
-        {"Users", AddressOf Users.Handle}
+        {"Users", AddressOf Users.Handle},
+        {"ReservationUtils", AddressOf ReservationUtils.Handle},
+        {"Manifest", AddressOf Manifest.Handle},
+        {"SMS", AddressOf SMS.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
