@@ -1,9 +1,9 @@
 Public Class frmFinanceLimousineSurcharges
     ''' <summary>
-    ''' Grid of surcharge text indexed by (year - 2005, month - 1), so rows 0 to 20 match the 2005
-    ''' to 2025 range of udYear; an empty cell means no amount entered.
+    ''' Grid of surcharge text indexed by (year - 2005, month - 1), so rows 0 to 95 hold the years
+    ''' 2005 to 2100; an empty cell means no amount entered.
     ''' </summary>
-    Dim allMonths(20, 11) As String
+    Dim allMonths(95, 11) As String
 
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
@@ -74,7 +74,7 @@ Public Class frmFinanceLimousineSurcharges
             For a = 0 To aa.GetUpperBound(0)
                 Dim r() As String = aa(a).Split("|")
                 Dim m As Integer = CDbl(r(0)) - 1 'excluding 0
-                ' Each line must be "month|year|cost" with month 1 to 12 and year 2005 to 2025, or
+                ' Each line must be "month|year|cost" with month 1 to 12 and year 2005 to 2100, or
                 ' the grid index is out of range.
                 Dim y As Integer = CDbl(r(1)) - 2005
                 allMonths(y, m) = r(2)
@@ -84,6 +84,8 @@ Public Class frmFinanceLimousineSurcharges
         ' Month is set before year so that when the year change calls setCost, a month is already
         ' selected and the right cell is loaded.
         comMonth.SelectedIndex = Today.Month - 1
+        ' Raise the picker's range to today's year first, since setting Value above it throws.
+        If Today.Year > udYear.Maximum Then udYear.Maximum = Today.Year
         udYear.Value = Today.Year
     End Sub
 
@@ -94,7 +96,8 @@ Public Class frmFinanceLimousineSurcharges
         para4 = ""
         delimiter = ""
 
-        For y = 0 To 20 '21 years from 2005 - 2025
+        For y = 0 To allMonths.GetUpperBound(0) 'every year from 2005
+
             For m = 0 To 11 '12 months
                 ' Empty cells are not sent.
                 If allMonths(y, m) <> "" Then 'if not an empty string, then store the cost

@@ -1,10 +1,10 @@
 ''' <summary>
-''' Holds one text amount per month for years 2005 to 2025. Row is year minus 2005 (0 to 20), column
+''' Holds one text amount per month for years 2005 to 2100. Row is year minus 2005 (0 to 95), column
 ''' is month index (0 to 11), which matches the year and month pickers.
 ''' </summary>
 Public Class frmFinanceRefunds
     'Monthly refund amounts for every year since 2005
-    Dim allMonths(20, 11) As String
+    Dim allMonths(95, 11) As String
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -79,7 +79,7 @@ Public Class frmFinanceRefunds
 
         If NewWeb.serverMessage <> "" Then
             ' Each line is "month|year|amount", with the month counting from 1. A year outside
-            ' 2005 to 2025 falls outside the array.
+            ' 2005 to 2100 falls outside the array.
             allEntries = NewWeb.serverMessage.Split(vbLf)
             For theCounter = 0 To allEntries.GetUpperBound(0)
                 theSplit = allEntries(theCounter).Split("|")
@@ -88,9 +88,10 @@ Public Class frmFinanceRefunds
                 allMonths(theYear, theMonth) = theSplit(2)
             Next theCounter
         End If
-        ' Fill the array before selecting, because both changes reload txtCost from it. Today's
-        ' year must be within the picker's 2005 to 2025 range.
+        ' Fill the array before selecting, because both changes reload txtCost from it. The
+        ' picker's range is raised to today's year first, since setting Value above it throws.
         comMonth.SelectedIndex = Today.Month - 1
+        If Today.Year > udYear.Maximum Then udYear.Maximum = Today.Year
         udYear.Value = Today.Year
     End Sub
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
@@ -107,7 +108,8 @@ Public Class frmFinanceRefunds
         theSep = ""
 
         'construct the result strings
-        For theCounterY = 0 To 20
+        For theCounterY = 0 To allMonths.GetUpperBound(0)
+
             For theCounterM = 0 To 11
                 If allMonths(theCounterY, theCounterM) <> "" Then
                     ' Each month is sent as day 01. Row 3, column 9 gives "01/10/2008".

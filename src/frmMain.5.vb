@@ -419,6 +419,68 @@ Partial Public Class frmMain
         frmFinanceTourEast.BringToFront()
     End Sub
 
+    Private Sub Button1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Button1ToolStripMenuItem.Click, ToolStripButton36.Click
+        ' The summary opens on this month: remoteID holds "year|month index".
+        General.remoteID = Today.Year & "|" & (Today.Month - 1)
+        frmMonthlySummary.MdiParent = Me
+        frmMonthlySummary.Show()
+        frmMonthlySummary.BringToFront()
+    End Sub
+
+    Private Sub mnuMonthlyActuals_Click(sender As Object, e As EventArgs) Handles mnuMonthlyActuals.Click
+        frmFinanceMonthlyActuals.MdiParent = Me
+        frmFinanceMonthlyActuals.Show()
+        frmFinanceMonthlyActuals.BringToFront()
+    End Sub
+
+    Private Sub mnuMonthlyTargets_Click(sender As Object, e As EventArgs) Handles mnuMonthlyTargets.Click, tsMonthlyTargets.Click
+        frmFinanceMonthlyTargets.MdiParent = Me
+        frmFinanceMonthlyTargets.Show()
+        frmFinanceMonthlyTargets.BringToFront()
+    End Sub
+
+    Private Sub mnuNonTicketedTransfers_Click(sender As Object, e As EventArgs) Handles mnuNonTicketedTransfers.Click, tsNonTicketedTransfers.Click
+        frmFinanceNonTicketedTransfers.MdiParent = Me
+        frmFinanceNonTicketedTransfers.Show()
+        frmFinanceNonTicketedTransfers.BringToFront()
+    End Sub
+
+    Private Sub LimousineSurchargesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LimousineSurchargesToolStripMenuItem.Click
+        frmFinanceLimousineSurcharges.MdiParent = Me
+        frmFinanceLimousineSurcharges.Show()
+        frmFinanceLimousineSurcharges.BringToFront()
+    End Sub
+
+    Private Sub mnuRefundsSpecify_Click(sender As Object, e As EventArgs) Handles mnuRefundsSpecify.Click
+        frmFinanceRefunds.MdiParent = Me
+        frmFinanceRefunds.Show()
+        frmFinanceRefunds.BringToFront()
+    End Sub
+
+    Private Sub mnuRefundsReservations_Click(sender As Object, e As EventArgs) Handles mnuRefundsReservations.Click
+        frmRefundMonthly.MdiParent = Me
+        frmRefundMonthly.Show()
+        frmRefundMonthly.BringToFront()
+    End Sub
+
+    Private Sub mnuExternalProductRecordSale_Click(sender As Object, e As EventArgs) Handles mnuExternalProductRecordSale.Click, tsExternalProductRecordSale.Click
+        frmExternalProduct.MdiParent = Me
+        frmExternalProduct.Show()
+        frmExternalProduct.BringToFront()
+    End Sub
+
+    Private Sub mnuExternalProductMonthlyProgress_Click(sender As Object, e As EventArgs) Handles mnuExternalProductMonthlyProgress.Click, tsExternalProductMonthlyProgress.Click
+        frmExternalProductMonthly.MdiParent = Me
+        frmExternalProductMonthly.Show()
+        frmExternalProductMonthly.BringToFront()
+    End Sub
+
+    Private Sub mnuGreenTickets_Click(sender As Object, e As EventArgs) Handles mnuGreenTickets.Click
+        frmManageGreenTickets.MdiParent = Me
+        frmManageGreenTickets.Show()
+        frmManageGreenTickets.BringToFront()
+    End Sub
+
     Private Sub ETicketNumberToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ETicketNumberToolStripMenuItem.Click
         frmReservationSearchETicket.MdiParent = Me
         frmReservationSearchETicket.Show()

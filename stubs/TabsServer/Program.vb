@@ -14,11 +14,15 @@ Public Class Program
         {"Files", AddressOf Files.Handle},
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
-        {"Alerts", AddressOf Alerts.Handle}
+        {"Alerts", AddressOf Alerts.Handle},
+        {"Finance", AddressOf Finance.Handle},
+        {"GreenTickets", AddressOf GreenTickets.Handle},
+        {"MYOB", AddressOf MYOB.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables,
+        Finance.Tables, GreenTickets.Tables, MYOB.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String

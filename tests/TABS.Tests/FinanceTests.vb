@@ -1,0 +1,83 @@
+Imports System.Reflection
+
+' The finance part: monthly figures, refunds, Tour East, external products, green tickets, MYOB
+' and the monthly summary, each opened from the main window's Finance menu.
+Public Class FinanceTests
+
+    ' What a user does in a box: types the text (each key raises KeyUp) and leaves it (LostFocus).
+    Private Shared Sub Type(ByVal box As TextBox, ByVal text As String)
+        box.Text = text
+        Raise(box, "OnKeyUp", New KeyEventArgs(Keys.None))
+        Raise(box, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    ' Whether the box takes a key the user presses.
+    Private Shared Function Takes(ByVal box As TextBox, ByVal key As Char) As Boolean
+        Dim e As New KeyPressEventArgs(key)
+        Raise(box, "OnKeyPress", e)
+        Return Not e.Handled
+    End Function
+
+    Private Shared Sub Raise(ByVal box As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+    End Sub
+
+    ' The program's forms as its own code names them (one set a thread: the UI thread's).
+    Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
+        Get
+            Return Global.TABS.My.MyProject.Forms
+        End Get
+    End Property
+
+
+    <Fact>
+    Public Sub MonthlyFiguresAreSavedAndShownAgain()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim lastMonth = Today.Month - 2 + If(Today.Month = 1, 12, 0)
+
+                   main.mnuMonthlyActuals.PerformClick()
+                   Type(Forms.frmFinanceMonthlyActuals.txtCost, "1500")
+
+                   Forms.frmFinanceMonthlyActuals.udYear.Value = Today.AddMonths(-1).Year
+                   Forms.frmFinanceMonthlyActuals.comMonth.SelectedIndex = lastMonth
+                   Type(Forms.frmFinanceMonthlyActuals.txtCost, "1200.5")
+                   Forms.frmFinanceMonthlyActuals.cmdOK.PerformClick()
+
+                   main.LimousineSurchargesToolStripMenuItem.PerformClick()
+                   Type(Forms.frmFinanceLimousineSurcharges.txtCost, "75")
+                   Forms.frmFinanceLimousineSurcharges.cmdOK.PerformClick()
+
+                   main.tsMonthlyTargets.PerformClick()
+                   Type(Forms.frmFinanceMonthlyTargets.txtWalkupCBD, "20000")
+                   Type(Forms.frmFinanceMonthlyTargets.txtOfflineTrips, "900")
+                   Forms.frmFinanceMonthlyTargets.cmdOK.PerformClick()
+
+                   main.mnuNonTicketedTransfers.PerformClick()
+                   Forms.frmFinanceNonTicketedTransfers.lv.Items(1).Selected = True
+                   Type(Forms.frmFinanceNonTicketedTransfers.txtQantasTrips, "12")
+                   Type(Forms.frmFinanceNonTicketedTransfers.txtVirginTrips, "3")
+                   Forms.frmFinanceNonTicketedTransfers.cmdOK.PerformClick()
+                   Assert.Empty(UI.Messages)
+
+                   ' Each screen opens again on what was saved.
+                   main.mnuMonthlyActuals.PerformClick()
+                   Assert.Equal("1500.00", Forms.frmFinanceMonthlyActuals.txtCost.Text)
+                   Forms.frmFinanceMonthlyActuals.udYear.Value = Today.AddMonths(-1).Year
+                   Forms.frmFinanceMonthlyActuals.comMonth.SelectedIndex = lastMonth
+                   Assert.Equal("1200.50", Forms.frmFinanceMonthlyActuals.txtCost.Text)
+                   main.LimousineSurchargesToolStripMenuItem.PerformClick()
+                   Assert.Equal(Today.Year, Forms.frmFinanceLimousineSurcharges.udYear.Value)
+                   Assert.Equal("75.00", Forms.frmFinanceLimousineSurcharges.txtCost.Text)
+                   main.mnuMonthlyTargets.PerformClick()
+                   Assert.Equal("20000.00", Forms.frmFinanceMonthlyTargets.txtWalkupCBD.Text)
+                   Assert.Equal("900", Forms.frmFinanceMonthlyTargets.txtOfflineTrips.Text)
+                   Assert.Equal("", Forms.frmFinanceMonthlyTargets.txtQantas.Text)
+                   main.tsNonTicketedTransfers.PerformClick()
+                   Dim day = Forms.frmFinanceNonTicketedTransfers.lv.Items(1)
+                   Assert.Equal(New Date(Today.Year, Today.Month, 2).ToString("dd/MM/yyyy"), day.Text)
+                   Assert.Equal({"12", "3"}, {day.SubItems(1).Text, day.SubItems(2).Text})
+               End Sub)
+    End Sub
+
+End Class
