@@ -80,4 +80,77 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ' Adds a group of green tickets through the screen's New button and its dialog.
+    Private Shared Sub AddGreenTickets(ByVal first As String, ByVal last As String)
+        UI.Dialogs(GetType(frmManageGreenTicketsAdd)) =
+            Sub(f)
+                Dim dialog = CType(f, frmManageGreenTicketsAdd)
+                dialog.txtStartTicket.Text = first
+                dialog.txtEndTicket.Text = last
+                dialog.cmdOK.PerformClick()
+                If dialog.Visible Then dialog.cmdCancel.PerformClick()
+            End Sub
+        Forms.frmManageGreenTickets.cmdNew.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub GreenTicketGroupsAreAddedCompletedAndDeleted()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuGreenTickets.PerformClick()
+                   Dim screen = Forms.frmManageGreenTickets
+                   AddGreenTickets("1000", "1009")
+                   AddGreenTickets("2000", "2004")
+                   Assert.Equal({"1000|1009|" & Today.ToString("dd/MM/yyyy"), "2000|2004|" & Today.ToString("dd/MM/yyyy")},
+                                screen.lv.Items.Cast(Of ListViewItem).Select(Function(l) l.Text & "|" & l.SubItems(1).Text & "|" & l.SubItems(2).Text))
+                   ' Another ticket type has groups of its own.
+                   screen.comTicketType.SelectedIndex = 1
+                   Assert.Empty(screen.lv.Items)
+                   screen.comTicketType.SelectedIndex = 0
+
+                   screen.lv.Items(0).Selected = True
+                   screen.cmdFinish.PerformClick()
+                   screen.lv.Items(0).Selected = True
+                   screen.cmdDelete.PerformClick()
+                   Assert.Empty(screen.lv.Items)
+                   screen.Close()
+                   main.mnuGreenTickets.PerformClick()
+                   Assert.Empty(Forms.frmManageGreenTickets.lv.Items)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FigureBoxesRefuseWhatIsNotAFigure()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuMonthlyActuals.PerformClick()
+                   Dim cost = Forms.frmFinanceMonthlyActuals.txtCost
+                   cost.Text = "12.5"
+                   Assert.False(Takes(cost, "a"c))
+                   Assert.False(Takes(cost, "."c))
+                   Assert.True(Takes(cost, "7"c))
+                   main.mnuMonthlyTargets.PerformClick()
+                   Forms.frmFinanceMonthlyTargets.txtWalkupCBD.Text = ""
+                   Assert.True(Takes(Forms.frmFinanceMonthlyTargets.txtWalkupCBD, "."c))
+                   Assert.False(Takes(Forms.frmFinanceMonthlyTargets.txtWalkupTrips, "."c))
+                   main.mnuNonTicketedTransfers.PerformClick()
+                   Assert.False(Takes(Forms.frmFinanceNonTicketedTransfers.txtVirginTrips, "."c))
+                   Assert.True(Takes(Forms.frmFinanceNonTicketedTransfers.txtVirginTrips, "4"c))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GreenTicketRangeMustRunUpwards()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuGreenTickets.PerformClick()
+                   AddGreenTickets("1009", "1000")
+                   Assert.Equal({"The start ticket number is higher than the end ticket number!"}, UI.Messages.Select(Function(m) m.Trim()))
+                   Assert.Empty(Forms.frmManageGreenTickets.lv.Items)
+                   Assert.False(Takes(Forms.frmManageGreenTicketsAdd.txtStartTicket, "x"c))
+               End Sub)
+    End Sub
+
 End Class
+
+
