@@ -36,9 +36,16 @@ Public Class UI
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                     ' The main window's timers outlive it (it never disposes its components), so they
+                     ' are stopped, also on one made but never shown (a refused login asks for it). Its
+                     ' windows go first, so that none of them asks for a new main window.
+                     Dim main = Global.TABS.My.MyProject.Forms.frmMain
+                     main.TimerNotification.Stop()
+                     main.timerAlert.Stop()
+                     For Each form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                          form.Dispose()
                      Next
+                     main.Dispose()
                      done.Set()
                  End Sub)
         done.WaitOne()
