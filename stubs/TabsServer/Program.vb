@@ -28,11 +28,14 @@ Public Class Program
         {"Users", AddressOf Users.Handle},
         {"ReservationUtils", AddressOf ReservationUtils.Handle},
         {"Manifest", AddressOf Manifest.Handle},
-        {"SMS", AddressOf SMS.Handle}
+        {"SMS", AddressOf SMS.Handle},
+        {"Finance", AddressOf Finance.Handle},
+        {"GreenTickets", AddressOf GreenTickets.Handle},
+        {"MYOB", AddressOf MYOB.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
