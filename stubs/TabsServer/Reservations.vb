@@ -43,7 +43,7 @@ Partial Public Class Reservations
             Case "AccommodationAddress" : Return AccommodationAddress(req)
             Case "TravelAgentInvoice" : Return TravelAgentInvoice(req)
         End Select
-        Return Request.Failed("Unknown Reservations action " & req("ResAction"))
+        Return Resv(req)
     End Function
 
     ' A new number, the day and the user, then the lists the window chooses from.
@@ -181,34 +181,24 @@ Partial Public Class Reservations
     End Function
 
     Private Shared Function ContactNames(ByVal req As Request, ByVal inClass As String) As String
-        If Not Has(req, "contacts") Then Return ""
         Return String.Concat(req.Query("SELECT contact_name FROM contacts WHERE active = 1 AND " & inClass & " ORDER BY contact_name").Select(Function(r) "|" & r(0).ToString()))
     End Function
 
     Private Shared Function Conferences(ByVal req As Request) As String
-        If Not Has(req, "conferences") Then Return "None"
         Return "None" & String.Concat(req.Query("SELECT name FROM conferences ORDER BY name").Select(Function(r) "|" & r(0).ToString()))
     End Function
 
     Private Shared Function Stations(ByVal req As Request) As String
-        If Not Has(req, "qr_stations") Then Return ""
         Return String.Join("|", req.Query("SELECT StationName FROM qr_stations ORDER BY StationName").Select(Function(r) r(0).ToString()))
     End Function
 
     Private Shared Function Suburbs(ByVal req As Request) As String
-        If Not Has(req, "suburbs") Then Return ""
         Return String.Join("|", req.Query("SELECT Suburb FROM suburbs ORDER BY Suburb").Select(Function(r) r(0).ToString()))
-    End Function
-
-    ' Until the parts that keep these tables have landed.
-    Private Shared Function Has(ByVal req As Request, ByVal table As String) As Boolean
-        Return req.Query("SELECT 1 FROM sqlite_master WHERE type = 'table' AND name = @p0", table).Count > 0
     End Function
 
     ' An accommodation house's address: line 1, line 2 and suburb; empty for a house that is no contact.
     Private Shared Function AccommodationAddress(ByVal req As Request) As String
-        Dim rows As New List(Of Object())
-        If Has(req, "contacts") Then rows = req.Query("SELECT location_streetaddress1, location_streetaddress2, location_suburb FROM contacts " &
+        Dim rows = req.Query("SELECT location_streetaddress1, location_streetaddress2, location_suburb FROM contacts " &
             "WHERE contact_name = @p0", Text(req, "Accommodation"))
         If rows.Count = 0 Then Return Request.Ok(vbLf & vbLf)
         Return Request.Ok(String.Join(vbLf, rows(0)))
@@ -217,17 +207,13 @@ Partial Public Class Reservations
     ' Who an invoice goes to: address, suburb, state, postcode and MYOB name of the contact (its
     ' accounts address where it has one), then the suburbs and states known, for the boxes to offer.
     Private Shared Function TravelAgentInvoice(ByVal req As Request) As String
-        Dim known As New List(Of Object())
-        If Has(req, "contacts") Then known = req.Query("SELECT CASE WHEN ap_streetaddress1 <> '' THEN ap_streetaddress1 || ' ' || ap_streetaddress2 " &
+        Dim known = req.Query("SELECT CASE WHEN ap_streetaddress1 <> '' THEN ap_streetaddress1 || ' ' || ap_streetaddress2 " &
             "ELSE location_streetaddress1 || ' ' || location_streetaddress2 END, CASE WHEN ap_streetaddress1 <> '' THEN ap_suburb ELSE location_suburb END, " &
             "CASE WHEN ap_streetaddress1 <> '' THEN ap_state ELSE location_state END, CASE WHEN ap_streetaddress1 <> '' THEN ap_postcode ELSE location_postcode END, " &
             "myob_name FROM contacts WHERE contact_name = @p0", Text(req, "ContactName"))
         Dim lines = If(known.Count = 0, {"", "", "", "", ""}, known(0).Select(Function(v) v.ToString().Trim()).ToArray())
-        Dim suburbs = "", states = ""
-        If Has(req, "contacts") Then
-            suburbs = String.Join("|", req.Query("SELECT DISTINCT location_suburb FROM contacts WHERE location_suburb <> '' ORDER BY 1").Select(Function(r) r(0).ToString()))
-            states = String.Join("|", req.Query("SELECT DISTINCT location_state FROM contacts WHERE location_state <> '' ORDER BY 1").Select(Function(r) r(0).ToString()))
-        End If
+        Dim suburbs = String.Join("|", req.Query("SELECT DISTINCT location_suburb FROM contacts WHERE location_suburb <> '' ORDER BY 1").Select(Function(r) r(0).ToString()))
+        Dim states = String.Join("|", req.Query("SELECT DISTINCT location_state FROM contacts WHERE location_state <> '' ORDER BY 1").Select(Function(r) r(0).ToString()))
         Return Request.Ok(String.Join(vbLf, lines) & vbLf & suburbs & vbLf & states)
     End Function
 
@@ -256,7 +242,6 @@ Partial Public Class Reservations
         Dim inForce = "IFNULL(f.StartDate, '') <= @p1 AND IFNULL(f.EndDate, '9999') >= @p1"
         Select Case req("Product")
             Case "QRSingle", "QRReturn", "ETicketSingleAirport", "ETicketSingleCity", "ETicketReturnAirport", "ETicketReturnCity"
-                If Not Has(req, "qr_fares") Then Exit Select
                 Dim station = Text(req, "Station")
                 Dim base = req.Query("SELECT f.id, 'Base Fare', f.AdultSingle, f.AdultReturn, f.ChildSingle, f.ChildReturn, f.SeniorSingle, f.SeniorReturn, " &
                     "f.AdultGoCard, f.SeniorGoCard, f.ChildGoCard, f.AdultOffPeak, f.SeniorOffPeak, f.ChildOffPeak FROM qr_fares f JOIN qr_stations s " &
@@ -282,7 +267,6 @@ Partial Public Class Reservations
                     Next
                 End If
             Case "TerminalTransferSingle", "TerminalTransferReturn"
-                If Not Has(req, "airline_transfer_fares") Then Exit Select
                 Dim transfer = req.Query("SELECT f.id, f.Amount FROM airline_transfer_fares f WHERE " & inForce & " ORDER BY f.StartDate DESC", "", day)
                 If transfer.Count > 0 Then
                     fares(0) = transfer(0)(0).ToString()
@@ -293,11 +277,9 @@ Partial Public Class Reservations
                     Next
                 End If
         End Select
-        If Has(req, "agent_commissions") Then
-            Dim commission = req.Query("SELECT a.Commission FROM agent_commissions a JOIN contacts c ON c.contact_id = a.ContactID " &
-                "WHERE c.contact_name = @p0 AND a.Commission IS NOT NULL", agent)
-            If commission.Count > 0 Then fares(2) = CDbl(commission(0)(0)).ToString(CultureInfo.InvariantCulture)
-        End If
+        Dim commission = req.Query("SELECT a.Commission FROM agent_commissions a JOIN contacts c ON c.contact_id = a.ContactID " &
+            "WHERE c.contact_name = @p0 AND a.Commission IS NOT NULL", agent)
+        If commission.Count > 0 Then fares(2) = CDbl(commission(0)(0)).ToString(CultureInfo.InvariantCulture)
         Return Request.Ok(String.Join(vbLf, fares))
     End Function
 
