@@ -208,13 +208,38 @@ Partial Public Class frmReservation
 
     Private Sub txtTravelDate1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTravelDate1.LostFocus
         formatDate(txtTravelDate1)
+        If txtTravelDate1.Text = labConForwardDate.Text Then Exit Sub
         labConForwardDate.Text = txtTravelDate1.Text
         retrieveFares()
+        checkStopSell(txtTravelDate1.Text)
     End Sub
 
     Private Sub txtTravelDate2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTravelDate2.LostFocus
         formatDate(txtTravelDate2)
+        If txtTravelDate2.Text = labConReturnDate.Text Then Exit Sub
         labConReturnDate.Text = txtTravelDate2.Text
+        checkStopSell(txtTravelDate2.Text)
+    End Sub
+
+    ''' <summary>
+    ''' As the date buttons tell it, a typed travel date that falls on a stop-sell or trackwork date
+    ''' is told with its reason.
+    ''' </summary>
+    Private Sub checkStopSell(ByVal travelDate As String)
+
+        If travelDate.Length <> 10 Or Not IsDate(travelDate) Then Exit Sub
+
+        Dim p As New Web
+        p.Action = "ReservationUtils"
+        p.ExtraArgs = "&SubAction=CheckStopSell&StopSellDate=" & travelDate & "&CheckTrackWork=Yes"
+        p.ConnectToWebServer()
+
+        If p.result = False Then
+            MsgBox(p.serverMessage, MsgBoxStyle.Exclamation)
+        ElseIf p.serverMessage <> "No" Then
+            MsgBox("The entered date falls on a stop-sell or trackwork date!" & vbNewLine & "Reason: " & p.serverMessage, MsgBoxStyle.Information)
+        End If
+
     End Sub
 
     Private Sub txtFlightTime1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlightTime1.LostFocus

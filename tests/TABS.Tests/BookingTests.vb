@@ -29,6 +29,44 @@ Public Class BookingTests
         Return Application.OpenForms.OfType(Of frmReservation)().Last()
     End Function
 
+    ' A contact entered through Contacts > New Contact, as a user does once its lists have loaded.
+    Private Shared Sub NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd))
+        UI.Dialogs(GetType(frmUserAdd)) = Sub(f)
+                                              Dim dialog = CType(f, frmUserAdd)
+                                              UI.WaitFor(Function() dialog.comTABSUser.Items.Count > 0)
+                                              dialog.txtContact.Text = name
+                                              fill(dialog)
+                                              dialog.cmdOK.PerformClick()
+                                          End Sub
+        main.mnuNewContact.PerformClick()
+    End Sub
+
+    ' A new booking from the Reservations menu, of the service its button gives, for a party.
+    Private Shared Function NewBooking(ByVal main As frmMain, ByVal service As Func(Of frmReservation, RadioButton), ByVal party As String) As frmReservation
+        main.NewReservationToolStripMenuItem.PerformClick()
+        Dim booking = Opened()
+        service(booking).PerformClick()
+        booking.tv.SelectedNode = booking.tv.Nodes("Travel")
+        Type(booking.txtMeetAndGreet, party)
+        Type(booking.txtAdults, "2")
+        Type(booking.txtTravelDate1, Today.AddDays(7).ToString("dd/MM/yyyy"))
+        Return booking
+    End Function
+
+    ' The user brings the window to the front (a message box that closed took it away).
+    Private Shared Sub Activate(ByVal main As frmMain, ByVal booking As frmReservation)
+        GetType(Form).GetMethod("ActivateMdiChild", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {booking})
+    End Sub
+
+    ' The print dialog's OK, which prints to the machine's printer.
+    Private Shared Sub PrintOnOK()
+        UI.Dialogs(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)) = Sub(f) f.AcceptButton.PerformClick()
+    End Sub
+
+    Private Shared Function History(ByVal booking As frmReservation) As String()
+        Return booking.lvHistory.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text).ToArray()
+    End Function
+
     ' Saves the booking with OK and opens it again with Reload Last Reservation.
     Private Shared Function SaveAndReload(ByVal main As frmMain, ByVal booking As frmReservation) As frmReservation
         booking.cmdOK.PerformClick()
@@ -41,6 +79,11 @@ Public Class BookingTests
     Public Sub NewBookingIsSavedReloadedAndChanged()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
+                   NewContact(main, "Surf Resort", Sub(f)
+                                                       f.chkGoldCoast.Checked = True
+                                                       f.txtBA1.Text = "1 Beach Rd"
+                                                       f.txtBASuburb.Text = "Surfers Paradise"
+                                                   End Sub)
                    main.NewReservationToolStripMenuItem.PerformClick()
                    Dim booking = Opened()
                    Assert.Equal("1", booking.labNumber.Text)
@@ -55,21 +98,31 @@ Public Class BookingTests
                    booking.cmdBack.PerformClick()
                    Assert.True(booking.panelMain.Visible)
 
-                   booking.rbQRReturn.PerformClick()
-                   Assert.Equal("Reservation Details: Suburban Travel - Return to Station", booking.Text)
+                   booking.rbACReturn.PerformClick()
+                   Assert.Equal("Reservation Details: Jalnonia Connect - Return from the Airport", booking.Text)
                    booking.comMethod.SelectedIndex = 2
                    booking.tv.SelectedNode = booking.tv.Nodes("Travel")
                    Assert.True(booking.GroupReturn.Visible)
-                   Assert.True(booking.comStation.Enabled)
+                   Assert.False(booking.comStation.Enabled)
                    Type(booking.txtMeetAndGreet, "Ann & Bob Smith")
-                   Type(booking.txtAdults, "2")
+                   Type(booking.txtAdults, "2a")
                    Type(booking.txtInfants, "1")
                    Type(booking.txtTravelDate1, "1/3/2027")
                    Type(booking.txtFlightTime1, "930")
                    Type(booking.txtTravelDate2, "8/3/2027")
                    Type(booking.txtFlightTime2, "1415")
-                   Assert.Equal({"01/03/2027", "09:30", "08/03/2027", "14:15"}, {booking.txtTravelDate1.Text, booking.txtFlightTime1.Text, booking.txtTravelDate2.Text, booking.txtFlightTime2.Text})
+                   Assert.Equal({"2", "01/03/2027", "09:30", "08/03/2027", "14:15"}, {booking.txtAdults.Text, booking.txtTravelDate1.Text, booking.txtFlightTime1.Text, booking.txtTravelDate2.Text, booking.txtFlightTime2.Text})
                    booking.comTerminal2.SelectedIndex = 1
+
+                   ' The accommodation house brings its address, for both segments while they share it.
+                   booking.tv.SelectedNode = booking.tv.Nodes("Accommodation")
+                   Choose(booking.comAccommodation1, "Surf Resort")
+                   Assert.Equal({"1 Beach Rd", "Surfers Paradise", "Surf Resort", "1 Beach Rd"}, {booking.txtAddress1.Text, booking.comSuburb1.Text, booking.comAccommodation2.Text, booking.txtAddress3.Text})
+                   booking.chkUseSameAddress.Checked = False
+                   Assert.True(booking.txtAddress3.Enabled)
+                   Choose(booking.comAccommodation2, "Private Address")
+                   Type(booking.txtAddress3, "2 Hill St")
+
                    booking.tv.SelectedNode = booking.tv.Nodes("Passengers")
                    Type(booking.txtMobile, "0412 345 678")
                    booking.cmdNewZealand.PerformClick()
@@ -78,17 +131,158 @@ Public Class BookingTests
 
                    booking = SaveAndReload(main, booking)
                    Assert.Equal("1", booking.labNumber.Text)
-                   Assert.True(booking.rbQRReturn.Checked)
+                   Assert.True(booking.rbACReturn.Checked)
                    Assert.True(booking.panelConfirmation.Visible)
                    Assert.Equal("Ann && Bob Smith", booking.labConMeetAndGreet.Text)
                    Assert.Equal({"2", "1", "01/03/2027", "09:30", "08/03/2027", "International", "Phone", "64412345678"}, {booking.txtAdults.Text, booking.txtInfants.Text, booking.txtTravelDate1.Text, booking.txtFlightTime1.Text, booking.txtTravelDate2.Text, booking.comTerminal2.Text, booking.comMethod.Text, booking.txtMobile.Text})
+                   Assert.Equal({"Surf Resort", "1 Beach Rd", "Surfers Paradise", "Private Address", "2 Hill St"}, {booking.comAccommodation1.Text, booking.txtAddress1.Text, booking.comSuburb1.Text, booking.comAccommodation2.Text, booking.txtAddress3.Text})
+                   Assert.False(booking.chkUseSameAddress.Checked)
 
                    ' Changed and saved again, it keeps the change, and its history tells both saves.
                    Type(booking.txtAdults, "3")
                    booking = SaveAndReload(main, booking)
                    Assert.Equal("3", booking.txtAdults.Text)
-                   Assert.Equal({"Booking made", "Booking changed"}, booking.lvHistory.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text).ToArray())
+                   Assert.Equal({"Booking made", "Booking changed"}, History(booking))
                    Assert.Empty(UI.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EntriesTheWindowOrServerRefuse()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.NewReservationToolStripMenuItem.PerformClick()
+                   Dim booking = Opened()
+                   booking.cmdOK.PerformClick()
+                   Assert.Equal({"A travel service has not been selected!"}, UI.Messages.ToArray())
+
+                   ' Counts take digits only; an impossible date is typed through, and the server refuses it.
+                   booking.rbETicketReturnA.PerformClick()
+                   Type(booking.txtAdults, "2a")
+                   Assert.Equal("2", booking.txtAdults.Text)
+                   Type(booking.txtTravelDate1, "45/13/2027")
+                   booking.cmdOK.PerformClick()
+                   Assert.Equal("Invalid travel date 45/13/2027! Dates must be in dd/mm/yyyy format.", UI.Messages.Last().Trim())
+                   Assert.False(booking.IsDisposed)
+                   Type(booking.txtTravelDate1, "2/3/2027")
+
+                   ' E-ticket passengers by name and type; a name is needed, and Delete takes one off.
+                   booking.tv.SelectedNode = booking.tv.Nodes("Passengers")
+                   booking.cmdAdd.PerformClick()
+                   Assert.Equal("A passenger name has not been entered!", UI.Messages.Last())
+                   For Each passenger In {"Ann Smith|Adult", "Bob Smith|Child", "Cy Smith|Concession"}
+                       booking.txtPassengerName.Text = passenger.Split("|"c)(0)
+                       booking.comPassengerType.Text = passenger.Split("|"c)(1)
+                       booking.cmdAdd.PerformClick()
+                   Next
+                   booking.lvPassengers.Items(2).Selected = True
+                   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(booking.lvPassengers, {New KeyEventArgs(Keys.Delete)})
+
+                   booking = SaveAndReload(main, booking)
+                   Assert.True(booking.rbETicketReturnA.Checked)
+                   Assert.Equal({"Ann Smith|Adult", "Bob Smith|Child"}, booking.lvPassengers.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).ToArray())
+                   Assert.Equal("02/03/2027", booking.txtTravelDate1.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PaymentStatusAndCardPayments()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Global.TABS.My.MySettings.Default.paymentGateway = UI.ServerAddress & "/vpcdps"
+                   Dim booking = NewBooking(main, Function(b) b.rbQRSingle, "Dee Jones")
+                   booking.tv.SelectedNode = booking.tv.Nodes("Payment")
+
+                   ' An invoiced booking has its invoice and takes no card; an unpaid one takes a card.
+                   booking.rbInvoiced.PerformClick()
+                   Assert.True(booking.cmdInvoice.Enabled)
+                   Assert.False(booking.groupCreditCard.Enabled)
+                   booking.rbUnpaid.PerformClick()
+                   Assert.False(booking.cmdInvoice.Enabled)
+                   Assert.True(booking.groupCreditCard.Enabled)
+                   Assert.Equal("Unpaid", booking.labConPaymentStatus.Text)
+
+                   booking.txtNett.Text = "44.00"
+                   booking.cmdPay.PerformClick()
+                   Assert.Equal({"A credit card number has not been entered!"}, UI.Messages.ToArray())
+                   Type(booking.txtCardNumber, "4111 1111 1111 1111")
+                   Type(booking.txtCardExpiry, "1299")
+                   booking.cmdPay.PerformClick()
+                   UI.WaitFor(Function() UI.Messages.Count = 2)
+                   Assert.Equal("The transaction has been declined!" & vbCr & "Bank Response: Declined", UI.Messages(1))
+                   Type(booking.txtCardExpiry, "0120")
+                   booking.cmdPay.PerformClick()
+                   UI.WaitFor(Function() UI.Messages.Count = 3)
+                   Assert.Equal("The credit card has expired!" & vbCr & "Bank Response: Expired Card", UI.Messages(2))
+                   Assert.True(booking.groupCreditCard.Enabled)
+                   Assert.False(booking.rbPaid.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConfirmationIsEmailedAndBookingPrinted()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim booking = NewBooking(main, Function(b) b.rbETicketSingleC, "Eve Brown")
+                   booking.tv.SelectedNode = booking.tv.Nodes("Payment")
+                   booking.rbUnpaid.PerformClick()
+                   booking.tv.SelectedNode = booking.tv.Nodes("Passengers")
+                   booking.txtEmail.Text = "eve.example.com"
+                   booking = SaveAndReload(main, booking)
+
+                   booking.cmdEmailConfirmation.PerformClick()
+                   UI.WaitFor(Function() UI.Messages.Count > 0)
+                   Assert.Equal("Invalid email address eve.example.com!", UI.Messages(0).Trim())
+                   booking.txtEmail.Text = "eve@example.com"
+                   booking.cmdEmailConfirmation.PerformClick()
+                   UI.WaitFor(Function() booking.labConEmailConfirmation.Text.StartsWith("Sent"))
+                   Assert.Equal("Sent on " & Today.ToString("dd/MM/yyyy"), booking.labConEmailConfirmation.Text)
+
+                   ' File > Print prints the booking on the printer chosen.
+                   Dim printed = False
+                   AddHandler booking.PrintDocument2.EndPrint, Sub() printed = True
+                   PrintOnOK()
+                   Activate(main, booking)
+                   main.mnuPrint.PerformClick()
+                   Assert.True(printed)
+
+                   booking.Close()
+                   UI.WaitFor(Function() booking.IsDisposed)
+                   main.mnuReloadReservation.PerformClick()
+                   booking = Opened()
+                   Assert.Equal("Sent on " & Today.ToString("dd/MM/yyyy"), booking.labConEmailConfirmation.Text)
+                   Assert.Equal("Confirmation emailed to eve@example.com", History(booking).Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledBookingShowsItsStatusAndHistory()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim booking = SaveAndReload(main, NewBooking(main, Function(b) b.rbQRReturn, "Fay Green"))
+                   Assert.True(booking.cmdDelete.Visible)
+
+                   ' The dialog's own Cancel leaves the booking as it was.
+                   UI.Dialogs(GetType(frmReservationCancel)) = Sub(f) CType(f, frmReservationCancel).cmdCancel.PerformClick()
+                   booking.cmdDelete.PerformClick()
+                   Assert.False(booking.IsDisposed)
+
+                   UI.Dialogs(GetType(frmReservationCancel)) = Sub(f)
+                                                                   Dim dialog = CType(f, frmReservationCancel)
+                                                                   dialog.rbRefunded.Checked = True
+                                                                   dialog.txtComments.Text = "Flight cancelled & refunded"
+                                                                   dialog.cmdOK.PerformClick()
+                                                               End Sub
+                   booking.cmdDelete.PerformClick()
+                   Assert.True(booking.IsDisposed)
+
+                   main.mnuReloadReservation.PerformClick()
+                   booking = Opened()
+                   Assert.True(booking.labCancelledBooking.Visible)
+                   Assert.True(booking.rbRefunded.Checked)
+                   Assert.False(booking.rbPaid.Enabled Or booking.rbUnpaid.Enabled)
+                   Assert.Equal("Flight cancelled & refunded", booking.txtCancellationComments.Text)
+                   Assert.Equal({"Booking made", "Booking cancelled (Refunded)"}, History(booking))
                End Sub)
     End Sub
 
