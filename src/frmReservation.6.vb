@@ -707,6 +707,8 @@ Partial Public Class frmReservation
         Dim PostUrl As String = cardPayment(txtCardNumber, txtCardExpiry, txtNett.Text)
         If PostUrl = "" Then Exit Sub
         If saveBooking() = False Then Exit Sub
+        ' The bank's answer changes the booking again, and its completion saves it.
+        needsSaving = True
 
         groupCreditCard.Enabled = False
         Cursor = Cursors.WaitCursor

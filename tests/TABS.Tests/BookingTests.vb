@@ -29,6 +29,22 @@ Public Class BookingTests
         Return Application.OpenForms.OfType(Of frmReservation)().Last()
     End Function
 
+    Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
+        Get
+            Return Global.TABS.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' The server's reply to a call as another part's screen makes it.
+    Private Shared Function Send(ByVal action As String, ByVal args As String) As String
+        Dim myWeb As New Web
+        myWeb.Action = action
+        myWeb.ExtraArgs = args
+        myWeb.ConnectToWebServer()
+        Assert.True(myWeb.result, myWeb.serverMessage)
+        Return myWeb.serverMessage
+    End Function
+
     ' A contact entered through Contacts > New Contact, as a user does once its lists have loaded.
     Private Shared Sub NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd))
         UI.Dialogs(GetType(frmUserAdd)) = Sub(f)
@@ -148,6 +164,58 @@ Public Class BookingTests
     End Sub
 
     <Fact>
+    Public Sub FaresAreWorkedOutForTheAgentAndStopSellDatesTold()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   ' Zone 1 holds Central; Sunny Tours, a travel agent, earns 10 %.
+                   main.mnuQRStationList.PerformClick()
+                   Forms.frmFaresStations.cmdNewZone.PerformClick()
+                   Send("QRStations", "&QRAction=ZoneXRef&Zone=" & Forms.frmFaresStations.tv.Nodes(0).LastNode.Tag & "&Stations=1")
+                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=1&Commission=10")
+
+                   Dim booking = NewBooking(main, Function(b) b.rbQRReturn, "Gus Hill")
+                   Choose(booking.comStation, "Central")
+                   Type(booking.txtChildren, "1")
+                   Type(booking.txtSeniors, "1")
+                   Assert.Equal("None", booking.labFareType.Text)
+                   Assert.Equal("0.00", booking.txtAmount.Text)
+
+                   ' A fare kept in Fares reaches the open booking: 2 adults at 8.00, a child and a senior at 4.00 return.
+                   main.mnuSuburbanBaseFare.PerformClick()
+                   Forms.frmFaresZonesBase.tv.SelectedNode = Forms.frmFaresZonesBase.tv.Nodes(0).Nodes("Zone 1")
+                   UI.Dialogs(GetType(frmFaresZonesAdd)) = Sub(f)
+                                                               Dim fare = CType(f, frmFaresZonesAdd)
+                                                               fare.txtStartDate.Text = Today.AddDays(-10).ToString("dd/MM/yyyy")
+                                                               fare.txtASingle.Text = "4.50"
+                                                               fare.txtAReturn.Text = "8.00"
+                                                               For Each box In {fare.txtSSingle, fare.txtCSingle}
+                                                                   box.Text = "2.25"
+                                                               Next
+                                                               For Each box In {fare.txtSReturn, fare.txtCReturn}
+                                                                   box.Text = "4.00"
+                                                               Next
+                                                               fare.cmdOK.PerformClick()
+                                                           End Sub
+                   Forms.frmFaresZonesBase.cmdNew.PerformClick()
+                   Assert.Equal({"Base Fare", "$ 24.00", "24.00", "24.00"}, {booking.labFareType.Text, booking.labCalculatedFare.Text, booking.txtAmount.Text, booking.txtNett.Text})
+
+                   ' Through the agent the nett is less its commission, and the agent settles at the end of the month.
+                   Choose(booking.comTravelAgent, "Sunny Tours")
+                   Assert.Equal({"24.00", "21.60", "Reconciled"}, {booking.txtAmount.Text, booking.txtNett.Text, booking.labConPaymentStatus.Text})
+                   Assert.False(booking.groupCreditCard.Enabled)
+
+                   Dim stopped = Today.AddDays(20).ToString("dd/MM/yyyy")
+                   Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
+                   Type(booking.txtTravelDate1, stopped)
+                   Assert.Equal({"The entered date falls on a stop-sell or trackwork date!" & vbCrLf & "Reason: Flood"}, UI.Messages.ToArray())
+
+                   booking = SaveAndReload(main, booking)
+                   Assert.Equal({"Sunny Tours", "Central", "24.00", "21.60", "$ 24.00 / $ 21.60"}, {booking.comTravelAgent.Text, booking.comStation.Text, booking.txtAmount.Text, booking.txtNett.Text, booking.labConFareAmount.Text})
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EntriesTheWindowOrServerRefuse()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
@@ -216,6 +284,93 @@ Public Class BookingTests
                    Assert.Equal("The credit card has expired!" & vbCr & "Bank Response: Expired Card", UI.Messages(2))
                    Assert.True(booking.groupCreditCard.Enabled)
                    Assert.False(booking.rbPaid.Checked)
+
+                   ' The bank approves: the booking is paid, its receipt kept and the payment listed.
+                   TabsServer.Gateway.Approving = True
+                   Try
+                       Type(booking.txtCardExpiry, "1299")
+                       booking.cmdPay.PerformClick()
+                       UI.WaitFor(Function() booking.rbPaid.Checked)
+                       Assert.Equal("Credit card payment was accepted!", UI.Messages(3))
+                       Assert.Equal("", booking.txtCardNumber.Text)
+                       Assert.StartsWith("ANZ Online Payment - Received By: Alice Admin", booking.txtPaymentComments.Text)
+                       Assert.Contains("Card Type: Visa", booking.txtPaymentComments.Text)
+
+                       ' An additional payment and a refund from the transactions.
+                       booking.tv.SelectedNode = booking.tv.Nodes("Transactions")
+                       Type(booking.txtTransactionNumber, "5500000000000004")
+                       Type(booking.txtTransactionExpiry, "1299")
+                       Type(booking.txtTransactionAmount, "10")
+                       booking.cmdTransactionPay.PerformClick()
+                       UI.WaitFor(Function() booking.lvTransactions.Items.Count = 2)
+                       Assert.Contains("Card Type: Master Card", booking.txtPaymentComments.Text)
+                   Finally
+                       TabsServer.Gateway.Approving = False
+                   End Try
+                   booking.cmdRefund.PerformClick()
+                   Assert.Equal("A refund amount has not been entered!", UI.Messages.Last())
+                   Type(booking.txtRefundAmount, "5")
+                   booking.cmdRefund.PerformClick()
+
+                   booking = SaveAndReload(main, booking)
+                   Assert.True(booking.rbPaid.Checked)
+                   Assert.Equal({"Payment|$44.00|Alice Admin", "Payment|$10.00|Alice Admin", "Refund|$5.00|Alice Admin"}, booking.lvTransactions.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text & "|" & i.SubItems(3).Text & "|" & i.SubItems(4).Text).ToArray())
+                   Assert.Equal(Drawing.Color.Red, booking.labConFareAmount.ForeColor)
+                   Assert.Equal({"Booking made", "Payment of $44.00", "Payment of $10.00", "Refund of $5.00"}, History(booking).Where(Function(h) h <> "Booking changed").ToArray())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsPrintedAndEmailedAsPdf()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   ' PDF fonts as the program's start (My.Application's Startup) gives them.
+                   If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New FontResolver
+                   Dim mail = IO.Path.Combine(UI.DataFolder, "mail")
+                   Environment.SetEnvironmentVariable("TABS_MAIL_DIR", mail)
+                   NewContact(main, "Sunny Tours", Sub(f)
+                                                       f.chkTravelAgent.Checked = True
+                                                       f.txtBA1.Text = "10 Queen St"
+                                                       f.txtBASuburb.Text = "Brisbane"
+                                                       f.txtBAState.Text = "QLD"
+                                                       f.txtBAPostcode.Text = "4000"
+                                                       f.txtMYOBName.Text = "Sunny Tours Pty Ltd"
+                                                   End Sub)
+                   Dim booking = NewBooking(main, Function(b) b.rbACReturn, "Hal Ives")
+                   Choose(booking.comTravelAgent, "Sunny Tours")
+                   booking.tv.SelectedNode = booking.tv.Nodes("Payment")
+                   booking.rbInvoiced.PerformClick()
+                   booking.txtNett.Text = "110.00"
+
+                   ' The bill-to details are the agent's; a description is needed.
+                   Dim invoice As frmReservationInvoice = Nothing
+                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f)
+                                                                    invoice = CType(f, frmReservationInvoice)
+                                                                    invoice.txtDescription.Text = ""
+                                                                    invoice.cmdOK.PerformClick()
+                                                                    invoice.txtDescription.Text = "Airport transfer, 2 adults"
+                                                                    invoice.chkMYOB.Checked = True
+                                                                    invoice.cmdOK.PerformClick()
+                                                                End Sub
+                   Dim printed = False
+                   AddHandler booking.PrintDocument1.EndPrint, Sub() printed = True
+                   PrintOnOK()
+                   Activate(main, booking)
+                   booking.cmdInvoice.PerformClick()
+                   Assert.Equal({"An invoice description has not been entered!"}, UI.Messages.ToArray())
+                   Assert.Equal({"Sunny Tours Pty Ltd", "10 Queen St", "Brisbane", "QLD", "4000"}, {invoice.txtName.Text, invoice.txtAddress.Text, invoice.txtSuburb.Text, invoice.txtState.Text, invoice.txtPostcode.Text})
+                   Assert.True(printed)
+
+                   ' Email sends the invoice as a PDF to the booking's address.
+                   booking.tv.SelectedNode = booking.tv.Nodes("Payment")
+                   booking.cmdEmail.PerformClick()
+                   Assert.Equal("An email address for this reservation has not been entered!", UI.Messages.Last())
+                   booking.txtEmail.Text = "hal@example.com"
+                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f) CType(f, frmReservationInvoice).cmdOK.PerformClick()
+                   booking.cmdEmail.PerformClick()
+                   Dim sent = IO.Directory.GetDirectories(mail).Single()
+                   Assert.StartsWith("To: hal@example.com" & vbLf & "Subject: Tax Invoice R1", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
+                   Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(sent, "Invoice R1.pdf")))
                End Sub)
     End Sub
 
