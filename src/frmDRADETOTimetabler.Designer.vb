@@ -161,22 +161,22 @@ Partial Class frmDRADETOTimetabler
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "Train Departs Airport"
+        Me.ColumnHeader11.Text = "Train"
         Me.ColumnHeader11.Width = 130
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "Arrives at Station"
+        Me.ColumnHeader12.Text = "Departs Domestic"
         Me.ColumnHeader12.Width = 110
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "Station"
+        Me.ColumnHeader13.Text = "Departs International"
         Me.ColumnHeader13.Width = 110
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "Drop-Off"
+        Me.ColumnHeader14.Text = "Station"
         Me.ColumnHeader14.Width = 90
         '
         'GroupBox2
@@ -307,7 +307,7 @@ Partial Class frmDRADETOTimetabler
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "Pick-Up"
+        Me.ColumnHeader21.Text = "Train"
         Me.ColumnHeader21.Width = 90
         '
         'ColumnHeader22
@@ -317,12 +317,12 @@ Partial Class frmDRADETOTimetabler
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "Train Departs Station"
+        Me.ColumnHeader23.Text = "Arrives International"
         Me.ColumnHeader23.Width = 130
         '
         'ColumnHeader24
         '
-        Me.ColumnHeader24.Text = "Arrives at Airport"
+        Me.ColumnHeader24.Text = "Arrives Domestic"
         Me.ColumnHeader24.Width = 110
         '
         'cmdClose

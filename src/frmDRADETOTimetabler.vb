@@ -1,7 +1,6 @@
 ''' <summary>
-''' Lists the trains, and the car times at the Gold Coast end, that suit a Jalnonia Connect
-''' journey: from the airport after an arriving flight, and to the airport before a departing
-''' flight. The reservation window fills it through bookingSingle, bookingGoldCoast and
+''' Lists the trains that suit a Jalnonia Connect journey: from the airport after an arriving
+''' flight, and to the airport's terminal before a departing flight. The reservation window fills it through bookingSingle, bookingGoldCoast and
 ''' bookingReturn.
 ''' </summary>
 Public Class frmDRADETOTimetabler

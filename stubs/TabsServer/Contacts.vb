@@ -170,6 +170,7 @@ Partial Public Class Contacts
                 Return Request.Ok(Lines(rows))
             Case "SendEmail"
                 Return SendEmail(req)
+            Case "AccomSuburbs" : Return AccomSuburbs(req)
             Case "CO2"
                 Return CO2(req)
         End Select
