@@ -367,6 +367,12 @@ Partial Public Class frmMain
         My.Forms.frmUserEmail.BringToFront()
     End Sub
 
+    Private Sub mnuMarketSegments_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMarketSegments.Click
+        My.Forms.frmContactsMarketSegments.MdiParent = Me
+        My.Forms.frmContactsMarketSegments.Show()
+        My.Forms.frmContactsMarketSegments.BringToFront()
+    End Sub
+
     Private Sub BaseFareToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs)
         My.Forms.frmFaresConnectBase.MdiParent = Me
         My.Forms.frmFaresConnectBase.Show()

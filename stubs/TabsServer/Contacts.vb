@@ -162,6 +162,43 @@ Partial Public Class Contacts
                         "SELECT segment_id, segment_name FROM market_segments WHERE category_id = @p0 ORDER BY segment_name", category(0)).Select(Function(r) "|" & r(0) & "|" & r(1))))
                 Next
                 Return Request.Ok(String.Join(vbLf, categories))
+            Case "AddCategory", "RenameCategory"
+                Dim name = Text(req, "Category").Trim()
+                If req.Query("SELECT 1 FROM market_categories WHERE category_name = @p0 COLLATE NOCASE AND category_id <> @p1", name, req("CategoryID")).Count > 0 Then
+                    Return Request.Failed("The market category " & name & " already exists!")
+                End If
+                If req("ContactAction") = "RenameCategory" Then
+                    req.Execute("UPDATE market_categories SET category_name = @p0 WHERE category_id = @p1", name, req("CategoryID"))
+                    Return Request.Ok(req("CategoryID"))
+                End If
+                req.Execute("INSERT INTO market_categories (category_name) VALUES (@p0)", name)
+                Return Request.Ok(req.Query("SELECT last_insert_rowid()")(0)(0).ToString())
+            Case "AddSegment", "RenameSegment"
+                Dim name = Text(req, "Segment").Trim()
+                Dim category = If(req("ContactAction") = "AddSegment", req("CategoryID"),
+                    req.Query("SELECT category_id FROM market_segments WHERE segment_id = @p0", req("SegmentID")).Select(Function(r) r(0).ToString()).FirstOrDefault())
+                If req.Query("SELECT 1 FROM market_categories WHERE category_id = @p0", category).Count = 0 Then Return Request.Failed("This market category no longer exists!")
+                If req.Query("SELECT 1 FROM market_segments WHERE category_id = @p0 AND segment_name = @p1 COLLATE NOCASE AND segment_id <> @p2", category, name, req("SegmentID")).Count > 0 Then
+                    Return Request.Failed("The market segment " & name & " already exists in this category!")
+                End If
+                If req("ContactAction") = "RenameSegment" Then
+                    req.Execute("UPDATE market_segments SET segment_name = @p0 WHERE segment_id = @p1", name, req("SegmentID"))
+                    Return Request.Ok(req("SegmentID"))
+                End If
+                req.Execute("INSERT INTO market_segments (category_id, segment_name) VALUES (@p0, @p1)", category, name)
+                Return Request.Ok(req.Query("SELECT last_insert_rowid()")(0)(0).ToString())
+            Case "DeleteCategory"
+                If req.Query("SELECT 1 FROM market_segments WHERE category_id = @p0", req("CategoryID")).Count > 0 Then
+                    Return Request.Failed("This market category still holds segments!")
+                End If
+                req.Execute("DELETE FROM market_categories WHERE category_id = @p0", req("CategoryID"))
+                Return Request.Ok("")
+            Case "DeleteSegment"
+                If req.Query("SELECT 1 FROM contacts WHERE segment_id = @p0", req("SegmentID")).Count > 0 Then
+                    Return Request.Failed("This market segment is given to contacts!")
+                End If
+                req.Execute("DELETE FROM market_segments WHERE segment_id = @p0", req("SegmentID"))
+                Return Request.Ok("")
             Case "ListEmail"
                 Dim rows As New List(Of Object())
                 For Each contact In req("ContactList").Split(","c)

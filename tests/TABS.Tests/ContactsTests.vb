@@ -19,6 +19,18 @@ Public Class ContactsTests
         Return Application.OpenForms.OfType(Of frmUserCard)().LastOrDefault()
     End Function
 
+    ' Picks a market segment in frmContactsSelectMarket from frmUserAdd's Classes page.
+    Private Shared Sub ChooseSegment(ByVal dialog As frmUserAdd, ByVal category As String, ByVal segment As String)
+        UI.Dialogs(GetType(frmContactsSelectMarket)) =
+            Sub(f)
+                Dim picker = CType(f, frmContactsSelectMarket)
+                picker.tv.SelectedNode = picker.tv.Nodes(0).Nodes(category).Nodes(segment)
+                picker.cmdOK.PerformClick()
+            End Sub
+        dialog.tc.SelectedIndex = 2
+        dialog.cmdMarket.PerformClick()
+    End Sub
+
     ' The server's reply to a Contacts call, as the screens make it.
     Private Shared Function Contacts(ByVal args As String) As String
         Dim myWeb As New Web
@@ -76,6 +88,52 @@ Public Class ContactsTests
                    Assert.Null(NewContact(main, "ACME TOURS"))
                    Assert.Equal({"The contact name ACME TOURS is already in use!"}, UI.Messages.ToArray())
                    Assert.Equal(1, Contacts("SearchName&Contact=acme").Split(ControlChars.Lf).Length)
+               End Sub)
+    End Sub
+
+    ' Contacts > Market Segments keeps the categories and segments that a new contact is given.
+    <Fact>
+    Public Sub MarketSegmentsAreKeptAndGivenToANewContact()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuMarketSegments.PerformClick()
+                   Dim segments = Global.TABS.My.MyProject.Forms.frmContactsMarketSegments
+                   segments.txtName.Text = "Leisure & Travel"
+                   segments.cmdAddCategory.PerformClick()
+                   segments.tv.SelectedNode = segments.tv.Nodes(0).Nodes(0)
+                   segments.txtName.Text = "Backpackers"
+                   segments.cmdAddSegment.PerformClick()
+                   segments.tv.SelectedNode = segments.tv.Nodes(0).Nodes(0).Nodes(0)
+                   segments.txtName.Text = "Students"
+                   segments.cmdAddSegment.PerformClick()
+                   Assert.Equal({"Backpackers", "Students"}, segments.tv.Nodes(0).Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+                   Dim card = NewContact(main, "Hostel World", Sub(f) ChooseSegment(f, "Leisure & Travel", "Students"))
+                   Assert.Equal("Leisure & Travel", card.labCategory.Text)
+                   Assert.Equal("Students", card.labSegment.Text)
+               End Sub)
+    End Sub
+
+    ' The server refuses to lose a segment that a contact has, or a category that holds segments.
+    <Fact>
+    Public Sub MarketSegmentsInUseAreNotDeleted()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuMarketSegments.PerformClick()
+                   Dim segments = Global.TABS.My.MyProject.Forms.frmContactsMarketSegments
+                   segments.cmdAddSegment.PerformClick()
+                   segments.txtName.Text = "Corporate"
+                   segments.cmdAddCategory.PerformClick()
+                   segments.tv.SelectedNode = segments.tv.Nodes(0).Nodes(0)
+                   segments.txtName.Text = "Mining"
+                   segments.cmdAddSegment.PerformClick()
+                   NewContact(main, "Pit Crew", Sub(f) ChooseSegment(f, "Corporate", "Mining"))
+                   segments.tv.SelectedNode = segments.tv.Nodes(0).Nodes(0).Nodes(0)
+                   segments.cmdDelete.PerformClick()
+                   segments.tv.SelectedNode = segments.tv.Nodes(0).Nodes(0)
+                   segments.cmdDelete.PerformClick()
+                   Assert.Equal({"Select a market category or segment first!", "Are you sure you wish to delete Mining?", "This market segment is given to contacts!",
+                                 "Are you sure you wish to delete Corporate?", "This market category still holds segments!"}, UI.Messages.ToArray())
+                   Assert.Equal("1|Corporate|1|Mining", Contacts("ListSegments"))
                End Sub)
     End Sub
 End Class
