@@ -136,4 +136,58 @@ Public Class ContactsTests
                    Assert.Equal("1|Corporate|1|Mining", Contacts("ListSegments"))
                End Sub)
     End Sub
+
+    ' Edits the contact of a card through its Edit button, once frmUserAdd has loaded it.
+    Private Shared Sub EditContact(ByVal card As frmUserCard, ByVal change As Action(Of frmUserAdd))
+        UI.Dialogs(GetType(frmUserAdd)) =
+            Sub(f)
+                Dim dialog = CType(f, frmUserAdd)
+                UI.WaitFor(Function() dialog.comTABSUser.Items.Count > 0)
+                change(dialog)
+                dialog.cmdOK.PerformClick()
+                If dialog.Visible Then dialog.cmdCancel.PerformClick()
+            End Sub
+        card.cmdEdit.PerformClick()
+    End Sub
+
+    ' An edit from the card shows on the card, in open searches and in open reservations.
+    <Fact>
+    Public Sub EditedContactIsFollowedByOpenWindows()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.NewReservationToolStripMenuItem.PerformClick()
+                   Dim reservation = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   Dim card = NewContact(main, "Sunset Travel", Sub(f) f.chkTravelAgent.Checked = True)
+                   main.NameSearchToolStripMenuItem.PerformClick()
+                   Dim search = Global.TABS.My.MyProject.Forms.frmUserSearchName
+                   search.txtContact.Text = "sunset"
+                   search.cmdOK.PerformClick()
+                   EditContact(card, Sub(f)
+                                         Assert.Equal("Sunset Travel", f.txtContact.Text)
+                                         Assert.True(f.chkTravelAgent.Checked)
+                                         f.chkTravelAgent.Checked = False
+                                         f.chkAffiliateProgram.Checked = True
+                                     End Sub)
+                   Assert.Equal("Affiliate Program", card.labClasses.Text)
+                   Assert.Empty(reservation.comTravelAgent.Items)
+                   Assert.Equal({"Sunset Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
+                   EditContact(card, Sub(f) f.txtContact.Text = "Sunrise Travel")
+                   Assert.Equal("Sunrise Travel", card.labContact.Text)
+                   Assert.Equal("Sunrise Travel", search.lv.Items(0).Text)
+                   Assert.Equal({"Sunrise Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
+               End Sub)
+    End Sub
+
+    ' A name that another contact holds is refused by the server, and the card keeps its name.
+    <Fact>
+    Public Sub EditToATakenNameIsRefused()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "Coral Motel").Close()
+                   Dim card = NewContact(main, "Reef Motel")
+                   EditContact(card, Sub(f) f.txtContact.Text = "Coral Motel")
+                   Assert.Equal({"The contact name Coral Motel is already in use!"}, UI.Messages.ToArray())
+                   Assert.Equal("Reef Motel", card.labContact.Text)
+               End Sub)
+    End Sub
 End Class
