@@ -111,8 +111,8 @@ Partial Public Class Contacts
                 Return Request.Ok(Lines(req.Query("SELECT contact_id, contact_name FROM contacts WHERE active = 1 AND contact_id IN " &
                     "(SELECT contact_id FROM contact_keywords WHERE keyword = @p0 COLLATE NOCASE) ORDER BY contact_name", req("Contact"))))
             Case "SearchLocality"
-                Return Request.Ok(Lines(req.Query("SELECT contact_id, contact_name FROM contacts WHERE active = 1 AND (@p0 IN " &
-                    "(location_suburb COLLATE NOCASE, postal_suburb COLLATE NOCASE, location_postcode, postal_postcode)) ORDER BY contact_name", Text(req, "Locality"))))
+                Return Request.Ok(Lines(req.Query("SELECT contact_id, contact_name FROM contacts WHERE active = 1 AND @p0 COLLATE NOCASE IN " &
+                    "(location_suburb, postal_suburb, location_postcode, postal_postcode) ORDER BY contact_name", Text(req, "Locality"))))
             Case "ListKeywords"
                 Return Request.Ok(String.Join("|", req.Query("SELECT DISTINCT keyword FROM contact_keywords ORDER BY keyword").Select(Function(r) r(0).ToString())))
             Case "Keywords"

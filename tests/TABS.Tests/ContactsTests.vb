@@ -190,4 +190,80 @@ Public Class ContactsTests
                    Assert.Equal("Reef Motel", card.labContact.Text)
                End Sub)
     End Sub
+
+    Private Shared Function Listed(ByVal lv As ListView) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+    End Function
+
+    ' Name, class, keyword and locality searches, from the menu and the toolbar, list the active
+    ' contacts that match; a match opens its card.
+    <Fact>
+    Public Sub SearchesListMatchesThatOpenTheirCards()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim card = NewContact(main, "Sunset Travel", Sub(f)
+                                                                   f.chkTravelAgent.Checked = True
+                                                                   f.txtBASuburb.Text = "Brisbane"
+                                                                   f.txtBAPostcode.Text = "4000"
+                                                               End Sub)
+                   card.cmdKeywords.PerformClick()
+                   Dim keywords = Application.OpenForms.OfType(Of frmUserKeywords)().Single()
+                   keywords.txtKeyword.Text = "Backpackers"
+                   keywords.cmdOK.PerformClick()
+                   card.Close()
+                   NewContact(main, "Coral Motel", Sub(f)
+                                                      f.chkGoldCoast.Checked = True
+                                                      f.txtBASuburb.Text = "Surfers Paradise"
+                                                      f.txtBAPostcode.Text = "4217"
+                                                  End Sub).Close()
+
+                   main.ByNameToolStripMenuItem.PerformClick()
+                   Dim byName = Global.TABS.My.MyProject.Forms.frmUserSearchName
+                   byName.txtContact.Text = "motel"
+                   byName.cmdOK.PerformClick()
+                   Assert.Equal({"Coral Motel"}, Listed(byName.lv))
+
+                   main.ClassSearchToolStripMenuItem1.PerformClick()
+                   Dim byClass = Global.TABS.My.MyProject.Forms.frmUserSearchClass
+                   byClass.comClass.Text = "Travel Agent"
+                   Assert.Equal({"Sunset Travel"}, Listed(byClass.lv))
+                   byClass.comClass.Text = "Gold Coast Accommodation"
+                   Assert.Equal({"Coral Motel"}, Listed(byClass.lv))
+
+                   main.KeywordSearchToolStripMenuItem.PerformClick()
+                   Dim byKeyword = Global.TABS.My.MyProject.Forms.frmUserSearchKeyword
+                   Assert.Contains("Backpackers", byKeyword.txtContact.AutoCompleteCustomSource.Cast(Of String)())
+                   byKeyword.txtContact.Text = "backpackers"
+                   byKeyword.cmdOK.PerformClick()
+                   Assert.Equal({"Sunset Travel"}, Listed(byKeyword.lv))
+
+                   main.AnySearchToolStripMenuItem1.PerformClick()
+                   Dim byLocality = Global.TABS.My.MyProject.Forms.frmUserSearchLocality
+                   byLocality.txtLocality.Text = "surfers paradise"
+                   byLocality.cmdOK.PerformClick()
+                   Assert.Equal({"Coral Motel"}, Listed(byLocality.lv))
+                   byLocality.txtLocality.Text = "4000"
+                   byLocality.cmdOK.PerformClick()
+                   Assert.Equal({"Sunset Travel"}, Listed(byLocality.lv))
+                   byLocality.lv.Items(0).Selected = True
+                   byLocality.ViewCardToolStripMenuItem.PerformClick()
+                   Assert.Equal("Sunset Travel", Application.OpenForms.OfType(Of frmUserCard)().Single().labContact.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SearchesRefuseNoTextAndSayWhenNothingMatches()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.NameSearchToolStripMenuItem.PerformClick()
+                   Global.TABS.My.MyProject.Forms.frmUserSearchName.cmdOK.PerformClick()
+                   main.KeywordSearchToolStripMenuItem1.PerformClick()
+                   Global.TABS.My.MyProject.Forms.frmUserSearchKeyword.txtContact.Text = "golf"
+                   Global.TABS.My.MyProject.Forms.frmUserSearchKeyword.cmdOK.PerformClick()
+                   main.AnySearchToolStripMenuItem.PerformClick()
+                   Global.TABS.My.MyProject.Forms.frmUserSearchLocality.cmdOK.PerformClick()
+                   Assert.Equal({"A contact name to search for has not been entered!", "The search did not find any matches!",
+                                 "A suburb or postcode to search for has not been entered!"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
 End Class
