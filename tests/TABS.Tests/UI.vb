@@ -36,11 +36,6 @@ Public Class UI
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     ' frmMain disposes none of its components, so its timers would tick on into the
-                     ' next test, against this test's stopped server.
-                     Dim main = Global.TABS.My.MyProject.Forms.frmMain
-                     main.TimerNotification.Enabled = False
-                     main.timerAlert.Enabled = False
                      For Each form In Application.OpenForms.Cast(Of Form).ToList()
                          Close(form)
                      Next
@@ -50,7 +45,6 @@ Public Class UI
                          Close(CType(field.GetValue(forms), Form))
                          field.SetValue(forms, Nothing)
                      Next
-                     Global.TABS.My.MyProject.Forms.frmMain = Nothing
                      done.Set()
                  End Sub)
         done.WaitOne()
