@@ -267,14 +267,15 @@ Public Class Web
         ' ASCII; it must be set before the request stream is opened.
         httpWReq.ContentLength = tabs_URL.Length
         httpWReq.ContentType = "application/x-www-form-urlencoded"
-        streamW = New StreamWriter(httpWReq.GetRequestStream())
-
-        streamW.Write(tabs_URL)
-        ' The body must be fully written and closed before GetResponse sends the request.
-        streamW.Close()
-        streamW.Dispose()
-        streamW = Nothing
+        ' An unreachable server fails here already, so the request stream is inside the Try.
         Try
+            streamW = New StreamWriter(httpWReq.GetRequestStream())
+
+            streamW.Write(tabs_URL)
+            ' The body must be fully written and closed before GetResponse sends the request.
+            streamW.Close()
+            streamW.Dispose()
+            streamW = Nothing
             httpWRes = CType(httpWReq.GetResponse, HttpWebResponse)
         Catch ex As WebException
             tabs_Status = False
