@@ -15,13 +15,21 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
+        {"Reservations", AddressOf Reservations.Handle},
+        {"Contacts", AddressOf Contacts.Handle},
+        {"QRStations", AddressOf QRStations.Handle},
+        {"QRFares", AddressOf QRFares.Handle},
+        {"QRSpecials", AddressOf QRSpecials.Handle},
+        {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
+        {"Suburbs", AddressOf Suburbs.Handle},
+        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
         {"Timetable", AddressOf Timetable.Handle},
         {"ReloadTrains", AddressOf ReloadTrains.Handle},
         {"Users", AddressOf Users.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Timetable.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String

@@ -13,9 +13,8 @@ Public Class Request
     Default Public ReadOnly Property Item(ByVal name As String) As String
         Get
             Dim value As String = ""
-            Values.TryGetValue(name, value)
-            ' TryGetValue leaves Nothing for a value that was not sent.
-            Return If(value, "")
+            If Values.TryGetValue(name, value) Then Return value
+            Return ""
         End Get
     End Property
 
