@@ -53,8 +53,6 @@ Public Class UI
         Dim thread As New Thread(
             Sub()
                 SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-                ' The program reads and writes dates as dd/MM/yyyy, as its users' machines do.
-                Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-AU")
                 Dim closer As New System.Windows.Forms.Timer With {.Interval = 50}
                 AddHandler closer.Tick, AddressOf CloseMessageBoxes
                 closer.Start()
