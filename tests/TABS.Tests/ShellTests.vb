@@ -103,6 +103,13 @@ Public Class ShellTests
                    Dim saved = Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file))
                    Assert.Contains("B206", saved)
                    Assert.Contains("Ipswich", saved)
+                   ' Without the holiday the day runs its own trains again.
+                   Forms.frmTimetablePublicHolidays.lv.Items(0).Selected = True
+                   Forms.frmTimetablePublicHolidays.cmdDeleteHoliday.PerformClick()
+                   Assert.Empty(Forms.frmTimetablePublicHolidays.lv.Items)
+                   main.ReloadScheduleToolStripMenuItem.PerformClick()
+                   UI.WaitFor(Function() main.labStatus.Text = "Ready...")
+                   Assert.Equal(If(Today.DayOfWeek = DayOfWeek.Saturday Or Today.DayOfWeek = DayOfWeek.Sunday, "B206", "B202"), Forms.frmTimetableTodaysArrivals.lv.Items(0).Text)
                End Sub)
     End Sub
 
