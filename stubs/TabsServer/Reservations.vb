@@ -40,7 +40,7 @@ Partial Public Class Reservations
             Case "LoadBooking" : Return LoadBooking(req)
             Case "Cancel" : Return Cancel(req)
         End Select
-        Return Request.Failed("Unknown Reservations action " & req("ResAction"))
+        Return Resv(req)
     End Function
 
     ' A new number, the day and the user, then the lists the window chooses from.

@@ -44,6 +44,7 @@ Public Module Timetable
                 End If
                 req.Execute("INSERT INTO publicholidays (holidaydate) VALUES (@p0)", holiday)
                 Return Request.Ok(req.Query("SELECT last_insert_rowid()")(0)(0).ToString())
+            Case "ListTrackwork", "AddTrackwork", "DeleteTrackwork" : Return ReservationUtils.Trackwork(req)
             Case "DeletePublicHoliday"
                 req.Execute("DELETE FROM publicholidays WHERE id = @p0", req("HolidayID"))
                 Return Request.Ok("")
