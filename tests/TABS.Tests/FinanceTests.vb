@@ -151,6 +151,111 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ' A MYOB company file as stubs/MYOB/myob.sql makes it, through the stand-in's ODBC driver.
+    Private Shared Function CompanyFile() As String
+        Dim file = IO.Path.Combine(UI.DataFolder, "company.myo")
+        Dim schema = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "MYOB", "myob.sql"))
+        Using myob As New Data.Odbc.OdbcConnection("DRIVER=MYOAU1001;Database=" & file)
+            myob.Open()
+            For Each statement In schema.Split(";"c).Where(Function(s) s.Trim() <> "")
+                Using command = myob.CreateCommand()
+                    command.CommandText = String.Join(vbLf, statement.Split(ControlChars.Lf).Where(Function(l) Not l.StartsWith("--")))
+                    command.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Return file
+    End Function
+
+    ' Tools > Options with the MYOB settings, tested; returns whether the MYOB invoice alert could
+    ' then be chosen.
+    Private Shared Function SetMYOB(ByVal main As frmMain, ByVal dataFile As String) As Boolean
+        Dim canChoose = False
+        UI.Dialogs(GetType(frmOptions)) =
+            Sub(f)
+                Dim options = CType(f, frmOptions)
+                options.ts.SelectedIndex = 1
+                options.txtMYOBDataFile.Text = dataFile
+                options.txtMYOBExecutable.Text = "/opt/myob/myobp.exe"
+                options.txtMYOBUserName.Text = "Administrator"
+                options.cmdTestConnection.PerformClick()
+                UI.WaitFor(Function() options.cmdOK.Enabled)
+                canChoose = options.chkAlertMYOBInvoices.Enabled
+                options.ts.SelectedIndex = 2
+
+                options.chkAlertMYOBInvoices.Checked = canChoose
+                options.cmdOK.PerformClick()
+                If options.Visible Then options.Close()
+            End Sub
+        main.OptionsToolStripMenuItem.PerformClick()
+        Return canChoose
+    End Function
+
+    ' The invoice the reservation window keeps when it could not put it into MYOB itself.
+    Private Shared Sub KeepInvoice(ByVal name As String, ByVal number As String, ByVal nett As Double)
+        Dim web As New Web
+        web.Action = "MYOB"
+        web.ExtraArgs = "&SubAction=NewInvoice&Name=" & name.Replace("&", "|") & "&Address=1 Queen St&Suburb=Brisbane&State=QLD&Postcode=4000" &
+            "&Order=PO7&Description=Terminal transfers&Number=" & number & "&Date=" & Today.ToString("dd/MM/yyyy") &
+            "&FullTotal=" & nett + 11 & "&FullTotalLessGST=" & nett & "&Commission=11&Subtotal=" & nett / 1.1 & "&GST=" & nett / 11 &
+            "&InvoiceTotal=" & nett & "&Uploaded=False"
+        web.ConnectToWebServer()
+        Assert.True(web.result, web.serverMessage)
+    End Sub
+
+    <Fact>
+    Public Sub MYOBInvoiceAlertIsEnteredIntoMYOB()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Assert.True(SetMYOB(main, CompanyFile()), String.Join("|", UI.Messages))
+                   Assert.Contains("Successfully connected to the MYOB data file!", UI.Messages)
+                   KeepInvoice("Smith & Co", "R1001", 44)
+                   KeepInvoice("Jones Travel", "R1002", 55)
+                   ' The main window asks for alerts every 300 ticks of its alert timer: this is the 300th.
+                   GetType(frmMain).GetField("alertSecond", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(main, 299)
+                   GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.timerAlert, {EventArgs.Empty})
+                   Assert.Equal(2, tabsAlerts.Count)
+
+
+                   main.mnuViewAlerts.PerformClick()
+                   Dim shown As String = ""
+                   UI.Dialogs(GetType(frmAlertsMYOBInvoice)) =
+                       Sub(f)
+                           Dim invoice = CType(f, frmAlertsMYOBInvoice)
+                           shown = invoice.txtName.Text & "|" & invoice.txtInvoiceNumber.Text & "|" & invoice.txtNettAmount.Text & "|" & invoice.txtGST.Text & "|" & invoice.txtTotalAmount.Text
+                           invoice.cmdOK.PerformClick()
+                       End Sub
+                   Forms.frmAlerts.lv.Items(0).Selected = True
+
+                   Forms.frmAlerts.cmdView.PerformClick()
+                   Assert.Equal("Smith & Co|R1001|40.00|4.00|44.00", shown)
+                   Assert.Equal(1, Forms.frmAlerts.lv.Items.Count)
+
+                   ' MYOB holds the card and the invoice; the alert is gone for good.
+                   Dim myob As New MYOB
+                   myob.CustomerName = "Smith & Co"
+                   myob.ReservationNumber = "R1001"
+                   Assert.True(myob.customerExists())
+                   Assert.True(myob.invoiceExists())
+                   myob.ReservationNumber = "R1002"
+                   Assert.False(myob.invoiceExists())
+                   myob.CloseConnection()
+                   tabsAlerts = New Alerts
+                   tabsAlerts.CheckForUpdates()
+                   Assert.Equal(1, tabsAlerts.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MYOBFileThatCannotBeOpenedIsRefused()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Assert.False(SetMYOB(main, IO.Path.Combine(UI.DataFolder, "missing", "company.myo")))
+                   Assert.False(Global.TABS.My.MySettings.Default.canUseMYOB)
+               End Sub)
+    End Sub
+
 End Class
+
 
 
