@@ -97,7 +97,6 @@ Public Class frmFinanceLimousineSurcharges
         delimiter = ""
 
         For y = 0 To allMonths.GetUpperBound(0) 'every year from 2005
-
             For m = 0 To 11 '12 months
                 ' Empty cells are not sent.
                 If allMonths(y, m) <> "" Then 'if not an empty string, then store the cost

@@ -113,7 +113,6 @@ Public Class frmFinanceMonthFigures
                 ' same order.
                 If figures IsNot Nothing AndAlso figures.Any(Function(f) f <> "") Then
                     dates = dates & sep & String.Format("01/{0:00}/{1}", b + 1, a + 2001)
-
                     For i As Integer = 0 To lists.GetUpperBound(0)
                         lists(i) = lists(i) & sep & figures(i)
                     Next

@@ -109,7 +109,6 @@ Public Class frmFinanceRefunds
 
         'construct the result strings
         For theCounterY = 0 To allMonths.GetUpperBound(0)
-
             For theCounterM = 0 To 11
                 If allMonths(theCounterY, theCounterM) <> "" Then
                     ' Each month is sent as day 01. Row 3, column 9 gives "01/10/2008".

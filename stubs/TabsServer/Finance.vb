@@ -45,7 +45,6 @@ Partial Public Class Finance
                                 Day(days(d)).ToString("yyyy-MM-dd"), CInt(Amount(qantas(d))), CInt(Amount(virgin(d))))
                 Next
                 Return Request.Ok("")
-
         End Select
         Return Request.Failed("Unknown Finance sub-action " & req("SubAction"))
     End Function

@@ -80,6 +80,45 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RefundAmountsOfThisYearAreKept()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuRefundsSpecify.PerformClick()
+                   Assert.Equal(Today.Year, Forms.frmFinanceRefunds.udYear.Value)
+                   Type(Forms.frmFinanceRefunds.txtCost, "310.4")
+                   Forms.frmFinanceRefunds.comMonth.SelectedIndex = (Today.Month Mod 12)
+                   Type(Forms.frmFinanceRefunds.txtCost, "95")
+                   Forms.frmFinanceRefunds.cmdOK.PerformClick()
+                   main.mnuRefundsSpecify.PerformClick()
+                   Assert.Equal("310.40", Forms.frmFinanceRefunds.txtCost.Text)
+                   Forms.frmFinanceRefunds.comMonth.SelectedIndex = (Today.Month Mod 12)
+                   Assert.Equal("95.00", Forms.frmFinanceRefunds.txtCost.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TourEastSalesAreKeptForEachMonth()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuTourEastSales.PerformClick()
+                   Dim screen = Forms.frmFinanceTourEast
+                   Type(screen.txtCBD, "5000")
+                   Type(screen.txtCBDTrips, "250")
+                   Type(screen.txtGoldCoast, "1200.5")
+                   screen.udYear.Value = Today.Year - 1
+                   Type(screen.txtGoldCoastTrips, "40")
+                   screen.cmdOK.PerformClick()
+                   Assert.False(screen.Visible)
+
+                   main.mnuTourEastSales.PerformClick()
+                   screen = Forms.frmFinanceTourEast
+                   Assert.Equal({"5000.00", "250", "1200.50", ""}, {screen.txtCBD.Text, screen.txtCBDTrips.Text, screen.txtGoldCoast.Text, screen.txtGoldCoastTrips.Text})
+                   screen.udYear.Value = Today.Year - 1
+                   Assert.Equal({"", "", "", "40"}, {screen.txtCBD.Text, screen.txtCBDTrips.Text, screen.txtGoldCoast.Text, screen.txtGoldCoastTrips.Text})
+               End Sub)
+    End Sub
+
     ' Adds a group of green tickets through the screen's New button and its dialog.
     Private Shared Sub AddGreenTickets(ByVal first As String, ByVal last As String)
         UI.Dialogs(GetType(frmManageGreenTicketsAdd)) =
