@@ -24,7 +24,7 @@ Partial Public Class MYOB
                 Dim id = req.Query("SELECT last_insert_rowid()")(0)(0)
                 If uploaded = "N" Then
                     req.Execute("INSERT INTO alerts (class, alertdate, alerttime, remoteid) VALUES (1, @p0, @p1, @p2)",
-                                Date.Now.ToString("dd/MM/yyyy"), Date.Now.ToString("HH:mm"), id.ToString())
+                                Date.Now.ToString("yyyy-MM-dd"), Date.Now.ToString("HH:mm"), id.ToString())
                 End If
                 Return Request.Ok(id.ToString())
             Case "InvoiceDetails"
