@@ -45,6 +45,35 @@ Partial Public Class Finance
                                 Day(days(d)).ToString("yyyy-MM-dd"), CInt(Amount(qantas(d))), CInt(Amount(virgin(d))))
                 Next
                 Return Request.Ok("")
+            Case "ListExternalProducts"
+                ' The names of the external product contacts, split by "|".
+                Dim rows = req.Query("SELECT contact_name FROM contacts WHERE external_product = 1 AND active = 1 ORDER BY contact_name")
+                Return Request.Ok(String.Join("|", rows.Select(Function(r) r(0))))
+            Case "ExternalProductFares"
+                ' The product's commission percentage, empty when none is set.
+                Dim rows = req.Query("SELECT e.commission FROM contacts c JOIN external_commissions e ON e.contact_id = c.contact_id " &
+                                     "WHERE c.contact_name = @p0 AND c.external_product = 1", Text(req, "ExternalProduct"))
+                Return Request.Ok(If(rows.Count = 0, "", CDbl(rows(0)(0)).ToString(CultureInfo.InvariantCulture)))
+            Case "RecordExternalSale"
+                Dim product = req.Query("SELECT contact_id FROM contacts WHERE contact_name = @p0 AND external_product = 1", Text(req, "ExternalProduct"))
+                If product.Count = 0 Then Return Request.Failed("This external product could not be found!")
+                req.Execute("INSERT INTO external_sales (contact_id, saledate, amount, commission, userid) VALUES (@p0, @p1, @p2, @p3, @p4)",
+                            product(0)(0), Day(req("SaleDate")).ToString("yyyy-MM-dd"), Amount(req("Amount")), Amount(req("Commission")), Login.UserID(req))
+                Return Request.Ok(req.Query("SELECT last_insert_rowid()")(0)(0).ToString())
+            Case "ListExternalSales"
+                ' One product a line: name|number of sales|sales total|commission total.
+                Dim month = New Date(CInt(req("Year")), CInt(req("Month")), 1).ToString("yyyy-MM")
+                Dim rows = req.Query("SELECT c.contact_name, COUNT(*), SUM(s.amount), SUM(s.commission) FROM external_sales s " &
+                                     "JOIN contacts c ON c.contact_id = s.contact_id WHERE substr(s.saledate, 1, 7) = @p0 " &
+                                     "GROUP BY c.contact_id ORDER BY c.contact_name", month)
+                Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) r(0) & "|" & r(1) & "|" & Money(r(2)) & "|" & Money(r(3)))))
+            Case "ListReservationRefunds"
+                ' The refunds paid on bookings in the month (the booking tables' transactions of type
+                ' 2), one a line: reservation number|date refunded|party name|amount.
+                Dim month = New Date(CInt(req("Year")), CInt(req("Month")), 1).ToString("yyyy-MM")
+                Dim rows = req.Query("SELECT b.id, t.transdate, b.partyname, t.amount FROM transactions t JOIN bookings b ON b.id = t.bookingid " &
+                                     "WHERE t.type = 2 AND substr(t.transdate, 1, 7) = @p0 ORDER BY t.transdate, t.id", month)
+                Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) r(0) & "|" & Shown(r(1)) & "|" & r(2) & "|" & Money(r(3)))))
         End Select
         Return Request.Failed("Unknown Finance sub-action " & req("SubAction"))
     End Function
@@ -74,6 +103,15 @@ Partial Public Class Finance
             Next
         Next
         Return Request.Ok("")
+    End Function
+
+    ' Text comes with "&" sent as "|".
+    Private Shared Function Text(ByVal req As Request, ByVal name As String) As String
+        Return req(name).Replace("|", "&")
+    End Function
+
+    Public Shared Function Money(ByVal amount As Object) As String
+        Return CDbl(amount).ToString("0.00", CultureInfo.InvariantCulture)
     End Function
 
     ' An amount as the client sends it (empty for none).
