@@ -475,7 +475,14 @@ Partial Public Class frmMain
         frmExternalProductMonthly.BringToFront()
     End Sub
 
-    Private Sub mnuGreenTickets_Click(sender As Object, e As EventArgs) Handles mnuGreenTickets.Click
+    Private Sub mnuTicketEditor_Click(sender As Object, e As EventArgs) Handles mnuTicketEditor.Click
+        frmTicketEditor.MdiParent = Me
+        frmTicketEditor.Show()
+        frmTicketEditor.BringToFront()
+    End Sub
+
+    ' Ticket maintenance is the green ticket groups' screen.
+    Private Sub mnuGreenTickets_Click(sender As Object, e As EventArgs) Handles mnuGreenTickets.Click, mnuTicketMaintenance.Click
         frmManageGreenTickets.MdiParent = Me
         frmManageGreenTickets.Show()
         frmManageGreenTickets.BringToFront()

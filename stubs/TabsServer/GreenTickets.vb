@@ -37,6 +37,19 @@ Partial Public Class GreenTickets
                 req.Execute("UPDATE green_tickets SET missing = 'Y' WHERE groupid = @p0 AND processed = 'N'", req("GroupID"))
                 req.Execute("UPDATE green_ticket_groups SET active = 'N' WHERE id = @p0", req("GroupID"))
                 Return Request.Ok("")
+            Case "LoadTicket"
+                ' id|sale point|group's first ticket|its last|processed|missing|OC number|comments.
+                Dim rows = req.Query("SELECT t.id, g.salepoint, g.startticket, g.endticket, t.processed, t.missing, t.ocnumber, t.comments " &
+                                     "FROM green_tickets t JOIN green_ticket_groups g ON g.id = t.groupid " &
+                                     "WHERE g.tickettype = @p0 AND t.ticketnumber = @p1 ORDER BY t.id DESC", req("TicketType"), CLng(req("TicketNumber")))
+                If rows.Count = 0 Then Return Request.Failed("Green ticket " & req("TicketNumber") & " of this type has not been issued!")
+                Return Request.Ok(String.Join("|", rows(0)))
+            Case "SaveTicket"
+                ' A ticket given the other carrier's number has been used.
+                req.Execute("UPDATE green_tickets SET ocnumber = @p1, comments = @p2, missing = @p3, " &
+                            "processed = CASE WHEN @p1 <> '' THEN 'Y' ELSE processed END WHERE id = @p0",
+                            req("TicketID"), req("OCNumber"), req("Comments").Replace("|", "&"), req("Missing"))
+                Return Request.Ok("")
         End Select
         Return Request.Failed("Unknown GreenTickets sub-action " & req("SubAction"))
     End Function

@@ -179,6 +179,43 @@ Public Class FinanceTests
     End Sub
 
     <Fact>
+    Public Sub TicketEditorCorrectsAMissingGreenTicket()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuTicketMaintenance.PerformClick()
+                   AddGreenTickets("1000", "1009")
+                   Forms.frmManageGreenTickets.lv.Items(0).Selected = True
+                   Forms.frmManageGreenTickets.cmdFinish.PerformClick()
+
+                   main.mnuTicketEditor.PerformClick()
+                   Dim editor = Forms.frmTicketEditor
+                   editor.txtTicketNumber.Text = "1003"
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"DM TL", "1000 to 1009", "Missing"}, {editor.labSalePoint.Text, editor.labGroup.Text, editor.labStatus.Text})
+                   editor.txtOCNumber.Text = "5551234"
+                   editor.txtComments.Text = "Found & used"
+                   editor.chkMissing.Checked = False
+                   editor.cmdSave.PerformClick()
+
+                   editor.txtTicketNumber.Text = "1004"
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"Missing", ""}, {editor.labStatus.Text, editor.txtOCNumber.Text})
+                   editor.txtTicketNumber.Text = "1003"
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"Processed", "5551234", "Found & used"}, {editor.labStatus.Text, editor.txtOCNumber.Text, editor.txtComments.Text})
+                   Assert.False(editor.chkMissing.Checked)
+
+                   ' Another type's ticket of that number was never issued; a number is needed.
+                   editor.comTicketType.SelectedIndex = 1
+                   editor.cmdFind.PerformClick()
+                   editor.txtTicketNumber.Text = ""
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"Green ticket 1003 of this type has not been issued!", "A ticket number has not been entered!"}, UI.Messages.Skip(1).Select(Function(m) m.Trim()))
+                   Assert.False(editor.cmdSave.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GreenTicketRangeMustRunUpwards()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
