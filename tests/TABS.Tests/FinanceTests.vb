@@ -119,6 +119,60 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ' Enters an external product contact through Contacts > New Contact, as a user does.
+    Private Shared Sub NewExternalProduct(ByVal main As frmMain, ByVal name As String)
+        UI.Dialogs(GetType(frmUserAdd)) =
+            Sub(f)
+                Dim dialog = CType(f, frmUserAdd)
+                UI.WaitFor(Function() dialog.comTABSUser.Items.Count > 0)
+                dialog.txtContact.Text = name
+                dialog.chkExternalProduct.Checked = True
+                dialog.cmdOK.PerformClick()
+            End Sub
+        main.mnuNewContact.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ExternalProductSalesAreRecordedAndTotalledForTheMonth()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.tsExternalProductRecordSale.PerformClick()
+                   Dim sale = Forms.frmExternalProduct
+                   Assert.Empty(sale.comProduct.Items)
+                   ' New external products join the open sale window.
+                   NewExternalProduct(main, "Reef Tours & Co")
+                   NewExternalProduct(main, "Koala Park")
+                   Assert.Equal({"Koala Park", "Reef Tours & Co"}, sale.comProduct.Items.Cast(Of String))
+
+                   sale.comProduct.SelectedIndex = 1
+                   Assert.Equal("None", sale.labRate.Text)
+                   sale.txtAmount.Text = "150"
+                   sale.cmdOK.PerformClick()
+                   Assert.Equal("", sale.txtAmount.Text)
+                   sale.comProduct.SelectedIndex = 0
+                   sale.txtAmount.Text = "80.5"
+                   sale.cmdOK.PerformClick()
+                   sale.txtAmount.Text = "20"
+                   sale.cmdOK.PerformClick()
+                   ' Refused before anything is sent.
+                   sale.txtAmount.Text = ""
+                   sale.cmdOK.PerformClick()
+                   sale.txtAmount.Text = "5"
+                   sale.txtDate.Text = "31/02/2026"
+                   sale.cmdOK.PerformClick()
+                   Assert.Equal({"A sale amount has not been entered!", "A valid sale date (dd/mm/yyyy) has not been entered!"}, UI.Messages.Select(Function(m) m.Trim()))
+
+                   main.mnuExternalProductMonthlyProgress.PerformClick()
+                   Dim progress = Forms.frmExternalProductMonthly
+                   Assert.Equal({"Koala Park|2|100.50|0.00", "Reef Tours & Co|1|150.00|0.00"},
+                                progress.lv.Items.Cast(Of ListViewItem).Select(Function(l) String.Join("|", l.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
+                   Assert.Equal("Sales: $ 250.50    Commission: $ 0.00", progress.labTotal.Text)
+                   progress.udYear.Value = Today.Year - 1
+                   progress.cmdShow.PerformClick()
+                   Assert.Empty(progress.lv.Items)
+               End Sub)
+    End Sub
+
     ' Adds a group of green tickets through the screen's New button and its dialog.
     Private Shared Sub AddGreenTickets(ByVal first As String, ByVal last As String)
         UI.Dialogs(GetType(frmManageGreenTicketsAdd)) =
