@@ -211,8 +211,7 @@ Partial Public Class frmMonthlySummary
         Next
 
         splitSet = theseFigures(3).Split(CChar(delimiter))
-        ' There are exactly five values, one for each year-on-year date. previousActuals is not
-        ' resized here, so it must already have at least five elements.
+        ' There are exactly five values, one for each year-on-year date, as previousActuals holds.
         For dateCounter = 0 To 4
             If splitSet(dateCounter) = "" Then
                 previousActuals(dateCounter) = 0

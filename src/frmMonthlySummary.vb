@@ -61,7 +61,7 @@ Partial Public Class frmMonthlySummary
     Dim thisMonthMinimum As Double
     Dim thisMonthMaximum As Double
 
-    Dim previousActuals() As Double
+    Dim previousActuals(4) As Double
 
     ''' <summary>
     ''' holidayCount is separate from publicHolidays.Length, and ReDim does not change it, so set

@@ -67,6 +67,9 @@ Partial Public Class Finance
                                      "JOIN contacts c ON c.contact_id = s.contact_id WHERE substr(s.saledate, 1, 7) = @p0 " &
                                      "GROUP BY c.contact_id ORDER BY c.contact_name", month)
                 Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) r(0) & "|" & r(1) & "|" & Money(r(2)) & "|" & Money(r(3)))))
+            Case "MonthlySummaryQR", "MonthlySummaryTL", "MonthlySummaryTLT2"
+                ' The ticket system of the month's era: the data warehouse holds each era's sales alike.
+                Return MonthlySummary(req)
             Case "ListReservationRefunds"
                 ' The refunds paid on bookings in the month (the booking tables' transactions of type
                 ' 2), one a line: reservation number|date refunded|party name|amount.
@@ -127,6 +130,142 @@ Partial Public Class Finance
     ' A dd/MM/yyyy date as the client sends it.
     Public Shared Function Day(ByVal shown As String) As Date
         Return Date.ParseExact(shown, "dd/MM/yyyy", CultureInfo.InvariantCulture)
+    End Function
+
+
+    ' The monthly summary (frmMonthlySummary) from the stored rows. Walk-up sales are the ticket
+    ' offices' (the data warehouse's tickets, with the Go Card and EMV trips as nominals and the Go
+    ' Explore cards as tourist cards) and the bookings made at the counter (method 4, Walk Up);
+    ' offline sales are the other bookings. A ticket into the city (from an airport station) is
+    ' inbound, one to the airport outbound, one between the terminals a terminal transfer; its other
+    ' station places it: on the QR line named Gold Coast, in the city's fare zone (1), or suburban.
+    ' Money is ex GST. Each daily line holds one figure a day of the dates sent, blank for a day
+    ' without sales.
+    Private Shared Function MonthlySummary(ByVal req As Request) As String
+        Dim days = Dates(req("ThisMonth"))
+        Dim month = days(0).Substring(0, 7)
+        Dim surcharge = MonthFigure(req, "LimoSurcharge", month, 0)
+        Dim transferFare = req.Query("SELECT Amount FROM airline_transfer_fares WHERE (StartDate IS NULL OR StartDate <= @p0) " &
+                                     "AND (EndDate IS NULL OR EndDate >= @p0) ORDER BY StartDate DESC", days(0))
+        Dim fare = If(transferFare.Count = 0, "0", Number(transferFare(0)(0)))
+        Dim lines As New List(Of String)
+
+        lines.Add(String.Join("|", req.Query("SELECT holidaydate FROM publicholidays WHERE substr(holidaydate, 1, 7) = @p0 ORDER BY holidaydate", month).Select(Function(r) Shown(r(0)))))
+        lines.Add(Daily(req, Dates(req("LastMonth")), WalkupTotal, "fare"))
+        lines.Add(Daily(req, Dates(req("LastYear")), WalkupTotal, "fare"))
+        lines.Add(String.Join("|", Dates(req("YearOnYear")).Select(Function(d) MonthFigure(req, "Actuals", d.Substring(0, 7), 0, Nothing)).Select(Function(a) If(a Is Nothing, "", Number(a)))))
+        ' The Gold Coast pass, sold until January 2011: none is held here.
+        lines.Add("0")
+        lines.Add("0")
+        lines.Add(Number(MonthFigure(req, "Refund", month, 0) + MonthFigure(req, "Rebate", month, 0)))
+        For Each kind In {"InCBD", "OutCBD", "InGC", "OutGC", "InSub", "OutSub", "Weekly", "Transfers"}
+            lines.Add(Daily(req, days, Tickets, "fare", "kind = '" & kind & "'"))
+            lines.Add(Daily(req, days, Tickets, "trips", "kind = '" & kind & "'"))
+        Next
+        lines.Add(Daily(req, days, Bookings, "fare", WalkUp & " AND service IN (" & Connect & ")"))
+        lines.Add(Daily(req, days, Bookings, "trips", WalkUp & " AND service IN (" & Connect & ")"))
+        For Each services In {CBD, GoldCoast, Suburban, Transfers, Connect}
+            lines.Add(Daily(req, days, Bookings, "fare", Offline & " AND service IN (" & services & ")"))
+            lines.Add(Daily(req, days, Bookings, "trips", Offline & " AND service IN (" & services & ")"))
+        Next
+        lines.Add(fare)
+        lines.Add(fare)
+        lines.Add(Daily(req, days, "(SELECT traveldate AS day, qantas FROM finance_transfers)", "qantas"))
+        lines.Add(Daily(req, days, "(SELECT traveldate AS day, virgin FROM finance_transfers)", "virgin"))
+        ' The limousines carry the Jalnonia Connect trips, at the month's surcharge a trip.
+        lines.Add(Daily(req, days, Bookings, "trips * " & Number(surcharge), WalkUp & " AND service IN (" & Connect & ")"))
+        lines.Add(Daily(req, days, Bookings, "trips * " & Number(surcharge), Offline & " AND service IN (" & Connect & ")"))
+        ' The passes are charged by their operators; Con-X-ion carries Jalnonia Connect to the Gold Coast.
+        For Each pass In {"SmartPass|10,11,12,13,14", "FunPass|17,18,19,20,21", "Brisbane Pass|22"}
+            Dim p = pass.Split("|"c)
+            lines.Add(Daily(req, days, Tickets, "fare", "product LIKE '%" & p(0) & "%'"))
+            lines.Add(Daily(req, days, Bookings, "fare", Offline & " AND service IN (" & p(1) & ")"))
+        Next
+        lines.Add(Daily(req, days, Bookings, "nett", WalkUp & " AND service IN (1, 3)"))
+        lines.Add(Daily(req, days, Bookings, "nett", Offline & " AND service IN (1, 3)"))
+        ' Southern Queensland sells tickets at a discount that the summary takes off; it sells no
+        ' Jalnonia Connect.
+        For Each kinds In {"'InCBD', 'OutCBD'", "'InGC', 'OutGC'", "'InSub', 'OutSub'", "'Transfers'"}
+            lines.Add(Daily(req, days, Tickets, "fare", "salepoint = 'Southern Queensland' AND kind IN (" & kinds & ")"))
+        Next
+        lines.Add(String.Join("|", days.Select(Function(d) "")))
+        ' The travel agents' commission on the offline bookings they made.
+        For Each services In {CBD, GoldCoast, Suburban, Transfers, Connect}
+            lines.Add(Daily(req, days, Bookings, "fare - nett", Offline & " AND agent <> 'None' AND service IN (" & services & ")"))
+        Next
+        For item = 0 To TargetCount - 1
+            lines.Add(Number(MonthFigure(req, "Targets", month, item)))
+        Next
+        For Each salePoint In {"Domestic Ticket Office", "QANTAS Counter", "Virgin Blue Counter", "International Ticket Office", "International Desk", "JetStar Counter"}
+            lines.Add(Daily(req, days, Tickets, "fare", "salepoint = '" & salePoint & "'"))
+        Next
+        lines.Add(Daily(req, days, Cards, "fare"))
+        lines.Add(Daily(req, days, Cards, "trips"))
+        ' Children travel free on tickets and on cards.
+        lines.Add(Daily(req, days, Tickets, "trips", "passengertype = 'Child' AND paidfare = 0"))
+        lines.Add(Daily(req, days, Cards, "trips", "passengertype = 'Child' AND basefare = 0"))
+        lines.Add(Daily(req, days, Tourist, "fare"))
+        For Each item In {0, 2, 1, 3}
+            lines.Add(Number(MonthFigure(req, "TourEast", month, item)))
+        Next
+        Return Request.Ok(String.Join(vbLf, lines))
+    End Function
+
+    ' The booking services (frmReservation's service codes) of each segment.
+    Private Const Connect As String = "0, 1, 2, 3"
+    Private Const CBD As String = "4, 6, 31, 32, 33, 34"
+    Private Const GoldCoast As String = "5, 7"
+    Private Const Suburban As String = "8, 9"
+    Private Const Transfers As String = "15, 16"
+    Private Const WalkUp As String = "method = 4"
+    Private Const Offline As String = "IFNULL(method, -1) <> 4"
+
+    Private Shared ReadOnly Bookings As String =
+        "(SELECT bookingdate AS day, servicetype AS service, method, travelagent AS agent, amount / 1.1 AS fare, nett / 1.1 AS nett, " &
+        "(IFNULL(adults, 0) + IFNULL(children, 0) + IFNULL(concession, 0)) * CASE WHEN servicetype IN (" &
+        String.Join(", ", Reservations.ReturnServices) & ") THEN 2 ELSE 1 END AS trips FROM bookings WHERE active = 'Y')"
+
+    Private Shared ReadOnly Tickets As String =
+        "(SELECT t.saledate AS day, t.jalnoniafare / 1.1 AS fare, t.trips, t.salepointname AS salepoint, t.productname AS product, " &
+        "t.passengertype, t.paidfare, CASE WHEN t.tickettype = 'Weekly' THEN 'Weekly' " &
+        "WHEN o.terminal IS NOT NULL AND d.terminal IS NOT NULL THEN 'Transfers' " &
+        "WHEN o.terminal IS NOT NULL THEN 'In' || " & Segment("t.destination") & " " &
+        "WHEN d.terminal IS NOT NULL THEN 'Out' || " & Segment("t.origin") & " ELSE '' END AS kind " &
+        "FROM dwt_tickets t LEFT JOIN dwt_stations o ON o.name = t.origin LEFT JOIN dwt_stations d ON d.name = t.destination)"
+
+    Private Const Cards As String = "(SELECT saledate AS day, jalnoniarevenue / 1.1 AS fare, trips, passengertype, basefare FROM dwt_cardtrips)"
+    Private Const Tourist As String = "(SELECT saledate AS day, amount / 1.1 AS fare FROM dwt_tl_transactions WHERE kind = 'Go Explore')"
+
+    ' A day's walk-up total: the tickets into and out of the city, weeklies, terminal transfers and
+    ' tourist cards.
+    Private Shared ReadOnly WalkupTotal As String =
+        "(SELECT day, fare FROM " & Tickets & " WHERE kind <> '' UNION ALL SELECT day, fare FROM " & Tourist & ")"
+
+    Private Shared Function Segment(ByVal station As String) As String
+        Return "CASE WHEN EXISTS (SELECT 1 FROM qr_stations s JOIN qr_lines l ON l.id = s.LineID WHERE s.StationName = " & station & " AND l.LineName = 'Gold Coast') THEN 'GC' " &
+               "WHEN EXISTS (SELECT 1 FROM dwt_stations z WHERE z.name = " & station & " AND z.zone = 1) THEN 'CBD' ELSE 'Sub' END"
+    End Function
+
+    ' The dates sent as dd/MM/yyyy|..., as kept (yyyy-MM-dd).
+    Private Shared Function Dates(ByVal list As String) As String()
+        Return list.Split("|"c).Select(Function(d) Day(d).ToString("yyyy-MM-dd")).ToArray()
+    End Function
+
+    ' The sum of value over the source's rows on each of the days that pass the filter.
+    Private Shared Function Daily(ByVal req As Request, ByVal days() As String, ByVal source As String, ByVal value As String, Optional ByVal filter As String = "1") As String
+        Dim sums = req.Query("SELECT day, SUM(" & value & ") FROM " & source & " WHERE " & filter & " AND day BETWEEN @p0 AND @p1 GROUP BY day",
+                             days.Min(), days.Max()).ToDictionary(Function(r) r(0).ToString(), Function(r) r(1))
+        Return String.Join("|", days.Select(Function(d) If(sums.ContainsKey(d), Number(sums(d)), "")))
+    End Function
+
+    ' A figure of a month as entered, or the default when there is none.
+    Private Shared Function MonthFigure(ByVal req As Request, ByVal kind As String, ByVal month As String, ByVal item As Integer, Optional ByVal none As Object = 0) As Object
+        Dim rows = req.Query("SELECT amount FROM finance_months WHERE kind = @p0 AND month = @p1 AND item = @p2 AND amount <> ''", kind, month, item)
+        Return If(rows.Count = 0, none, Amount(rows(0)(0).ToString()))
+    End Function
+
+    Private Shared Function Number(ByVal value As Object) As String
+        Return Math.Round(CDbl(value), 2).ToString(CultureInfo.InvariantCulture)
     End Function
 
 End Class
