@@ -22,11 +22,12 @@ Public Class Email
             "Dear " & party & ",", "",
             "Thank you for your booking. Reservation number: " & number,
             "Service: " & req("JourneyType"),
-            "Passengers: " & req("Adults") & " adults, " & req("Children") & " children, " & req("Concession") & " concessions, " & req("Infants") & " infants",
+            "Passengers: " & String.Join(", ", {"Adults", "Children", "Concession", "Infants"}.Where(Function(n) req(n) <> "").Select(Function(n) req(n) & " " & n.ToLower())),
             "Travel date: " & req("TravelDate1") & " " & req("Terminal1") & " " & req("FlightNumber1") & " " & req("FlightTime1")}
         If req("TravelDate2") <> "" Then body.Add("Return date: " & req("TravelDate2") & " " & req("Terminal2") & " " & req("FlightNumber2") & " " & req("FlightTime2"))
-        If req("Station") <> "" Then body.Add("Station: " & req("Station"))
-        If req("Accommodation1") <> "" Then body.Add("Accommodation: " & req("Accommodation1").Replace("|", "&") & ", " & req("Address1").Replace("|", "&") & " " & req("Suburb1"))
+        ' Rail products go to a station, the Jalnonia ones to an address.
+        If req("JourneyType").StartsWith("QR") Or req("JourneyType").StartsWith("ETicket") Then body.Add("Station: " & req("Station"))
+        If req("JourneyType").StartsWith("Jalnonia") Then body.Add("Accommodation: " & req("Accommodation1").Replace("|", "&") & ", " & req("Address1").Replace("|", "&") & " " & req("Suburb1"))
         body.Add("Fare: $" & req("Fare"))
         req.Execute("INSERT INTO emails (sentdate, senttime, userid, address, subject, body) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
             Now.ToString("yyyy-MM-dd"), Now.ToString("HH:mm"), Login.UserID(req), address, "Reservation Confirmation " & number, String.Join(vbLf, body))

@@ -100,6 +100,7 @@ Public Class BookingTests
                                                        f.txtBA1.Text = "1 Beach Rd"
                                                        f.txtBASuburb.Text = "Surfers Paradise"
                                                    End Sub)
+                   Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
                    main.NewReservationToolStripMenuItem.PerformClick()
                    Dim booking = Opened()
                    Assert.Equal("1", booking.labNumber.Text)
@@ -123,6 +124,7 @@ Public Class BookingTests
                    Type(booking.txtMeetAndGreet, "Ann & Bob Smith")
                    Type(booking.txtAdults, "2a")
                    Type(booking.txtInfants, "1")
+                   Type(booking.txtVoucher, "V123")
                    Type(booking.txtTravelDate1, "1/3/2027")
                    Type(booking.txtFlightTime1, "930")
                    Type(booking.txtTravelDate2, "8/3/2027")
@@ -139,6 +141,8 @@ Public Class BookingTests
                    Choose(booking.comAccommodation2, "Private Address")
                    Type(booking.txtAddress3, "2 Hill St")
 
+                   booking.tv.SelectedNode = booking.tv.Nodes("Conferences")
+                   Choose(booking.comConference, "Tourism Expo")
                    booking.tv.SelectedNode = booking.tv.Nodes("Passengers")
                    Type(booking.txtMobile, "0412 345 678")
                    booking.cmdNewZealand.PerformClick()
@@ -149,7 +153,7 @@ Public Class BookingTests
                    Assert.Equal("1", booking.labNumber.Text)
                    Assert.True(booking.rbACReturn.Checked)
                    Assert.True(booking.panelConfirmation.Visible)
-                   Assert.Equal("Ann && Bob Smith", booking.labConMeetAndGreet.Text)
+                   Assert.Equal({"Ann && Bob Smith", "V123", "Tourism Expo"}, {booking.labConMeetAndGreet.Text, booking.labConVoucherNumber.Text, booking.labConConference.Text})
                    Assert.Equal({"2", "1", "01/03/2027", "09:30", "08/03/2027", "International", "Phone", "64412345678"}, {booking.txtAdults.Text, booking.txtInfants.Text, booking.txtTravelDate1.Text, booking.txtFlightTime1.Text, booking.txtTravelDate2.Text, booking.comTerminal2.Text, booking.comMethod.Text, booking.txtMobile.Text})
                    Assert.Equal({"Surf Resort", "1 Beach Rd", "Surfers Paradise", "Private Address", "2 Hill St"}, {booking.comAccommodation1.Text, booking.txtAddress1.Text, booking.comSuburb1.Text, booking.comAccommodation2.Text, booking.txtAddress3.Text})
                    Assert.False(booking.chkUseSameAddress.Checked)
@@ -172,6 +176,7 @@ Public Class BookingTests
                    Forms.frmFaresStations.cmdNewZone.PerformClick()
                    Send("QRStations", "&QRAction=ZoneXRef&Zone=" & Forms.frmFaresStations.tv.Nodes(0).LastNode.Tag & "&Stations=1")
                    NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   NewContact(main, "Beach Club", Sub(f) f.chkAffiliateProgram.Checked = True)
                    Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=1&Commission=10")
 
                    Dim booking = NewBooking(main, Function(b) b.rbQRReturn, "Gus Hill")
@@ -204,6 +209,11 @@ Public Class BookingTests
                    Choose(booking.comTravelAgent, "Sunny Tours")
                    Assert.Equal({"24.00", "21.60", "Reconciled"}, {booking.txtAmount.Text, booking.txtNett.Text, booking.labConPaymentStatus.Text})
                    Assert.False(booking.groupCreditCard.Enabled)
+
+                   ' An affiliate takes the agent's place, booked on the web; the agent comes back.
+                   Choose(booking.comAffiliate, "Beach Club")
+                   Assert.Equal({"None", "Web", "Beach Club", "24.00"}, {booking.comTravelAgent.Text, booking.comMethod.Text, booking.labConTravelAgent.Text, booking.txtNett.Text})
+                   Choose(booking.comTravelAgent, "Sunny Tours")
 
                    Dim stopped = Today.AddDays(20).ToString("dd/MM/yyyy")
                    Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")

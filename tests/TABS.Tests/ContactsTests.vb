@@ -169,12 +169,12 @@ Public Class ContactsTests
                                          f.chkAffiliateProgram.Checked = True
                                      End Sub)
                    Assert.Equal("Affiliate Program", card.labClasses.Text)
-                   Assert.Empty(reservation.comTravelAgent.Items)
-                   Assert.Equal({"Sunset Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
+                   Assert.Equal({"None"}, reservation.comTravelAgent.Items.Cast(Of String)())
+                   Assert.Equal({"None", "Sunset Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
                    EditContact(card, Sub(f) f.txtContact.Text = "Sunrise Travel")
                    Assert.Equal("Sunrise Travel", card.labContact.Text)
                    Assert.Equal("Sunrise Travel", search.lv.Items(0).Text)
-                   Assert.Equal({"Sunrise Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
+                   Assert.Equal({"None", "Sunrise Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
                End Sub)
     End Sub
 
