@@ -331,7 +331,7 @@ Public Class BookingTests
     End Sub
 
     <Fact>
-    Public Sub InvoiceIsPrintedAndEmailedAsPdf()
+    Public Sub InvoiceIsPrintedSentToMYOBAndEmailedAsPdf()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    ' PDF fonts as the program's start (My.Application's Startup) gives them.
@@ -346,6 +346,7 @@ Public Class BookingTests
                                                        f.txtBAPostcode.Text = "4000"
                                                        f.txtMYOBName.Text = "Sunny Tours Pty Ltd"
                                                    End Sub)
+                   Assert.True(FinanceTests.SetMYOB(main, FinanceTests.CompanyFile()))
                    Dim booking = NewBooking(main, Function(b) b.rbACReturn, "Hal Ives")
                    Choose(booking.comTravelAgent, "Sunny Tours")
                    booking.tv.SelectedNode = booking.tv.Nodes("Payment")
@@ -359,7 +360,6 @@ Public Class BookingTests
                                                                     invoice.txtDescription.Text = ""
                                                                     invoice.cmdOK.PerformClick()
                                                                     invoice.txtDescription.Text = "Airport transfer, 2 adults"
-                                                                    invoice.chkMYOB.Checked = True
                                                                     invoice.cmdOK.PerformClick()
                                                                 End Sub
                    Dim printed = False
@@ -367,16 +367,29 @@ Public Class BookingTests
                    PrintOnOK()
                    Activate(main, booking)
                    booking.cmdInvoice.PerformClick()
-                   Assert.Equal({"An invoice description has not been entered!"}, UI.Messages.ToArray())
+                   Assert.Equal("An invoice description has not been entered!", UI.Messages(1))
                    Assert.Equal({"Sunny Tours Pty Ltd", "10 Queen St", "Brisbane", "QLD", "4000"}, {invoice.txtName.Text, invoice.txtAddress.Text, invoice.txtSuburb.Text, invoice.txtState.Text, invoice.txtPostcode.Text})
                    Assert.True(printed)
+
+                   ' MYOB holds the agent's card and the invoice, 110.00 with 10.00 GST.
+                   UI.WaitFor(Function() Not booking.myob.IsBusy)
+                   Dim myob As New MYOB
+                   myob.CustomerName = "Sunny Tours Pty Ltd"
+                   myob.ReservationNumber = "R1"
+                   Assert.True(myob.customerExists())
+                   Assert.True(myob.invoiceExists())
+                   myob.CloseConnection()
 
                    ' Email sends the invoice as a PDF to the booking's address.
                    booking.tv.SelectedNode = booking.tv.Nodes("Payment")
                    booking.cmdEmail.PerformClick()
                    Assert.Equal("An email address for this reservation has not been entered!", UI.Messages.Last())
                    booking.txtEmail.Text = "hal@example.com"
-                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f) CType(f, frmReservationInvoice).cmdOK.PerformClick()
+                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f)
+                                                                    ' It is in MYOB already, so it is not sent again.
+                                                                    Assert.True(CType(f, frmReservationInvoice).chkMYOB.Checked)
+                                                                    CType(f, frmReservationInvoice).cmdOK.PerformClick()
+                                                                End Sub
                    booking.cmdEmail.PerformClick()
                    Dim sent = IO.Directory.GetDirectories(mail).Single()
                    Assert.StartsWith("To: hal@example.com" & vbLf & "Subject: Tax Invoice R1", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))

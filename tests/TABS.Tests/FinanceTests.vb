@@ -282,7 +282,7 @@ Public Class FinanceTests
     End Sub
 
     ' A MYOB company file as stubs/MYOB/myob.sql makes it, through the stand-in's ODBC driver.
-    Private Shared Function CompanyFile() As String
+    Friend Shared Function CompanyFile() As String
         Dim file = IO.Path.Combine(UI.DataFolder, "company.myo")
         Dim schema = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "MYOB", "myob.sql"))
         Using myob As New Data.Odbc.OdbcConnection("DRIVER=MYOAU1001;Database=" & file)
@@ -299,7 +299,7 @@ Public Class FinanceTests
 
     ' Tools > Options with the MYOB settings, tested; returns whether the MYOB invoice alert could
     ' then be chosen.
-    Private Shared Function SetMYOB(ByVal main As frmMain, ByVal dataFile As String) As Boolean
+    Friend Shared Function SetMYOB(ByVal main As frmMain, ByVal dataFile As String) As Boolean
         Dim canChoose = False
         UI.Dialogs(GetType(frmOptions)) =
             Sub(f)
