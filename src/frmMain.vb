@@ -16,6 +16,15 @@ Partial Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
+    'Form overrides dispose to clean up the component list, its timers among them.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     Friend WithEvents WelcomeMessagesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As ToolStripSeparator

@@ -157,12 +157,12 @@ Partial Public Class QRFares
         Return Double.Parse(text, CultureInfo.InvariantCulture)
     End Function
 
-    ' A kept value as the client shows it: a date as dd/MM/yyyy, a price with two decimals.
+    ' A kept value as the client shows it: a date as dd/MM/yyyy, a number with two decimals.
     Friend Shared Function Shown(ByVal value As Object, ByVal column As String) As String
         If IsDBNull(value) Then Return ""
         If column.EndsWith("Date") Then Return DateTime.ParseExact(value.ToString(), "yyyy-MM-dd", CultureInfo.InvariantCulture).ToString("dd/MM/yyyy")
-        If TypeOf value Is Double Then Return CDbl(value).ToString("0.00", CultureInfo.InvariantCulture)
-        Return value.ToString()
+        If TypeOf value Is String Then Return CStr(value)
+        Return CDbl(value).ToString("0.00", CultureInfo.InvariantCulture)
     End Function
 
 End Class

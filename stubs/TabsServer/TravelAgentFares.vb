@@ -21,7 +21,7 @@ Partial Public Class TravelAgentFares
             Case "UpdateSpecialCommission" : Return SaveCommission(req, "SpecialCommission")
             Case "AgentIncentives"
                 ' The flag is 1 for an agent with incentives, else 0.
-                Return ListAgents(req, "EXISTS (SELECT 1 FROM agent_incentives WHERE ContactID = c.contact_id)")
+                Return ListAgents(req, "CAST(EXISTS (SELECT 1 FROM agent_incentives WHERE ContactID = c.contact_id) AS TEXT)")
             Case "ListIncentives" : Return QRFares.ListRows(req, "agent_incentives", IncentiveColumns, "ContactID = @p0", req("TravelAgent"))
             Case "AddIncentive" : Return QRFares.AddRow(req, "agent_incentives", IncentiveColumns, "ContactID", req("TravelAgent"))
             Case "UpdateIncentive" : Return QRFares.UpdateRow(req, "agent_incentives", IncentiveColumns, "Incentive")

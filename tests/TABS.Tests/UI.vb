@@ -36,7 +36,9 @@ Public Class UI
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                     ' Latest first: a closing child window still finds the main window it names
+                     ' (frmMain's default instance) and does not make a new one whose timers outlive the test.
+                     For Each form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                          form.Dispose()
                      Next
                      done.Set()
@@ -62,6 +64,8 @@ Public Class UI
             End Sub)
         thread.IsBackground = True
         thread.SetApartmentState(ApartmentState.STA)
+        ' Dates are typed and read as dd/mm/yyyy, the program's regional settings.
+        thread.CurrentCulture = New Globalization.CultureInfo("en-AU")
         thread.Start()
     End Sub
 
