@@ -16,8 +16,8 @@ Partial Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
-    'Form overrides dispose to clean up the component list, its timers among them.
-    <System.Diagnostics.DebuggerNonUserCode()>
+    ' The timers and the tray icon stop with the window (after Swap User, say).
+    <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()

@@ -1,6 +1,6 @@
 ' Stand-in for the TABS web server (tabs9.0/start.php), which can't be had here. It answers the
 ' calls the TABS client makes, one Action a file, from SQLite databases in a data folder.
-' Usage: mono TabsServer.exe [port] [data folder]
+' Usage: mono TabsServer.exe [port] [data folder] [seed file ...]
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -15,14 +15,28 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
-        {"QRStations", AddressOf QRStations.Handle}, {"QRFares", AddressOf QRFares.Handle}, {"QRSpecials", AddressOf QRSpecials.Handle},
-        {"TravelAgentFares", AddressOf TravelAgentFares.Handle}, {"Suburbs", AddressOf Suburbs.Handle},
-        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle}
+        {"Reservations", AddressOf Reservations.Handle},
+        {"Contacts", AddressOf Contacts.Handle},
+        {"QRStations", AddressOf QRStations.Handle},
+        {"QRFares", AddressOf QRFares.Handle},
+        {"QRSpecials", AddressOf QRSpecials.Handle},
+        {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
+        {"Suburbs", AddressOf Suburbs.Handle},
+        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
+        {"Timetable", AddressOf Timetable.Handle},
+        {"ReloadTrains", AddressOf ReloadTrains.Handle},
+        {"Users", AddressOf Users.Handle},
+        {"ReservationUtils", AddressOf ReservationUtils.Handle},
+        {"Manifest", AddressOf Manifest.Handle},
+        {"SMS", AddressOf SMS.Handle},
+        {"Finance", AddressOf Finance.Handle},
+        {"GreenTickets", AddressOf GreenTickets.Handle},
+        {"MYOB", AddressOf MYOB.Handle},
+        {"Email", AddressOf Email.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables,
-        QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
@@ -30,6 +44,9 @@ Public Class Program
     Public Shared Sub Main(ByVal args() As String)
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8080)
         Dim server As New Program(port, If(args.Length > 1, args(1), "tabs-data"))
+        For Each file In args.Skip(2)
+            server.Seed(file)
+        Next
         Console.WriteLine("TABS stand-in server on http://localhost:" & port & "/tabs9.0/start.php")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
@@ -72,7 +89,6 @@ Public Class Program
     End Sub
 
     Private Function Answer(ByVal http As HttpListenerRequest) As String
-        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim values = Request.ParseForm(http.Url.Query.TrimStart("?"c))
         If http.HasEntityBody Then
             Using reader As New StreamReader(http.InputStream, http.ContentEncoding)
@@ -81,6 +97,9 @@ Public Class Program
                 Next
             End Using
         End If
+        ' The card payment gateway's stand-in answers beside the server.
+        If http.Url.AbsolutePath.EndsWith("/vpcdps") Then Return Gateway.Answer(values)
+        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim req As New Request(values)
         Dim handler As Func(Of Request, String) = Nothing
         If Not actions.TryGetValue(req("Action"), handler) Then Return Request.Failed("Unknown action " & req("Action"))
@@ -92,6 +111,18 @@ Public Class Program
             Return handler(req)
         End Using
     End Function
+
+    ' Loads a file of plain rows that reach the real server from other systems (timetable.sql,
+    ' alerts.sql) into both databases; a name alone is looked for beside the server.
+    Public Sub Seed(ByVal file As String)
+        If Not IO.File.Exists(file) Then file = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, file)
+        For Each training In {False, True}
+            Using db = Open(training), cmd = db.CreateCommand()
+                cmd.CommandText = IO.File.ReadAllText(file)
+                cmd.ExecuteNonQuery()
+            End Using
+        Next
+    End Sub
 
     ' The live database, or the training one; a new one gets every table and the seed rows.
     Private Function Open(ByVal training As Boolean) As SqliteConnection

@@ -36,16 +36,28 @@ Public Class UI
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     ' Latest first: a closing child window still finds the main window it names
-                     ' (frmMain's default instance) and does not make a new one whose timers outlive the test.
-                     For Each form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
-                         form.Dispose()
+                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                         Close(form)
+                     Next
+                     ' Hidden default instances too.
+                     Dim forms = Global.TABS.My.MyProject.Forms
+                     For Each field In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Where(Function(f) f.GetValue(forms) IsNot Nothing)
+                         Close(CType(field.GetValue(forms), Form))
+                         field.SetValue(forms, Nothing)
                      Next
                      done.Set()
                  End Sub)
         done.WaitOne()
         Server.Stop()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ' Disposes a form with its timers: frmMain has no Dispose of its own that would stop them, and
+    ' they would call a later test's server.
+    Private Shared Sub Close(ByVal form As Form)
+        Dim components = form.GetType().GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If components IsNot Nothing Then CType(components.GetValue(form), IDisposable)?.Dispose()
+        form.Dispose()
     End Sub
 
     ' Mono's forms keep their message queue on the thread that made the first one, so every test's
@@ -89,6 +101,18 @@ Public Class UI
             Application.DoEvents()
             Thread.Sleep(10)
         End While
+    End Sub
+
+    ' What a user does in the next file dialog (Save to Spreadsheet, a Browse button): types the file
+    ' name and presses Save or Open.
+    Public Shared Sub AnswerFileDialog(ByVal fileName As String)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim formType = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+        Dialogs(formType) = Sub(f)
+                                Dim dialog = formType.GetField("owner", flags).GetValue(f)
+                                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = fileName
+                                CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                            End Sub
     End Sub
 
     Private Shared Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
