@@ -31,6 +31,9 @@ Partial Public Class Finance
             Case "SaveTourEast" : Return SaveMonths(req, "TourEast", "TourEastMonths", "TourEastCBD", "TourEastCBDTrips", "TourEastGoldCoast", "TourEastGoldCoastTrips")
             Case "ListTargets" : Return ListMonths(req, "Targets")
             Case "SaveTargets" : Return SaveMonths(req, "Targets", "TargetMonths", Enumerable.Range(0, TargetCount).Select(Function(i) "Target" & i).ToArray())
+            Case "ListRebate" : Return ListMonths(req, "Rebate")
+            Case "SaveRebate" : Return SaveMonths(req, "Rebate", "RebateMonths", "RebateAmounts")
+            Case "TTListFares", "TTAddFare", "TTUpdateFare", "TTDetails", "TTDeleteFare", "ListExternalCommissions", "UpdateExternalCommission" : Return Fares(req)
             Case "ListTransfers"
                 ' One day a line: date|QANTAS trips|Virgin Blue trips.
                 Dim rows = req.Query("SELECT traveldate, qantas, virgin FROM finance_transfers ORDER BY traveldate")

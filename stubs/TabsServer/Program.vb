@@ -23,6 +23,7 @@ Public Class Program
         {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
         {"Suburbs", AddressOf Suburbs.Handle},
         {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
+        {"TicketBooks", AddressOf TicketBooks.Handle},
         {"Timetable", AddressOf Timetable.Handle},
         {"ReloadTrains", AddressOf ReloadTrains.Handle},
         {"Users", AddressOf Users.Handle},

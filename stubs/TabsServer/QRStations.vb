@@ -49,6 +49,8 @@ Partial Public Class QRStations
             Dim stations = req.Query("SELECT id, StationName FROM qr_stations WHERE " & kind & "ID = @p0 ORDER BY StationName", group(0))
             lines.Add(group(0) & "|" & group(1) & If(stations.Count > 0, "|" & QRFares.Pairs(stations), ""))
         Next
+        ' With no group, the second line is still there, empty.
+        If lines.Count = 1 Then lines.Add("")
         Return Request.Ok(String.Join(vbLf, lines))
     End Function
 

@@ -41,6 +41,41 @@ Public Class FaresTests
         Return zone
     End Function
 
+    ' A contact entered through Contacts > New Contact, once its lists have loaded; answers its ID.
+    Private Shared Function NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd)) As String
+        OnDialog(Of frmUserAdd)(Sub(f)
+                                    UI.WaitFor(Function() f.comTABSUser.Items.Count > 0)
+                                    f.txtContact.Text = name
+                                    fill(f)
+                                    f.cmdOK.PerformClick()
+                                End Sub)
+        main.mnuNewContact.PerformClick()
+        Return Send("Contacts", "&ContactAction=SearchName&Contact=" & name).Split("|"c)(0)
+    End Function
+
+    ' Runs a form's own handler of a mouse or key event, as the event would.
+    Private Shared Sub Raise(ByVal form As Form, ByVal handler As String, ByVal sender As Object, ByVal e As EventArgs)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {sender, e})
+    End Sub
+
+    ' Drops the text on a list, as a drag from another list or window does.
+    Private Shared Sub Drop(ByVal form As Form, ByVal handler As String, ByVal target As Control, ByVal text As String)
+        Raise(form, handler, target, New DragEventArgs(New DataObject(DataFormats.Text, text), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
+    End Sub
+
+    ' Edits the node's label as the user does: select it, type the name, press Enter.
+    Private Shared Sub Rename(ByVal node As TreeNode, ByVal name As String)
+        node.TreeView.SelectedNode = node
+        node.BeginEdit()
+        node.TreeView.Controls.OfType(Of TextBox)().Single().Text = name
+        node.EndEdit(False)
+    End Sub
+
+    ' The box loses the focus, as when the user moves on from it.
+    Private Shared Sub Leave(ByVal box As Control)
+        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
     <Fact>
     Public Sub BaseFareIsKeptForItsZoneAndAnOverlapIsRefused()
         UI.Run(Sub()
@@ -209,6 +244,327 @@ Public Class FaresTests
                    specials.cmdDelete.PerformClick()
                    Assert.Equal({"Show & Ride"}, specials.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    Assert.Equal("", Send("QRSpecials", "&SubAction=Touch"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TicketBookFaresAreKeptForEachTicketType()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuTicketBookFare.PerformClick()
+                   Dim fares = Forms.frmFaresTicketBooks
+                   fares.cmdNew.PerformClick()
+                   For Each type In {"CBD", "Gold Coast", "CBD"}
+                       fares.tv.SelectedNode = fares.tv.Nodes(0).Nodes(type)
+                       OnDialog(Of frmFaresTicketBooksAdd)(Sub(f)
+                                                               f.txtFareAmount.Text = If(type = "CBD", "3.5", "7.25")
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                       fares.cmdNew.PerformClick()
+                   Next
+                   Assert.Equal({"Select a ticket type to add fares to!", "The date range entered for this fare overlaps with an existing fare!" & vbCr & "This fare will not be added!"}, UI.Messages.ToArray())
+                   Assert.Equal({"||$ 3.50"}, Rows(fares.lv))
+                   fares.lv.Items(0).Selected = True
+                   OnDialog(Of frmFaresTicketBooksAdd)(Sub(f)
+                                                           Assert.Equal("3.50", f.txtFareAmount.Text)
+                                                           f.txtStartDate.Text = Shown(Today)
+                                                           f.txtFareAmount.Text = "3.75"
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                   fares.cmdEdit.PerformClick()
+                   Assert.Equal({Shown(Today) & "||$ 3.75"}, Rows(fares.lv))
+                   fares.tv.SelectedNode = fares.tv.Nodes(0).Nodes("Gold Coast")
+                   Assert.Equal({"||$ 7.25"}, Rows(fares.lv))
+                   fares.lv.Items(0).Selected = True
+                   fares.cmdDelete.PerformClick()
+                   Assert.Equal("", Send("TicketBooks", "&SubAction=ListFares&TicketType=Gold Coast"))
+               End Sub)
+    End Sub
+
+    ' Fares > External Product Commissions: an open external product sale takes the new rate.
+    <Fact>
+    Public Sub ExternalProductCommissionReachesTheOpenSaleWindow()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "Reef Cruises", Sub(f) f.chkExternalProduct.Checked = True)
+                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   main.mnuExternalProductRecordSale.PerformClick()
+                   Dim sale = Forms.frmExternalProduct
+                   sale.comProduct.SelectedIndex = 0
+                   main.mnuExternalProductCommissions.PerformClick()
+                   Dim commissions = Forms.frmExternalCommissions
+                   Assert.Equal({"Reef Cruises|"}, Rows(commissions.lv))
+                   commissions.lv.Items(0).Selected = True
+                   For Each percent In {"101", "12.5"}
+                       OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
+                                                               f.txtPercent.Text = percent
+                                                               f.cmdOK.PerformClick()
+                                                               If f.Visible Then f.cmdCancel.PerformClick()
+                                                           End Sub)
+                       commissions.cmdEdit.PerformClick()
+                   Next
+                   Assert.Equal({"The commission cannot be more than 100%!"}, UI.Messages.ToArray())
+                   Assert.Equal({"Reef Cruises|12.50 %"}, Rows(commissions.lv))
+                   Assert.Equal("12.5 %", sale.labRate.Text)
+                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
+                                                           Assert.Equal("12.50", f.txtPercent.Text)
+                                                           f.txtPercent.Text = ""
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                   commissions.cmdEdit.PerformClick()
+                   Assert.Equal("None", sale.labRate.Text)
+                   Assert.Equal({"Reef Cruises|"}, Rows(commissions.lv))
+               End Sub)
+    End Sub
+
+    ' Travel Agents > Commissions and Commission Specials list every travel agent; a commission
+    ' reaches the nett of an open booking through the agent.
+    <Fact>
+    Public Sub AgentCommissionReachesAnOpenBooking()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim zone = NewZone(main, "1")
+                   Send("QRFares", "&QRAction=BaseAddFare&Zone=" & zone.Tag & "&AdultSingle=5&AdultReturn=9&SeniorSingle=2.5&SeniorReturn=4.5&ChildSingle=2.5&ChildReturn=4.5")
+                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   NewContact(main, "Reef Cruises", Sub(f) f.chkExternalProduct.Checked = True)
+                   main.NewReservationToolStripMenuItem.PerformClick()
+                   Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   booking.rbQRSingle.PerformClick()
+                   booking.txtAdults.Text = "2"
+                   booking.comStation.SelectedIndex = booking.comStation.Items.IndexOf("Central")
+                   booking.comTravelAgent.SelectedIndex = booking.comTravelAgent.Items.IndexOf("Sunny Tours")
+                   Assert.Equal({"10.00", "10.00"}, {booking.txtAmount.Text, booking.txtNett.Text})
+
+                   main.mnuAgentCommissions.PerformClick()
+                   Dim commissions = Forms.frmFaresCommissions
+                   Assert.Equal({"Sunny Tours|"}, Rows(commissions.lv))
+                   commissions.lv.Items(0).Selected = True
+                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
+                                                           f.txtPercent.Text = "15"
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                   commissions.cmdEdit.PerformClick()
+                   Assert.Equal({"Sunny Tours|15.00 %"}, Rows(commissions.lv))
+                   Assert.Equal({"10.00", "8.50"}, {booking.txtAmount.Text, booking.txtNett.Text})
+
+                   main.mnuAgentCommissionSpecials.PerformClick()
+                   Dim specials = Forms.frmFaresCommissionSpecials
+                   Assert.Equal({"Sunny Tours|"}, Rows(specials.lv))
+                   specials.lv.Items(0).Selected = True
+                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
+                                                           f.txtPercent.Text = "20"
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                   specials.cmdEdit.PerformClick()
+                   Assert.Equal({"Sunny Tours|20.00 %"}, Rows(specials.lv))
+                   Assert.Equal(Send("Contacts", "&ContactAction=SearchName&Contact=Sunny").Split("|"c)(0) & "|Sunny Tours|15.00", Send("TravelAgentFares", "&TAAction=ListCommissions"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IncentivesAreKeptForEachAgentWithoutOverlaps()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   NewContact(main, "Blue Sky Travel", Sub(f) f.chkTravelAgent.Checked = True)
+                   main.mnuAgentIncentives.PerformClick()
+                   Dim incentives = Forms.frmFaresIncentives
+                   Assert.Equal({"Blue Sky Travel", "Sunny Tours"}, incentives.tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+                   incentives.tv.SelectedNode = incentives.tv.Nodes(0).Nodes("Sunny Tours")
+                   For Each range In {"1/1|31/3", "31/3|30/6", "1/4|30/6"}
+                       OnDialog(Of frmFaresIncentivesAdd)(Sub(f)
+                                                              f.txtStartDate.Text = range.Split("|"c)(0)
+                                                              f.txtEndDate.Text = range.Split("|"c)(1)
+                                                              f.txtTarget.Text = "5000.00"
+                                                              f.txtRebate.Text = "2.5"
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+                       incentives.cmdNew.PerformClick()
+                   Next
+                   Dim year = Today.Year.ToString()
+                   Assert.Equal({"The date range entered for this incentive overlaps with an existing incentive!" & vbCr & "This incentive will not be added!"}, UI.Messages.ToArray())
+                   Assert.Equal({"01/01/" & year & "|31/03/" & year & "|$ 5000.00|2.5 %", "01/04/" & year & "|30/06/" & year & "|$ 5000.00|2.5 %"}, Rows(incentives.lv))
+                   incentives.lv.Items(1).Selected = True
+                   OnDialog(Of frmFaresIncentivesAdd)(Sub(f)
+                                                          Assert.Equal("5000.00", f.txtTarget.Text)
+                                                          f.txtTarget.Text = "6000.00"
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+                   incentives.cmdEdit.PerformClick()
+                   Assert.Equal("$ 6000.00", incentives.lv.Items(1).SubItems(2).Text)
+                   incentives.lv.Items(0).Selected = True
+                   incentives.cmdDelete.PerformClick()
+                   Assert.Equal({"01/04/" & year & "|30/06/" & year & "|6000.00|2.50"}, Send("TravelAgentFares", "&TAAction=ListIncentives&TravelAgent=" & incentives.tv.SelectedNode.Tag).Split(CChar(vbLf)).Select(Function(l) String.Join("|", l.Split("|"c).Skip(1).Take(4))).ToArray())
+                   Assert.Equal("1", Send("TravelAgentFares", "&TAAction=AgentIncentives").Split(CChar(vbLf))(1).Split("|"c)(2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyRebatesAreKeptByMonth()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuAgentMonthlyRebates.PerformClick()
+                   Dim rebates = Forms.frmFinanceRebates
+                   rebates.udYear.Value = 2025
+                   For Each index In {2, 3}
+                       rebates.comMonth.SelectedIndex = index
+                       rebates.txtCost.Text = (index * 100).ToString()
+                       Leave(rebates.txtCost)
+                   Next
+                   rebates.cmdOK.PerformClick()
+                   Assert.True(rebates.IsDisposed)
+                   Assert.Equal("3|2025|200.00" & vbLf & "4|2025|300.00", Send("Finance", "&SubAction=ListRebate"))
+                   main.mnuAgentMonthlyRebates.PerformClick()
+                   rebates = Forms.frmFinanceRebates
+                   rebates.udYear.Value = 2025
+                   rebates.comMonth.SelectedIndex = 3
+                   Assert.Equal("300.00", rebates.txtCost.Text)
+               End Sub)
+    End Sub
+
+    ' Travel Agents > Promo Codes: each product keeps its own code and discount for an agent.
+    <Fact>
+    Public Sub PromoCodesAreKeptForEachProduct()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   main.CBDWebFaresToolStripMenuItem.PerformClick()
+                   Dim cbd = Forms.frmTravelAgentWebCBD
+                   cbd.lv.Items(0).Selected = True
+                   For Each discount In {"", "10"}
+                       OnDialog(Of frmTravelAgentWebAdd)(Sub(f)
+                                                             f.txtPromoCode.Text = "SUNNY10"
+                                                             f.txtDiscount.Text = discount
+                                                             f.cmdOK.PerformClick()
+                                                             If f.Visible Then f.cmdCancel.PerformClick()
+                                                         End Sub)
+                       cbd.cmdEdit.PerformClick()
+                   Next
+                   Assert.Equal({"A discount has not been entered!"}, UI.Messages.ToArray())
+                   Assert.Equal({"Sunny Tours|SUNNY10|10.00 %"}, Rows(cbd.lv))
+                   main.SuburbanFaresToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Sunny Tours||"}, Rows(Forms.frmTravelAgentWebSuburban.lv))
+                   cbd.Close()
+                   main.CBDWebFaresToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Sunny Tours|SUNNY10|10.00 %"}, Rows(Forms.frmTravelAgentWebCBD.lv))
+               End Sub)
+    End Sub
+
+    ' Suburban Stations > Sliding Scale Fare: a named fare for a zone, with the agents it serves.
+    <Fact>
+    Public Sub SlidingFareServesTheAgentsLinkedToIt()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewZone(main, "1")
+                   Dim sunny = NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   Dim blue = NewContact(main, "Blue Sky Travel", Sub(f) f.chkTravelAgent.Checked = True)
+                   main.mnuSuburbanSlidingFare.PerformClick()
+                   Dim fares = Forms.frmFaresZonesSliding
+                   fares.tv.SelectedNode = fares.tv.Nodes(0).Nodes("Zone 1")
+                   OnDialog(Of frmFaresZonesSlidingAdd)(Sub(f)
+                                                            f.txtName.Text = "Groups & Families"
+                                                            For Each box In f.GroupBox1.Controls.OfType(Of TextBox)().Where(Function(b) b IsNot f.txtName)
+                                                                box.Text = "3"
+                                                            Next
+                                                            f.cmdOK.PerformClick()
+                                                            If f.Visible Then f.cmdCancel.PerformClick()
+                                                        End Sub)
+                   fares.cmdNew.PerformClick()
+                   Assert.Empty(UI.Messages)
+                   Assert.Equal("Groups & Families", fares.lv.Items(0).Text.Trim)
+                   Assert.Equal("1|1|Zone 1", Send("QRFares", "&QRAction=SlidingListZones"))
+
+                   fares.lv.Items(0).Selected = True
+                   Drop(fares, "lvTravelAgents_DragDrop", fares.lvTravelAgents, "ContactSearch|" & sunny & "|Sunny Tours|" & blue & "|Blue Sky Travel")
+                   Drop(fares, "lvTravelAgents_DragDrop", fares.lvTravelAgents, "Buckets|" & sunny & "|Sunny Tours")
+                   Assert.Equal({"Blue Sky Travel", "Sunny Tours"}, fares.lvTravelAgents.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+                   fares.lvTravelAgents.Items(0).Selected = True
+                   Raise(fares, "lvTravelAgents_KeyDown", fares.lvTravelAgents, New KeyEventArgs(Keys.Delete))
+                   Assert.Equal(sunny & "|Sunny Tours", Send("QRFares", "&QRAction=ListContacts&Fare=" & fares.lv.Items(0).Tag))
+
+                   fares.lv.Items(0).Selected = True
+                   OnDialog(Of frmFaresZonesSlidingAdd)(Sub(f)
+                                                            Assert.Equal("Groups & Families", f.txtName.Text)
+                                                            f.txtC4Return.Text = "1.50"
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+                   fares.cmdEdit.PerformClick()
+                   Assert.Equal("$ 1.50", fares.lv.Items(0).SubItems(18).Text)
+                   fares.lv.Items(0).Selected = True
+                   fares.cmdDelete.PerformClick()
+                   Assert.Equal("0|1|Zone 1", Send("QRFares", "&QRAction=SlidingListZones"))
+               End Sub)
+    End Sub
+
+    ' Tools > QR Stations > Suburban Lines and Station Classes: stations placed, renamed, unlinked.
+    <Fact>
+    Public Sub StationsArePlacedInLinesAndClasses()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuQRSuburbanLines.PerformClick()
+                   Dim lines = Forms.frmQRLines
+                   lines.cmdNewLine.PerformClick()
+                   lines.cmdNewLine.PerformClick()
+                   Dim first = lines.tv.Nodes(0).Nodes("Line 1")
+                   lines.tv.SelectedNode = first
+                   For Each station In {"Central", "Roma Street"}
+                       lines.lvAvailable.Items.Cast(Of ListViewItem).First(Function(i) i.Text = station).Selected = True
+                   Next
+                   Drop(lines, "lvLine_DragDrop", lines.lvLine, "StationsAvailable|1|Central|2|Roma Street")
+                   Assert.Equal(6, lines.lvAvailable.Items.Count)
+                   Rename(first, "Northern")
+                   Rename(lines.tv.Nodes(0).Nodes("Line 2"), "Northern")
+                   Assert.Equal("Line 2", lines.tv.Nodes(0).LastNode.Text)
+                   lines.tv.SelectedNode = first
+                   Assert.Equal({"There is already a line named Northern!"}, UI.Messages.ToArray())
+                   lines.lvLine.Items(1).Selected = True
+                   Raise(lines, "lvZone_KeyDown", lines.lvLine, New KeyEventArgs(Keys.Delete))
+                   Assert.Equal({"Central"}, lines.lvLine.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+                   Assert.Equal(first.Tag & "|Northern|1|Central", Send("QRStations", "&QRAction=ListLines").Split(CChar(vbLf))(2))
+
+                   main.mnuQRStationClasses.PerformClick()
+                   Dim classes = Forms.frmQRClasses
+                   classes.cmdNewClass.PerformClick()
+                   classes.tv.SelectedNode = classes.tv.Nodes(0).Nodes(0)
+                   classes.lvAvailable.Items(0).Selected = True
+                   Drop(classes, "lvClass_DragDrop", classes.lvClass, "StationsAvailable|4|" & classes.lvAvailable.Items(0).Text)
+                   Raise(classes, "tv_KeyDown", classes.tv, New KeyEventArgs(Keys.Delete))
+                   Assert.Equal(8, classes.lvAvailable.Items.Count)
+                   Assert.Equal(8, Send("QRStations", "&QRAction=ListClasses").Split("|"c).Length \ 2)
+               End Sub)
+    End Sub
+
+    ' Finance > Airline Transfer Fares: the fare a terminal transfer booking is priced with.
+    <Fact>
+    Public Sub AirlineTransferFaresPriceTerminalTransfers()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuAirlineTransfers.PerformClick()
+                   Dim fares = Forms.frmFaresTerminalTransfers
+                   For Each fare In {"", "15|" & Shown(Today.AddYears(-1)) & "|" & Shown(Today.AddDays(-1)), "16|" & Shown(Today) & "|", "17|" & Shown(Today.AddDays(5)) & "|"}
+                       Dim f = fare.Split("|"c)
+                       OnDialog(Of frmFaresTerminalTransfersAdd)(Sub(d)
+                                                                     d.txtFareAmount.Text = f(0)
+                                                                     If f.Length > 1 Then d.txtStartDate.Text = f(1) : d.txtEndDate.Text = f(2)
+                                                                     d.cmdOK.PerformClick()
+                                                                     If d.Visible Then d.cmdCancel.PerformClick()
+                                                                 End Sub)
+                       fares.cmdNew.PerformClick()
+                   Next
+                   Assert.Equal({"A terminal transfer fare has not been entered!", "The date range entered for this fare overlaps with an existing fare!" & vbCr & "This fare will not be added!"}, UI.Messages.ToArray())
+                   Assert.Equal({Drawing.Color.BlanchedAlmond, Drawing.Color.Azure}, fares.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.BackColor).ToArray())
+                   Assert.Equal("16.00", Send("Reservations", "&ResAction=ListFares&Product=TerminalTransferSingle&TravelAgent=None&TravelDate=" & Shown(Today)).Split(CChar(vbLf))(3))
+                   fares.lv.Items(1).Selected = True
+                   OnDialog(Of frmFaresTerminalTransfersAdd)(Sub(d)
+                                                                 Assert.Equal("16.00", d.txtFareAmount.Text)
+                                                                 d.txtFareAmount.Text = "18.00"
+                                                                 d.cmdOK.PerformClick()
+                                                             End Sub)
+                   fares.cmdEdit.PerformClick()
+                   Assert.Equal("$ 18.00", fares.lv.Items(1).SubItems(2).Text)
+                   fares.lv.Items(0).Selected = True
+                   fares.cmdDelete.PerformClick()
+                   Assert.Equal(1, Send("Finance", "&SubAction=TTListFares").Split(CChar(vbLf)).Length)
                End Sub)
     End Sub
 
