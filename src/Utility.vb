@@ -56,6 +56,8 @@ Namespace Utility.Enumerations
         Voucher = 2
         FlightTime = 3
         FlightTime2 = 4
+        ReturnDate = 5
+        ReturnDate2 = 6
     End Enum
 
 End Namespace

@@ -308,9 +308,9 @@ Partial Public Class frmTouchScreen
         trainStations.Add(labStation2)
         trainStations.Add(labStation3)
 
-        trainTimes.Add(labStation1)
-        trainTimes.Add(labStation2)
-        trainTimes.Add(labStation3)
+        trainTimes.Add(labTrain1)
+        trainTimes.Add(labTrain2)
+        trainTimes.Add(labTrain3)
 
         ' Letters A to Z come first, then ampersand, comma, full stop and quote, then digits 1 to
         ' 9 and 0. That is thirty symbol buttons followed by ten digits.

@@ -342,10 +342,13 @@ Partial Public Class frmTouchScreen
                 loadGCReturn()
                 myJourneyType = JourneyType.JalnoniaConnectReturnGoldCoast
             Case "8"
+                loadQRSingle()
                 panelQRSingle.Visible = True
             Case "9"
+                loadQRReturn()
                 panelQRReturn.Visible = True
             Case "15"
+                loadTTSingle()
                 panelTTSingle.Visible = True
             Case "16"
 
@@ -363,8 +366,10 @@ Partial Public Class frmTouchScreen
                 ' The server answers with a number. A value of 1 selects the first return panel
                 ' and any other value selects the second. A non-numeric answer makes CDbl throw.
                 If CDbl(myWeb.serverMessage) = 1 Then
+                    loadTTReturn()
                     panelTTReturn.Visible = True
                 Else
+                    loadTTReturn2()
                     panelTTReturn2.Visible = True
                 End If
                 myWeb = Nothing
@@ -451,10 +456,13 @@ Partial Public Class frmTouchScreen
                 loadGCReturn()
                 myJourneyType = JourneyType.JalnoniaConnectReturnGoldCoast
             Case "8"
+                loadQRSingle()
                 panelQRSingle.Visible = True
             Case "9"
+                loadQRReturn()
                 panelQRReturn.Visible = True
             Case "15"
+                loadTTSingle()
                 panelTTSingle.Visible = True
             Case "16"
 
@@ -470,8 +478,10 @@ Partial Public Class frmTouchScreen
                 End If
 
                 If CDbl(myWeb.serverMessage) = 1 Then
+                    loadTTReturn()
                     panelTTReturn.Visible = True
                 Else
+                    loadTTReturn2()
                     panelTTReturn2.Visible = True
                 End If
                 myWeb = Nothing

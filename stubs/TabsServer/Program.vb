@@ -14,11 +14,22 @@ Public Class Program
         {"Files", AddressOf Files.Handle},
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
-        {"Alerts", AddressOf Alerts.Handle}
+        {"Alerts", AddressOf Alerts.Handle},
+        {"Prebook", AddressOf Prebook.Handle},
+        {"DRADETO", AddressOf DRADETO.Handle},
+        {"Reservations", AddressOf Reservations.Handle},
+        {"Manifest", AddressOf Manifest.Handle},
+        {"ReservationUtils", AddressOf ReservationUtils.Handle},
+        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
+        {"QRSpecials", AddressOf QRSpecials.Handle},
+        {"Suburbs", AddressOf Suburbs.Handle},
+        {"Contacts", AddressOf Contacts.Handle},
+        {"Timetable", AddressOf Timetable.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables,
+        Prebook.Tables, Reservations.Tables, ReservationUtils.Tables, JalnoniaConnectFares.Tables, QRSpecials.Tables, Suburbs.Tables, Contacts.Tables, Timetable.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String

@@ -13,7 +13,7 @@ Public Class Request
     Default Public ReadOnly Property Item(ByVal name As String) As String
         Get
             Dim value As String = ""
-            Values.TryGetValue(name, value)
+            If Not Values.TryGetValue(name, value) Then value = ""
             Return value
         End Get
     End Property
