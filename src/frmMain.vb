@@ -16,6 +16,12 @@ Partial Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
+    ' The designer's Dispose: components holds the window's timers, which otherwise outlive it.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Friend WithEvents WelcomeMessagesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As ToolStripSeparator

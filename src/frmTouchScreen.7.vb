@@ -191,7 +191,7 @@ Partial Public Class frmTouchScreen
     Private Sub Button36_Click(sender As Object, e As EventArgs) Handles Button36.Click
         ' As frmPrebookedReturnTransfer: the return date and flight time are taken now.
         formatDate(txtReturnDate2)
-        If txtReturnDate2.Text.Length <> 10 OrElse IsDate(txtReturnDate2.Text) = False Then
+        If Not Date.TryParseExact(txtReturnDate2.Text, "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, Nothing) Then
             MsgBox("Invalid travel date entered. Dates must be in dd/mm/yyyy format!", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -263,7 +263,8 @@ Partial Public Class frmTouchScreen
         End If
         If GroupReturn.Visible And Not paxNoReturn Then
             formatDate(txtReturnDate)
-            If txtReturnDate.Text.Length <> 10 OrElse IsDate(txtReturnDate.Text) = False OrElse CDate(txtReturnDate.Text) < Today Then
+            Dim returnDate As Date
+            If Not Date.TryParseExact(txtReturnDate.Text, "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, returnDate) OrElse returnDate < Today Then
                 MsgBox("Invalid return date entered. Dates must be in dd/mm/yyyy format, today or later!", MsgBoxStyle.Exclamation)
                 txtReturnDate.Focus()
                 Exit Sub

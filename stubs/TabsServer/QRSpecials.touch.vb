@@ -16,6 +16,9 @@ Partial Public Class QRSpecials
         req.Execute("INSERT INTO bookings (bookingnumber, bookingdate, servicetype, method, partyname, adults, paymentstatus, traveldate1, station) " &
             "VALUES (@p0, @p1, '8', '4', 'Walk Up', @p2, '0', @p3, @p4)", number, DateTime.Today.ToString("yyyy-MM-dd"), req("Passengers"),
             Prebook.Stored(req("TravelDate")), special("name"))
+        ' Sold and handed over at the kiosk, so the trip is taken up already.
+        req.Execute("INSERT INTO prebook_trips (bookingnumber, trip, servicetype, traveldate, processed) VALUES (@p0, 1, '8', @p1, @p2)", number,
+            DateTime.Today.ToString("yyyy-MM-dd"), DateTime.Now.ToString("dd/MM/yyyy HH:mm"))
         Return Request.Ok(number)
     End Function
 End Class

@@ -15,12 +15,19 @@ Public Class TouchTests
         Assert.True(w.result, w.serverMessage)
     End Sub
 
-    Private Shared Function OpenKiosk() As frmTouchScreen
-        UI.LogIn().LaunchTouchscreenToolStripMenuItem1.PerformClick()
+    ' Opens the kiosk from the main window's menu; it is closed after the body, pass or fail, as
+    ' the test's other forms are.
+    Private Shared Sub WithKiosk(ByVal main As frmMain, ByVal body As Action(Of frmTouchScreen))
+        main.LaunchTouchscreenToolStripMenuItem1.PerformClick()
         Dim kiosk = Global.TABS.My.MyProject.Forms.frmTouchScreen
-        UI.WaitFor(Function() kiosk.Visible)
-        Return kiosk
-    End Function
+        Try
+            UI.WaitFor(Function() kiosk.Visible)
+            body(kiosk)
+        Finally
+            ' Mono leaves the kiosk out of Application.OpenForms.
+            kiosk.Dispose()
+        End Try
+    End Sub
 
     Private Shared Sub Keypad(ByVal kiosk As frmTouchScreen, ByVal prefix As String, ByVal digits As String)
         For Each d In digits
@@ -31,45 +38,161 @@ Public Class TouchTests
     <Fact>
     Public Sub PendingBookingIsTakenUpProcessedAndPrinted()
         UI.Run(Sub()
-                   UI.LogIn()
+                   Dim main = UI.LogIn()
                    SaveBooking("200001", 8, "Smith Party", "14:05")
                    SaveBooking("200002", 15, "Jones Party")
-                   Dim kiosk = OpenKiosk()
-                   ' Bookings without a time come first.
-                   Assert.Equal("Jones Party", kiosk.labStartName1.Text)
-                   Assert.Equal("Single QR Suburban", kiosk.cmdStartPB2.Text)
-                   Assert.False(kiosk.cmdStartPB3.Visible)
-                   kiosk.cmdStartPB2.PerformClick()
-                   Assert.True(kiosk.panelQRSingle.Visible)
-                   Assert.Equal("Roma Street", kiosk.labQRStation.Text)
-                   Assert.Equal("Paid $ 40.00", kiosk.labQRPayment.Text)
-                   ' No OC ticket number: refused, the panel stays.
-                   kiosk.Button23.PerformClick()
-                   Assert.Contains("An OC ticket number for this booking has not been entered!", UI.Messages)
-                   Assert.True(kiosk.panelQRSingle.Visible)
-                   Keypad(kiosk, "cmdOCSQR", "4711")
-                   kiosk.Button23.PerformClick()
-                   Assert.True(kiosk.panelStart.Visible)
-                   ' Processed trips leave the list.
-                   Assert.Equal("Jones Party", kiosk.labStartName1.Text)
-                   Assert.False(kiosk.cmdStartPB2.Visible)
+                   WithKiosk(main, Sub(kiosk)
+                       ' Bookings without a time come first.
+                       Assert.Equal("Jones Party", kiosk.labStartName1.Text)
+                       Assert.Equal("Single QR Suburban", kiosk.cmdStartPB2.Text)
+                       Assert.False(kiosk.cmdStartPB3.Visible)
+                       kiosk.cmdStartPB2.PerformClick()
+                       Assert.True(kiosk.panelQRSingle.Visible)
+                       Assert.Equal("Roma Street", kiosk.labQRStation.Text)
+                       Assert.Equal("Paid $ 40.00", kiosk.labQRPayment.Text)
+                       ' No OC ticket number: refused, the panel stays.
+                       kiosk.Button23.PerformClick()
+                       Assert.Contains("An OC ticket number for this booking has not been entered!", UI.Messages)
+                       Assert.True(kiosk.panelQRSingle.Visible)
+                       Keypad(kiosk, "cmdOCSQR", "4711")
+                       kiosk.Button23.PerformClick()
+                       Assert.True(kiosk.panelStart.Visible)
+                       ' Processed trips leave the list.
+                       Assert.Equal("Jones Party", kiosk.labStartName1.Text)
+                       Assert.False(kiosk.cmdStartPB2.Visible)
+                   End Sub)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub PendingBookingsArePagedByTen()
         UI.Run(Sub()
-                   UI.LogIn()
+                   Dim main = UI.LogIn()
                    For n = 1 To 12
                        SaveBooking((300000 + n).ToString, 15, "Party " & n, (10 + n).ToString & ":00")
                    Next
-                   Dim kiosk = OpenKiosk()
-                   Assert.True(kiosk.cmdMorePrebooked.Visible)
-                   Assert.False(kiosk.cmdPreviousPrebooked.Visible)
-                   kiosk.cmdMorePrebooked.PerformClick()
-                   Assert.Equal("Party 11", kiosk.labStartName1.Text)
-                   Assert.False(kiosk.cmdStartPB3.Visible)
-                   Assert.True(kiosk.cmdPreviousPrebooked.Visible)
+                   WithKiosk(main, Sub(kiosk)
+                       Assert.True(kiosk.cmdMorePrebooked.Visible)
+                       Assert.False(kiosk.cmdPreviousPrebooked.Visible)
+                       kiosk.cmdMorePrebooked.PerformClick()
+                       Assert.Equal("Party 11", kiosk.labStartName1.Text)
+                       Assert.False(kiosk.cmdStartPB3.Visible)
+                       Assert.True(kiosk.cmdPreviousPrebooked.Visible)
+                   End Sub)
+               End Sub)
+    End Sub
+
+    Private Shared Function Ask(ByVal action As String, ByVal args As String) As String
+        Dim w As New Web
+        w.Action = action
+        w.ExtraArgs = args
+        w.ConnectToWebServer()
+        Assert.True(w.result, w.serverMessage)
+        Return w.serverMessage
+    End Function
+
+    <Fact>
+    Public Sub ReturnAirportTripGoesThroughEveryStepToProcess()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   SaveBooking("200003", 2, "Brown Family", "09:15", Today.AddDays(3).ToString("dd/MM/yyyy"), fare:="90.00", paid:="90.00")
+                   WithKiosk(main, Sub(kiosk)
+                       kiosk.cmdStartPB1.PerformClick()
+                       Assert.True(kiosk.panelPartyName.Visible)
+                       Assert.Equal("Brown Family", kiosk.txtMeetAndGreet.Text)
+                       kiosk.Button51.PerformClick()
+                       Assert.True(kiosk.panelPax.Visible)
+                       ' No return flight time yet: refused.
+                       kiosk.Button8.PerformClick()
+                       Assert.Contains("Invalid flight time entered. Times must be in HH:MM format!", UI.Messages)
+                       Keypad(kiosk, "cmdTravel", "1430")
+                       Assert.Equal("14:30", kiosk.txtFlightTime.Text)
+                       UI.Dialogs(GetType(frmTouchScreenSeats)) = Sub(f)
+                                                                       Dim seats = CType(f, frmTouchScreenSeats)
+                                                                       seats.cmdChildrenOld1.PerformClick()
+                                                                       seats.cmdOK.PerformClick()
+                                                                   End Sub
+                       kiosk.Button8.PerformClick()
+                       Assert.True(kiosk.panelAccommodation.Visible)
+                       kiosk.cmdAccomNext.PerformClick()
+                       Assert.True(kiosk.panelLuggage.Visible)
+                       kiosk.Button17.PerformClick()
+                       Assert.Contains("Luggage details have not been entered!", UI.Messages)
+                       kiosk.cmdLL2.PerformClick()
+                       kiosk.Button17.PerformClick()
+                       Assert.True(kiosk.panelConfirmation.Visible)
+                       Assert.Equal("2 Large", kiosk.labDRADETOLuggage.Text)
+                       Assert.Equal("Hotel One", kiosk.labConAccommodation.Text)
+                       Keypad(kiosk, "cmdOCAC", "99")
+                       kiosk.Button20.PerformClick()
+                       Assert.True(kiosk.panelStart.Visible)
+                       Assert.False(kiosk.cmdStartPB1.Visible)
+                       ' The return flight time entered at the kiosk is kept with the booking.
+                       Assert.Equal("14:30", Ask("Prebook", "&SubAction=DRADETOConfirm&BookingNumber=200003").Split(vbLf)(20))
+                   End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ETicketTripsAreScannedOnce()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   SaveBooking("200004", 33, "Green Party", returnDate:=Today.AddDays(1).ToString("dd/MM/yyyy"))
+                   WithKiosk(main, Sub(kiosk)
+                       kiosk.Button31.PerformClick()
+                       kiosk.Button32.PerformClick()
+                       Assert.Contains("A booking number has not been entered!", UI.Messages)
+                       Keypad(kiosk, "cmdScan", "200004")
+                       kiosk.Button32.PerformClick()
+                       Assert.Equal("Green Party", kiosk.labScanPartyName2.Text)
+                       Assert.Equal("No", kiosk.labScanTrip1Scan2.Text)
+                       kiosk.cmdScanTrip1.PerformClick()
+                       Assert.False(kiosk.cmdScanTrip1.Enabled)
+                       Assert.NotEqual("No", kiosk.labScanTrip1Scan2.Text)
+                       kiosk.cmdScanNoTicket.PerformClick()
+                       Assert.False(kiosk.cmdScanTrip2.Enabled)
+                       Assert.False(kiosk.cmdScanNoTicket.Enabled)
+                   End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PostcodesAndCountriesAreCaptured()
+        UI.Run(Sub()
+                   WithKiosk(UI.LogIn(), Sub(kiosk)
+                       kiosk.Button22.PerformClick()
+                       kiosk.cmdPostCodeGoldCoast.PerformClick()
+                       Keypad(kiosk, "cmdPost", "42")
+                       kiosk.cmdSavePostcode.PerformClick()
+                       Assert.Contains("Enter a four digit postcode, or select the customer's country!", UI.Messages)
+                       Keypad(kiosk, "cmdPost", "17")
+                       kiosk.cmdSavePostcode.PerformClick()
+                       kiosk.cmdPCJapan.PerformClick()
+                       kiosk.cmdSavePostcode.PerformClick()
+                       Dim captures = Ask("ReservationUtils", "&SubAction=ListPostcodes&CaptureDate=" & Today.ToString("dd/MM/yyyy")).Split(vbLf)
+                       Assert.Equal({"4217|Australia|1", "|Japan|1"}, captures.Select(Function(c) c.Substring(c.IndexOf("|") + 1)).ToArray())
+                   End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QRSpecialIsSoldAtTheKiosk()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Ask("QRSpecials", "&SubAction=Add&Name=Family Day Out&StartDate=&EndDate=")
+                   WithKiosk(main, Sub(kiosk)
+                       Assert.Equal("Family Day Out", kiosk.cmdQRSpecial1.Text)
+                       UI.Dialogs(GetType(frmTouchScreenSpecials)) = Sub(f)
+                                                                          Dim sale = CType(f, frmTouchScreenSpecials)
+                                                                          sale.cmdOK.PerformClick()
+                                                                          sale.cmdPax3.PerformClick()
+                                                                          sale.cmdOK.PerformClick()
+                                                                      End Sub
+                       kiosk.cmdQRSpecial1.PerformClick()
+                       Assert.Contains("The number of passengers has not been selected!", UI.Messages)
+                       Dim sold = Ask("Manifest", "&SubAction=Load&ManifestDate=" & Today.ToString("dd/MM/yyyy") & "&ManifestMode=0").Split("|"c)
+                       Assert.Equal({"8", "Walk Up", "3", "Yes"}, {sold(3), sold(4), sold(7), sold(10)})
+                   End Sub)
                End Sub)
     End Sub
 End Class
