@@ -333,7 +333,7 @@ Partial Public Class frmTouchScreen
 
     End Sub
 
-    Private Sub Button50_Click(sender As Object, e As EventArgs) Handles Button50.Click
+    Private Sub Button50_Click(sender As Object, e As EventArgs) Handles Button50.Click, Button14.Click, Button15.Click, Button19.Click, Button71.Click
 
         restartSheet()
 

@@ -344,6 +344,7 @@ Partial Public Class frmTouchScreen
     ''' taken.
     ''' </summary>
     Private Sub convert_Click(sender As Object, e As EventArgs) Handles cmdConvertSingle1.Click, cmdConvertSingle2.Click, cmdConvertSingle3.Click, cmdConvertSingle4.Click, cmdConvertReturn1.Click, cmdConvertReturn2.Click, cmdConvertReturn3.Click, cmdConvertReturn4.Click
+        panelPax.Visible = False
         panelAccommodation.Visible = False
         panelLuggage.Visible = False
         panelConfirmation.Visible = False
@@ -385,7 +386,9 @@ Partial Public Class frmTouchScreen
     End Sub
 
     Private Sub Button35_Click(sender As Object, e As EventArgs) Handles Button35.Click
+        ' The suburb is chosen again, on the address page.
         txtPrivateAddress.Text = ""
+        accommodationSuburb = ""
         panelAccommodation.Visible = False
         panelPrivateAddress.Visible = True
     End Sub

@@ -17,7 +17,7 @@ Public Class Prebook
             Case "DRADETOConfirm"
                 Return Request.Ok(String.Join(vbLf, b("bookingnumber"), b("servicetype"), Shown(b("traveldate1")), PaymentText(b),
                     b("servicetype"), "1", "2", b("partyname"), b("adults"), b("children"), b("infants"), b("concession"), b("mobile"),
-                    b("passengercomments"), Voucher(b), "$ " & Money(b("fare")), Money(Owing(b)), Shown(b("traveldate2")), b("terminal2"),
+                    b("passengercomments"), b("voucher"), "$ " & Money(b("fare")), Money(Owing(b)), Shown(b("traveldate2")), b("terminal2"),
                     b("flightnumber2"), b("flighttime2"), b("accommodation1"), b("address1"), b("address2"), b("suburb1"),
                     b("accommodation2"), b("address3"), b("address4"), b("suburb2"), Money(b("amount"))))
             Case "ATCGCConfirm"

@@ -4,11 +4,12 @@ Public Class TouchTests
 
     ' A booking as the reservation form saves it, travelling today.
     Private Shared Sub SaveBooking(ByVal number As String, ByVal service As Integer, ByVal party As String, Optional ByVal flightTime As String = "",
-                                   Optional ByVal returnDate As String = "", Optional ByVal fare As String = "40.00", Optional ByVal paid As String = "40.00")
+                                   Optional ByVal returnDate As String = "", Optional ByVal fare As String = "40.00", Optional ByVal paid As String = "40.00",
+                                   Optional ByVal firstDate As String = Nothing)
         Dim w As New Web
         w.Action = "Reservations"
         w.ExtraArgs = "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&PartyName=" & party &
-            "&Adults=2&Children=1&Infants=0&PaymentStatus=0&Amount=" & paid & "&Fare=" & fare & "&TravelDate1=" & Today.ToString("dd/MM/yyyy") &
+            "&Adults=2&Children=1&Infants=0&PaymentStatus=0&Amount=" & paid & "&Fare=" & fare & "&TravelDate1=" & If(firstDate, Today.ToString("dd/MM/yyyy")) &
             "&Terminal1=D&FlightNumber1=QF1&FlightTime1=" & flightTime & "&TravelDate2=" & returnDate & "&Terminal2=D&Station=Roma Street" &
             "&Accommodation1=Hotel One&Address1=1 Main Street&Suburb1=Surfers"
         w.ConnectToWebServer()
@@ -193,6 +194,89 @@ Public Class TouchTests
                        Dim sold = Ask("Manifest", "&SubAction=Load&ManifestDate=" & Today.ToString("dd/MM/yyyy") & "&ManifestMode=0").Split("|"c)
                        Assert.Equal({"8", "Walk Up", "3", "Yes"}, {sold(3), sold(4), sold(7), sold(10)})
                    End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GoldCoastReturnTakesLuggageAndTheOCTicket()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   SaveBooking("200005", 3, "Coast Party", returnDate:=Today.ToString("dd/MM/yyyy"), firstDate:=Today.AddDays(-2).ToString("dd/MM/yyyy"))
+                   WithKiosk(main, Sub(kiosk)
+                                       kiosk.cmdStartPB1.PerformClick()
+                                       Assert.True(kiosk.panelLuggage.Visible)
+                                       Assert.Equal("Coast Party", kiosk.txtMeetAndGreet.Text)
+                                       kiosk.cmdLS1.PerformClick()
+                                       kiosk.Button17.PerformClick()
+                                       Assert.Equal("1 Small", kiosk.labDRADETOLuggage.Text)
+                                       kiosk.Button20.PerformClick()
+                                       Assert.Contains("An OC ticket number for this booking has not been entered!", UI.Messages)
+                                       Keypad(kiosk, "cmdOCAC", "5")
+                                       kiosk.Button20.PerformClick()
+                                       Assert.False(kiosk.cmdStartPB1.Visible)
+                                   End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpgradeTurnsASingleQRTicketIntoAReturn()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   SaveBooking("200006", 8, "Hill Party", "10:00")
+                   SaveBooking("200007", 9, "Lake Party", "11:00")
+                   WithKiosk(main, Sub(kiosk)
+                                       ' A return QR ticket from a station outside the Gold Coast has no upgrade.
+                                       kiosk.cmdUpgrade2.PerformClick()
+                                       Assert.Contains("This service type can not be upgraded", UI.Messages)
+                                       Assert.False(kiosk.cmdUpgrade2.Visible)
+                                       UI.Dialogs(GetType(frmTouchUpgrade)) = Sub(f)
+                                                                                 Dim upgrade = CType(f, frmTouchUpgrade)
+                                                                                 upgrade.cmdQRReturn.PerformClick()
+                                                                                 upgrade.cmdOK.PerformClick()
+                                                                             End Sub
+                                       kiosk.cmdUpgrade1.PerformClick()
+                                       Assert.True(kiosk.panelQRReturn.Visible)
+                                       Assert.Equal("Hill Party", kiosk.labQRRPartyName.Text)
+                                       Keypad(kiosk, "cmdOCRQR", "77")
+                                       kiosk.Button29.PerformClick()
+                                       Assert.Equal("Lake Party", kiosk.labStartName1.Text)
+                                       Assert.False(kiosk.cmdStartPB2.Visible)
+                                   End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrivateAddressIsTypedAndItsSuburbPickedByLetter()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Ask("Suburbs", "&SuburbAction=Add&Suburb=Kenmore&Zone=2")
+                   Ask("Suburbs", "&SuburbAction=Add&Suburb=Ashgrove&Zone=2")
+                   SaveBooking("200008", 0, "Kent Party", "10:00")
+                   WithKiosk(main, Sub(kiosk)
+                                       kiosk.cmdStartPB1.PerformClick()
+                                       kiosk.Button51.PerformClick()
+                                       UI.Dialogs(GetType(frmTouchScreenSeats)) = Sub(f)
+                                                                                       CType(f, frmTouchScreenSeats).cmdChildrenOld1.PerformClick()
+                                                                                       CType(f, frmTouchScreenSeats).cmdOK.PerformClick()
+                                                                                   End Sub
+                                       kiosk.Button8.PerformClick()
+                                       kiosk.Button35.PerformClick()
+                                       Keypad(kiosk, "cmdPA", "12")
+                                       kiosk.cmdPASpace.PerformClick()
+                                       Keypad(kiosk, "cmdPA", "KING")
+                                       kiosk.cmdPAStreet.PerformClick()
+                                       Assert.Equal("12 King Street", kiosk.txtPrivateAddress.Text)
+                                       kiosk.Button70.PerformClick()
+                                       Assert.Contains("A suburb has not been selected!", UI.Messages)
+                                       kiosk.cmdPASubLetter4.PerformClick()
+                                       Assert.Equal("Kenmore", kiosk.cmdPASuburb0.Text)
+                                       Assert.False(kiosk.cmdPASuburb1.Visible)
+                                       kiosk.cmdPASuburb0.PerformClick()
+                                       kiosk.Button70.PerformClick()
+                                       Assert.True(kiosk.panelLuggage.Visible)
+                                       Assert.Equal("12 King Street", kiosk.labNotificationAddress.Text)
+                                       Assert.Equal("Kenmore", kiosk.labNotificationSuburb.Text)
+                                   End Sub)
                End Sub)
     End Sub
 End Class
