@@ -16,9 +16,12 @@ Partial Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
-    ' The designer's Dispose: components holds the window's timers, which otherwise outlive it.
+    ' The timers and the tray icon stop with the window (after Swap User, say).
+    <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 

@@ -1,20 +1,45 @@
-' Action=Manifest: the resv part's Action. Until it lands, this holds only Load, the day's bookings
-' as the manifest and the kiosk read them.
-Public Class Manifest
+' Action=Manifest: the day's trips of the active bookings (Reservations.vb's bookings and trips)
+' for the online manifest and the voucher arrivals, and the pictures shown in rotation with it.
+Partial Public Class Manifest
+    Public Const Tables As String =
+        "CREATE TABLE IF NOT EXISTS manifestpictures (description TEXT PRIMARY KEY, path TEXT NOT NULL);"
+
     Public Shared Function Handle(ByVal req As Request) As String
+        ' Descriptions come with "&" sent as "|"; the path as the client sends it, "\" as "|".
+        Dim picture = req("Picture").Replace("|", "&")
         Select Case req("SubAction")
             Case "Load"
-                ' Booking|date|terminal|service|party|voucher|flight|pax|time|transfer|processed, one line
-                ' for each trip on the day: the first trip, or the return.
-                Dim day = Prebook.Stored(req("ManifestDate"))
-                Dim rows = req.Query("SELECT b.bookingnumber, t.trip, b.servicetype, b.partyname, b.voucher, b.adults, b.children, b.infants, " &
-                    "CASE t.trip WHEN 1 THEN b.terminal1 ELSE b.terminal2 END, CASE t.trip WHEN 1 THEN b.flightnumber1 ELSE b.flightnumber2 END, " &
-                    "CASE t.trip WHEN 1 THEN b.flighttime1 ELSE b.flighttime2 END, IFNULL(p.processed, '') " &
-                    "FROM bookings b JOIN (SELECT 1 AS trip UNION SELECT 2) t ON (t.trip = 1 AND b.traveldate1 = @p0) OR (t.trip = 2 AND b.traveldate2 = @p0) " &
-                    "LEFT JOIN prebook_trips p ON p.bookingnumber = b.bookingnumber AND p.trip = t.trip WHERE b.paymentstatus <> '5' ORDER BY b.bookingnumber", day)
-                Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) String.Join("|", r(0), req("ManifestDate"), r(8), r(2), r(3), If(r(4).ToString() = "", "None", r(4)),
-                    r(9), Val(r(5).ToString()) + Val(r(6).ToString()) + Val(r(7).ToString()), r(10), "N", If(r(11).ToString() = "", "No", "Yes")))))
+                Return Request.Ok(String.Join(vbLf, Trips(req).Select(Function(r) String.Join("|", r))))
+            Case "ListPictures"
+                Return Request.Ok(String.Join(vbLf, req.Query("SELECT description FROM manifestpictures ORDER BY description").Select(Function(r) r(0).ToString())))
+            Case "AddPicture"
+                If req.Query("SELECT 1 FROM manifestpictures WHERE description = @p0", picture).Count > 0 Then Return Request.Failed("A picture with this description already exists!")
+                req.Execute("INSERT INTO manifestpictures (description, path) VALUES (@p0, @p1)", picture, req("ImagePath"))
+                Return Request.Ok("")
+            Case "DeletePicture"
+                req.Execute("DELETE FROM manifestpictures WHERE description = @p0", picture)
+                Return Request.Ok("")
+            Case "ShowPicture"
+                Dim rows = req.Query("SELECT path FROM manifestpictures WHERE description = @p0", picture)
+                If rows.Count = 0 Then Return Request.Failed("This picture is no longer in the rotation!")
+                Return Request.Ok(rows(0)(0).ToString())
         End Select
         Return Request.Failed("Unknown Manifest sub-action " & req("SubAction"))
+    End Function
+
+    ' Each trip on ManifestDate: number|leg|travel agent|service|party name|voucher|flight|pax|
+    ' flight time|terminal transfer (Y/N)|taken (Yes/No). ManifestMode is frmReservationManifestDisplay's
+    ' choice: 0 all, 1 domestic, 2 QANTAS, 3 Virgin Blue, 4 JetStar, 5 no flight given, 6 international.
+    Private Shared Function Trips(ByVal req As Request) As List(Of Object())
+        Dim filter = {"", "AND t.terminal = 'D'", "AND upper(t.flightnumber) LIKE 'QF%'",
+            "AND (upper(t.flightnumber) LIKE 'DJ%' OR upper(t.flightnumber) LIKE 'VA%')", "AND upper(t.flightnumber) LIKE 'JQ%'",
+            "AND t.flightnumber = ''", "AND t.terminal = 'I'"}
+        Dim mode As Integer
+        Integer.TryParse(req("ManifestMode"), mode)
+        Return req.Query("SELECT b.id, t.leg, b.travelagent, b.servicetype, b.partyname, b.voucher, t.flightnumber, " &
+            "ifnull(b.adults, 0) + ifnull(b.children, 0) + ifnull(b.concession, 0) + ifnull(b.infants, 0), t.flighttime, " &
+            "CASE WHEN b.servicetype IN (15, 16) THEN 'Y' ELSE 'N' END, CASE t.taken WHEN 'Y' THEN 'Yes' ELSE 'No' END " &
+            "FROM trips t JOIN bookings b ON b.id = t.bookingid WHERE b.active = 'Y' AND t.traveldate = @p0 " &
+            If(mode > 0 AndAlso mode < filter.Length, filter(mode), "") & " ORDER BY t.flighttime, b.id", ReservationUtils.Stored(req("ManifestDate")))
     End Function
 End Class

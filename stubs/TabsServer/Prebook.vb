@@ -1,6 +1,7 @@
-' Action=Prebook: the touch-screen kiosk takes up the day's pre-booked parties. It reads the booking
-' part's bookings and keeps what the kiosk adds to each trip (OC ticket, luggage, train, upgrade,
-' scans) in prebook_trips, one row a booking and trip (1 out, 2 back).
+' Action=Prebook: the touch-screen kiosk takes up the day's pre-booked parties. It reads and updates
+' Reservations.vb's bookings and trips (a trip taken up is taken = 'Y', an upgrade paid a type 1
+' transaction) and keeps what the kiosk adds to each trip (OC ticket, luggage, train, scans) in
+' prebook_trips, one row a booking and trip (1 out, 2 back).
 Public Class Prebook
     Public Const Tables As String =
         "CREATE TABLE IF NOT EXISTS prebook_trips (id INTEGER PRIMARY KEY, bookingnumber TEXT NOT NULL, trip INTEGER NOT NULL, " &
@@ -48,18 +49,26 @@ Public Class Prebook
             Case "QRRProcess"
                 Return Process(req, b, 1, Number(req("UpgradeCost")), "")
             Case "TTRProcess"
-                req.Execute("UPDATE bookings SET partyname = @p0, adults = @p1, children = @p2, traveldate2 = @p3, terminal2 = @p4, flightnumber2 = @p5, " &
-                    "flighttime2 = @p6, passengercomments = @p7 WHERE bookingnumber = @p8", req("PartyName").Replace("|", "&"), req("Adults"),
-                    req("Children"), Stored(req("TravelDate2")), req("Terminal2"), req("FlightNumber2"), req("FlightTime2"),
-                    req("Comments").Replace("|", "&"), b("bookingnumber"))
+                req.Execute("UPDATE bookings SET partyname = @p0, adults = @p1, children = @p2, passengercomments = @p3 WHERE id = @p4",
+                    req("PartyName").Replace("|", "&"), Val(req("Adults")), Val(req("Children")), req("Comments").Replace("|", "&"), b("bookingnumber"))
+                req.Execute("UPDATE trips SET traveldate = @p0, terminal = @p1, flightnumber = @p2, flighttime = @p3 WHERE bookingid = @p4 AND leg = 2",
+                    Stored(req("TravelDate2")), req("Terminal2"), req("FlightNumber2"), req("FlightTime2"), b("bookingnumber"))
                 Return Process(req, b, 1, Number(req("UpgradeCost")), "")
             Case "DRADETOProcess"
+                ' A sale converted to a single drops its return; one converted to a return gets it.
                 req.Execute("UPDATE bookings SET servicetype = @p0, partyname = @p1, mobile = @p2, adults = @p3, children = @p4, infants = @p5, " &
-                    "traveldate2 = @p6, terminal2 = @p7, flighttime2 = @p8, accommodation1 = @p9, address1 = @p10, address2 = '', suburb1 = @p11, " &
-                    "passengercomments = @p12 WHERE bookingnumber = @p13", req("ServiceType"), req("PartyName").Replace("|", "&"), req("Mobile"),
-                    req("Adults"), req("Children"), req("Infants"), Stored(req("ReturnDate")), req("Terminal2"), req("FlightTime2"),
-                    req("Accommodation").Replace("|", "&"), req("Address").Replace("|", "&"), req("Suburb").Replace("|", "&"),
-                    req("Comments").Replace("|", "&"), b("bookingnumber"))
+                    "passengercomments = @p6 WHERE id = @p7", Val(req("ServiceType")), req("PartyName").Replace("|", "&"), req("Mobile"),
+                    Val(req("Adults")), Val(req("Children")), Val(req("Infants")), req("Comments").Replace("|", "&"), b("bookingnumber"))
+                req.Execute("UPDATE trips SET accommodation = @p0, address1 = @p1, address2 = '', suburb = @p2 WHERE bookingid = @p3 AND leg = 1",
+                    req("Accommodation").Replace("|", "&"), req("Address").Replace("|", "&"), req("Suburb").Replace("|", "&"), b("bookingnumber"))
+                If Reservations.ReturnServices.Contains(CInt(Val(req("ServiceType")))) AndAlso Stored(req("ReturnDate")) <> "" Then
+                    req.Execute("INSERT OR IGNORE INTO trips (bookingid, leg) VALUES (@p0, 2)", b("bookingnumber"))
+                    req.Execute("UPDATE trips SET traveldate = @p0, terminal = @p1, flighttime = @p2, accommodation = @p3, address1 = @p4, address2 = '', " &
+                        "suburb = @p5 WHERE bookingid = @p6 AND leg = 2 AND taken = 'N'", Stored(req("ReturnDate")), If(req("Terminal2") = "I", "I", "D"),
+                        req("FlightTime2"), req("Accommodation").Replace("|", "&"), req("Address").Replace("|", "&"), req("Suburb").Replace("|", "&"), b("bookingnumber"))
+                Else
+                    req.Execute("DELETE FROM trips WHERE bookingid = @p0 AND leg = 2 AND taken = 'N'", b("bookingnumber"))
+                End If
                 Return Process(req, b, 1, Number(req("UpgradeCost")), LuggageOf(req))
             Case "ATCGCProcess"
                 Return Process(req, b, 2, 0, LuggageOf(req))
@@ -86,15 +95,17 @@ Public Class Prebook
     ' Marks one trip taken up at the kiosk; a trip is processed once.
     Private Shared Function Process(ByVal req As Request, ByVal b As Dictionary(Of String, String), ByVal tripNumber As Integer, ByVal upgrade As Double, ByVal luggage As String) As String
         If req("OC") = "" Then Return Request.Failed("An OC ticket number for this booking has not been entered!")
-        Dim row = Trip(req, b("bookingnumber"), tripNumber)
-        If row IsNot Nothing AndAlso row("processed") <> "" Then Return Request.Failed("Booking " & b("bookingnumber") & " was processed at " & row("processed") & "!")
+        If b("taken" & tripNumber) <> "N" Then Return Request.Failed("Trip " & tripNumber & " of booking " & b("bookingnumber") & " has been taken already!")
         req.Execute("INSERT OR IGNORE INTO prebook_trips (bookingnumber, trip) VALUES (@p0, @p1)", b("bookingnumber"), tripNumber)
         req.Execute("UPDATE prebook_trips SET servicetype = @p0, traveldate = @p1, processed = @p2, octicket = @p3, upgradecost = @p4, luggage = @p5, " &
             "train = @p6, driverinstructions = @p7 WHERE bookingnumber = @p8 AND trip = @p9", If(req("ServiceType") = "", b("servicetype"), req("ServiceType")),
             DateTime.Today.ToString("yyyy-MM-dd"), DateTime.Now.ToString("dd/MM/yyyy HH:mm"), req("OC"), upgrade, luggage, req("TrainID"),
             req("DriverInstructions").Replace("|", "&"), b("bookingnumber"), tripNumber)
-        ' What the kiosk collects is paid on the booking.
-        If upgrade > 0 Then req.Execute("UPDATE bookings SET amount = amount + @p0, fare = MAX(fare, amount + @p0) WHERE bookingnumber = @p1", upgrade, b("bookingnumber"))
+        req.Execute("UPDATE trips SET taken = 'Y' WHERE bookingid = @p0 AND leg = @p1", b("bookingnumber"), tripNumber)
+        ' What the kiosk collects is an upgrade transaction on the booking.
+        If upgrade > 0 Then req.Execute("INSERT INTO transactions (bookingid, transdate, transtime, type, amount, userid) VALUES (@p0, @p1, @p2, 1, @p3, @p4)",
+            b("bookingnumber"), DateTime.Today.ToString("yyyy-MM-dd"), DateTime.Now.ToString("HH:mm"), upgrade, Login.UserID(req))
+        Reservations.AddHistory(req, b("bookingnumber"), "Trip " & tripNumber & " taken up at the touch screen, OC ticket " & req("OC"))
         Return Request.Ok(b("bookingnumber"))
     End Function
 
@@ -104,8 +115,21 @@ Public Class Prebook
             {"Surfboards", "GolfClubs", "FishingRods", "Pushbikes", "Prams", "Wheelchairs"}.Select(Function(n) If(req(n) = "" Or req(n) = "0", "N", req(n)))))
     End Function
 
+    ' The active booking with its trips, by the names frmReservation sends them under: traveldate1,
+    ' suburb2, address3 (the return's first address line), taken1 ... Nothing when there is none.
     Public Shared Function Booking(ByVal req As Request, ByVal number As String) As Dictionary(Of String, String)
-        Return Row(req, "SELECT * FROM bookings WHERE bookingnumber = @p0", number)
+        Dim b = Row(req, "SELECT id AS bookingnumber, * FROM bookings WHERE id = @p0 AND active = 'Y'", number)
+        If b Is Nothing Then Return Nothing
+        For leg = 1 To 2
+            Dim t = Row(req, "SELECT * FROM trips WHERE bookingid = @p0 AND leg = @p1", number, leg)
+            For Each name In {"traveldate", "terminal", "flightnumber", "flighttime", "accommodation", "suburb", "taken"}
+                b(name & leg) = If(t Is Nothing, "", t(name))
+            Next
+            b("address" & (leg * 2 - 1)) = If(t Is Nothing, "", t("address1"))
+            b("address" & (leg * 2)) = If(t Is Nothing, "", t("address2"))
+            If leg = 1 Then b("station") = If(t Is Nothing, "", t("station"))
+        Next
+        Return b
     End Function
 
     Private Shared Function Trip(ByVal req As Request, ByVal number As String, ByVal tripNumber As Integer) As Dictionary(Of String, String)

@@ -1,24 +1,21 @@
-' The kiosk's QR specials: those in force today, and a sale of one.
+' Action=QRSpecials, the kiosk's sale (frmTouchScreenSpecials): a walk-up booking (Reservations.vb)
+' of a special in force, its one trip taken there and then.
 Partial Public Class QRSpecials
-    ' id|name, one special a line.
-    Public Shared Function Touch(ByVal req As Request) As String
-        Dim rows = req.Query("SELECT id, name FROM qrspecials WHERE (startdate = '' OR startdate <= @p0) AND (enddate = '' OR enddate >= @p0) ORDER BY id",
-            DateTime.Today.ToString("yyyy-MM-dd"))
-        Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) r(0) & "|" & r(1))))
-    End Function
-
-    ' A walk-up booking of the special for the day, paid at the kiosk; the reply is its number.
     Public Shared Function TouchSale(ByVal req As Request) As String
-        Dim special = Prebook.Row(req, "SELECT name FROM qrspecials WHERE id = @p0", req("SpecialID"))
-        If special Is Nothing Then Return Request.Failed("The special was not found!")
+        Dim special = req.Query("SELECT Name FROM qr_specials WHERE id = @p0 AND " & QRFares.InForce & " = 'Y'", req("SpecialID"))
+        If special.Count = 0 Then Return Request.Failed("This special is no longer offered!")
         If Val(req("Passengers")) < 1 Then Return Request.Failed("The number of passengers has not been selected!")
-        Dim number = Reservations.NextNumber(req)
-        req.Execute("INSERT INTO bookings (bookingnumber, bookingdate, servicetype, method, partyname, adults, paymentstatus, traveldate1, station) " &
-            "VALUES (@p0, @p1, '8', '4', 'Walk Up', @p2, '0', @p3, @p4)", number, DateTime.Today.ToString("yyyy-MM-dd"), req("Passengers"),
-            Prebook.Stored(req("TravelDate")), special("name"))
-        ' Sold and handed over at the kiosk, so the trip is taken up already.
-        req.Execute("INSERT INTO prebook_trips (bookingnumber, trip, servicetype, traveldate, processed) VALUES (@p0, 1, '8', @p1, @p2)", number,
-            DateTime.Today.ToString("yyyy-MM-dd"), DateTime.Now.ToString("dd/MM/yyyy HH:mm"))
+        Dim travelDate = Prebook.Stored(req("TravelDate"))
+        If travelDate = "" Then Return Request.Failed("Invalid travel date " & req("TravelDate") & "!")
+        Dim userID = Login.UserID(req)
+        req.Execute("INSERT INTO bookingnumbers (issued, userid) VALUES (@p0, @p1)", DateTime.Today.ToString("yyyy-MM-dd"), userID)
+        Dim number = req.Query("SELECT last_insert_rowid()")(0)(0).ToString()
+        ' Method 4 is a walk-up, payment status 0 paid.
+        req.Execute("INSERT INTO bookings (id, bookingdate, userid, servicetype, method, partyname, adults, children, concession, infants, " &
+            "passengercomments, paymentstatus) VALUES (@p0, @p1, @p2, 8, 4, 'Walk Up', @p3, 0, 0, 0, @p4, 0)", number,
+            DateTime.Today.ToString("yyyy-MM-dd"), userID, CInt(Val(req("Passengers"))), special(0)(0).ToString())
+        req.Execute("INSERT INTO trips (bookingid, leg, traveldate, taken) VALUES (@p0, 1, @p1, 'Y')", number, travelDate)
+        Reservations.AddHistory(req, number, "Sold at the touch screen")
         Return Request.Ok(number)
     End Function
 End Class

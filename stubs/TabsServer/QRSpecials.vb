@@ -1,18 +1,22 @@
-' Action=QRSpecials: the fares part's Action. Until it lands, this holds only the specials table
-' with Add, as frmQRSpecialsAdd sends it; the kiosk's own sub-actions are in QRSpecials.touch.vb.
+' Action=QRSpecials: the suburban station walk-up specials, which the kiosk offers while in force.
 Partial Public Class QRSpecials
     Public Const Tables As String =
-        "CREATE TABLE IF NOT EXISTS qrspecials (id INTEGER PRIMARY KEY, name TEXT NOT NULL, startdate TEXT DEFAULT '', enddate TEXT DEFAULT '');"
+        "CREATE TABLE IF NOT EXISTS qr_specials (id INTEGER PRIMARY KEY, Name TEXT NOT NULL, StartDate TEXT, EndDate TEXT);"
+
+    Private Shared ReadOnly Columns() As String = {"Name", "StartDate", "EndDate"}
 
     Public Shared Function Handle(ByVal req As Request) As String
         Select Case req("SubAction")
-            Case "Add"
-                req.Execute("INSERT INTO qrspecials (name, startdate, enddate) VALUES (@p0, @p1, @p2)", req("Name").Replace("|", "&"),
-                    Prebook.Stored(req("StartDate")), Prebook.Stored(req("EndDate")))
-                Return Request.Ok(req.Query("SELECT last_insert_rowid()")(0)(0).ToString())
-            Case "Touch" : Return Touch(req)
+            Case "List" : Return QRFares.ListRows(req, "qr_specials", Columns, "1")
+            Case "Add" : Return QRFares.AddRow(req, "qr_specials", Columns)
+            Case "Delete" : Return QRFares.DeleteRow(req, "qr_specials", "Special")
             Case "TouchSale" : Return TouchSale(req)
+            Case "Touch"
+                ' The kiosk's list: id|name of each special in force today.
+                Return Request.Ok(String.Join(vbLf, req.Query("SELECT id, Name FROM qr_specials WHERE " & QRFares.InForce & " = 'Y' " &
+                    "ORDER BY StartDate, id").Select(Function(r) r(0) & "|" & r(1))))
         End Select
         Return Request.Failed("Unknown QRSpecials sub-action " & req("SubAction"))
     End Function
+
 End Class

@@ -2,19 +2,17 @@
 ' processed, scans of e-tickets, postcode captures.
 Public Class TouchTests
 
-    ' A booking as the reservation form saves it, travelling today.
-    Private Shared Sub SaveBooking(ByVal number As String, ByVal service As Integer, ByVal party As String, Optional ByVal flightTime As String = "",
-                                   Optional ByVal returnDate As String = "", Optional ByVal fare As String = "40.00", Optional ByVal paid As String = "40.00",
-                                   Optional ByVal firstDate As String = Nothing)
-        Dim w As New Web
-        w.Action = "Reservations"
-        w.ExtraArgs = "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&PartyName=" & party &
-            "&Adults=2&Children=1&Infants=0&PaymentStatus=0&Amount=" & paid & "&Fare=" & fare & "&TravelDate1=" & If(firstDate, Today.ToString("dd/MM/yyyy")) &
+    ' A booking as the reservation form makes it (a new number, then the save), travelling today;
+    ' its number.
+    Private Shared Function SaveBooking(ByVal service As Integer, ByVal party As String, Optional ByVal flightTime As String = "",
+                                        Optional ByVal returnDate As String = "", Optional ByVal firstDate As String = Nothing) As String
+        Dim number = Ask("Reservations", "&ResAction=NewBooking").Split(vbLf)(0)
+        Ask("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&PartyName=" & party &
+            "&Adults=2&Children=1&Infants=0&PaymentStatus=0&Amount=40.00&Fare=40.00&TravelDate1=" & If(firstDate, Today.ToString("dd/MM/yyyy")) &
             "&Terminal1=D&FlightNumber1=QF1&FlightTime1=" & flightTime & "&TravelDate2=" & returnDate & "&Terminal2=D&Station=Roma Street" &
-            "&Accommodation1=Hotel One&Address1=1 Main Street&Suburb1=Surfers"
-        w.ConnectToWebServer()
-        Assert.True(w.result, w.serverMessage)
-    End Sub
+            "&Accommodation1=Hotel One&Address1=1 Main Street&Suburb1=Surfers Paradise")
+        Return number
+    End Function
 
     ' Opens the kiosk from the main window's menu; it is closed after the body, pass or fail, as
     ' the test's other forms are.
@@ -40,12 +38,13 @@ Public Class TouchTests
     Public Sub PendingBookingIsTakenUpProcessedAndPrinted()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   SaveBooking("200001", 8, "Smith Party", "14:05")
-                   SaveBooking("200002", 15, "Jones Party")
+                   SaveBooking(8, "Smith Party", "14:05")
+                   SaveBooking(0, "Jones Party")
                    WithKiosk(main, Sub(kiosk)
                        ' Bookings without a time come first.
                        Assert.Equal("Jones Party", kiosk.labStartName1.Text)
                        Assert.Equal("Single QR Suburban", kiosk.cmdStartPB2.Text)
+                                       Assert.Equal("Single Jalnonia Connect", kiosk.cmdStartPB1.Text)
                        Assert.False(kiosk.cmdStartPB3.Visible)
                        kiosk.cmdStartPB2.PerformClick()
                        Assert.True(kiosk.panelQRSingle.Visible)
@@ -70,7 +69,7 @@ Public Class TouchTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    For n = 1 To 12
-                       SaveBooking((300000 + n).ToString, 15, "Party " & n, (10 + n).ToString & ":00")
+                       SaveBooking(8, "Party " & n, (10 + n).ToString & ":00")
                    Next
                    WithKiosk(main, Sub(kiosk)
                        Assert.True(kiosk.cmdMorePrebooked.Visible)
@@ -96,7 +95,7 @@ Public Class TouchTests
     Public Sub ReturnAirportTripGoesThroughEveryStepToProcess()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   SaveBooking("200003", 2, "Brown Family", "09:15", Today.AddDays(3).ToString("dd/MM/yyyy"), fare:="90.00", paid:="90.00")
+                   Dim number = SaveBooking(2, "Brown Family", "09:15", Today.AddDays(3).ToString("dd/MM/yyyy"))
                    WithKiosk(main, Sub(kiosk)
                        kiosk.cmdStartPB1.PerformClick()
                        Assert.True(kiosk.panelPartyName.Visible)
@@ -129,7 +128,7 @@ Public Class TouchTests
                        Assert.True(kiosk.panelStart.Visible)
                        Assert.False(kiosk.cmdStartPB1.Visible)
                        ' The return flight time entered at the kiosk is kept with the booking.
-                       Assert.Equal("14:30", Ask("Prebook", "&SubAction=DRADETOConfirm&BookingNumber=200003").Split(vbLf)(20))
+                       Assert.Equal("14:30", Ask("Prebook", "&SubAction=DRADETOConfirm&BookingNumber=" & number).Split(vbLf)(20))
                    End Sub)
                End Sub)
     End Sub
@@ -138,12 +137,12 @@ Public Class TouchTests
     Public Sub ETicketTripsAreScannedOnce()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   SaveBooking("200004", 33, "Green Party", returnDate:=Today.AddDays(1).ToString("dd/MM/yyyy"))
+                   Dim number = SaveBooking(33, "Green Party", returnDate:=Today.AddDays(1).ToString("dd/MM/yyyy"))
                    WithKiosk(main, Sub(kiosk)
                        kiosk.Button31.PerformClick()
                        kiosk.Button32.PerformClick()
                        Assert.Contains("A booking number has not been entered!", UI.Messages)
-                       Keypad(kiosk, "cmdScan", "200004")
+                       Keypad(kiosk, "cmdScan", number)
                        kiosk.Button32.PerformClick()
                        Assert.Equal("Green Party", kiosk.labScanPartyName2.Text)
                        Assert.Equal("No", kiosk.labScanTrip1Scan2.Text)
@@ -201,7 +200,7 @@ Public Class TouchTests
     Public Sub GoldCoastReturnTakesLuggageAndTheOCTicket()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   SaveBooking("200005", 3, "Coast Party", returnDate:=Today.ToString("dd/MM/yyyy"), firstDate:=Today.AddDays(-2).ToString("dd/MM/yyyy"))
+                   SaveBooking(3, "Coast Party", returnDate:=Today.ToString("dd/MM/yyyy"), firstDate:=Today.AddDays(-2).ToString("dd/MM/yyyy"))
                    WithKiosk(main, Sub(kiosk)
                                        kiosk.cmdStartPB1.PerformClick()
                                        Assert.True(kiosk.panelLuggage.Visible)
@@ -222,8 +221,8 @@ Public Class TouchTests
     Public Sub UpgradeTurnsASingleQRTicketIntoAReturn()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   SaveBooking("200006", 8, "Hill Party", "10:00")
-                   SaveBooking("200007", 9, "Lake Party", "11:00")
+                   SaveBooking(8, "Hill Party", "10:00")
+                   SaveBooking(9, "Lake Party", "11:00", Today.AddDays(2).ToString("dd/MM/yyyy"))
                    WithKiosk(main, Sub(kiosk)
                                        ' A return QR ticket from a station outside the Gold Coast has no upgrade.
                                        kiosk.cmdUpgrade2.PerformClick()
@@ -249,9 +248,7 @@ Public Class TouchTests
     Public Sub PrivateAddressIsTypedAndItsSuburbPickedByLetter()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   Ask("Suburbs", "&SuburbAction=Add&Suburb=Kenmore&Zone=2")
-                   Ask("Suburbs", "&SuburbAction=Add&Suburb=Ashgrove&Zone=2")
-                   SaveBooking("200008", 0, "Kent Party", "10:00")
+                   SaveBooking(0, "Kent Party", "10:00")
                    WithKiosk(main, Sub(kiosk)
                                        kiosk.cmdStartPB1.PerformClick()
                                        kiosk.Button51.PerformClick()
