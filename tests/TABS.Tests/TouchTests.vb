@@ -276,4 +276,32 @@ Public Class TouchTests
                                    End Sub)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AccommodationIsChosenByLetter()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   For Each house In {"Bay Motel", "Beach Hotel", "Coral Inn"}
+                       Ask("Contacts", "&ContactAction=Add&ContactName=" & house & "&BA1=5 Bay Street&BASuburb=Southport&GoldCoast=1")
+                   Next
+                   SaveBooking(0, "Reed Party", "10:00")
+                   WithKiosk(main, Sub(kiosk)
+                                       kiosk.cmdStartPB1.PerformClick()
+                                       kiosk.Button51.PerformClick()
+                                       UI.Dialogs(GetType(frmTouchScreenSeats)) = Sub(f)
+                                                                                       CType(f, frmTouchScreenSeats).cmdChildrenOld1.PerformClick()
+                                                                                       CType(f, frmTouchScreenSeats).cmdOK.PerformClick()
+                                                                                   End Sub
+                                       kiosk.Button8.PerformClick()
+                                       kiosk.cmdAccomB.PerformClick()
+                                       Assert.Equal({"Bay Motel", "Beach Hotel"}, {kiosk.labAccom0.Text, kiosk.labAccom1.Text})
+                                       Assert.False(kiosk.labAccom2.Visible)
+                                       kiosk.cmdAccom1.PerformClick()
+                                       Assert.Equal("Beach Hotel", kiosk.labNotificationAccommodation.Text)
+                                       Assert.Equal("Southport", kiosk.labNotificationSuburb.Text)
+                                       kiosk.cmdAccomNext.PerformClick()
+                                       Assert.True(kiosk.panelLuggage.Visible)
+                                   End Sub)
+               End Sub)
+    End Sub
 End Class
