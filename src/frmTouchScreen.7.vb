@@ -46,6 +46,7 @@ Partial Public Class frmTouchScreen
         labQRBookingNumber.Text = bookingID
         labQRStation.Text = s(2)
         labQRPartyName.Text = s(3).Replace("&", "&&")
+        takeParty(s(3), s(5), s(7))
         labQRVoucher.Text = s(4)
         labQRAdults.Text = s(5)
         labQRSeniors.Text = s(6)
@@ -65,6 +66,7 @@ Partial Public Class frmTouchScreen
         labQRRBookingNumber.Text = bookingID
         labQRRStation.Text = s(5)
         labQRRPartyName.Text = s(6).Replace("&", "&&")
+        takeParty(s(6), s(8), s(10))
         labQRRVoucher.Text = s(7)
         labQRRAdults.Text = s(8)
         labQRRSeniors.Text = s(9)
@@ -82,6 +84,7 @@ Partial Public Class frmTouchScreen
         trip1ID = s(1)
         labTTBookingNumber.Text = bookingID
         labTTPartyName.Text = s(2).Replace("&", "&&")
+        takeParty(s(2), s(4), s(5))
         labVoucher.Text = s(3)
         labTTAdults.Text = s(4)
         labTTChildren.Text = s(5)
@@ -97,8 +100,8 @@ Partial Public Class frmTouchScreen
         trip1ID = s(2)
         trip2ID = s(3)
         labTTRBookingNumber.Text = bookingID
-        txtMeetAndGreet.Text = s(4)
         labTTRPartyName.Text = s(4).Replace("&", "&&")
+        takeParty(s(4), s(5), s(6))
         labTTRAdults.Text = s(5)
         labTTRChildren.Text = s(6)
         txtReturnDate2.Text = s(7)
@@ -119,10 +122,18 @@ Partial Public Class frmTouchScreen
         trip1ID = s(1)
         labTTR2BookingNumber.Text = bookingID
         labTTR2PartyName.Text = s(2).Replace("&", "&&")
+        takeParty(s(2), s(3), s(4))
         labTTR2Adults.Text = s(3)
         labTTR2Children.Text = s(4)
         labTTR2Comments.Text = s(5)
         txtRTTROC.Text = ""
+    End Sub
+
+    ' The party as the confirmation prints it.
+    Private Sub takeParty(ByVal party As String, ByVal adultCount As String, ByVal childCount As String)
+        txtMeetAndGreet.Text = party
+        adults = CInt(Val(adultCount))
+        children = CInt(Val(childCount))
     End Sub
 
     ''' <summary>
@@ -155,7 +166,7 @@ Partial Public Class frmTouchScreen
         printLines.Add("Adults: " & adults & "   Children: " & children & "   Infants: " & infants)
         If accommodationName <> "" Then printLines.Add("Accommodation: " & accommodationName & ", " & accommodationAddress & ", " & accommodationSuburb)
         If selectedTrain >= 0 Then printLines.Add("Train: " & trainStations(selectedTrain).Text & " " & trainTimes(selectedTrain).Text)
-        If labDRADETOLuggage.Text <> "" Then printLines.Add("Luggage: " & labDRADETOLuggage.Text)
+        If panelConfirmation.Visible And labDRADETOLuggage.Text <> "" Then printLines.Add("Luggage: " & labDRADETOLuggage.Text)
         printLines.Add("OC Ticket Number: " & ocBox.Text)
         printLines.Add("Upgrade Amount: $ " & upgradeCost.ToString("0.00"))
         PrintDocument1.Print()
@@ -282,6 +293,10 @@ Partial Public Class frmTouchScreen
             childrenSeatCount = children
             If frmTouchScreenSeats.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         End If
+        ' The houses are listed once a letter is chosen.
+        accomCount = 0
+        accomPageCount = 0
+        drawAccommodation()
         panelPax.Visible = False
         panelAccommodation.Visible = True
     End Sub
@@ -456,8 +471,9 @@ Partial Public Class frmTouchScreen
                 Dim departs As String = If(arrivalTerminal = "I", f(2), f(1))
                 If count < 3 AndAlso departs >= Now.ToString("HH:mm") Then
                     trainIDs(count).trainID = f(0)
-                    trainStations(count).Text = "Departs " & departs
-                    trainTimes(count).Text = "To " & f(3)
+                    trainButtons(count).Text = "Departs: " & departs
+                    trainStations(count).Text = f(3)
+                    trainTimes(count).Text = departs
                     count += 1
                 End If
             Next
