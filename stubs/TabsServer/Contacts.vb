@@ -208,6 +208,7 @@ Partial Public Class Contacts
             Case "SendEmail"
                 Return SendEmail(req)
             Case "AccomSuburbs" : Return AccomSuburbs(req)
+            Case "AccomLetters" : Return AccomLetters(req)
             Case "CO2"
                 Return CO2(req)
         End Select
