@@ -97,6 +97,52 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ' The server's reply to a call as the screens make it.
+    Private Shared Function Answer(ByVal action As String, ByVal args As String) As String
+        Dim web As New Web
+        web.Action = action
+        web.ExtraArgs = args
+        web.ConnectToWebServer()
+        Assert.True(web.result, web.serverMessage)
+        Return web.serverMessage
+    End Function
+
+    ' A booking as the reservation window saves it (method 2 phone, or 4 walk up); returns its number.
+    Private Shared Function Book(ByVal party As String, ByVal service As Integer, ByVal adults As Integer, ByVal amount As Double, Optional ByVal nett As Double = 0,
+                                 Optional ByVal method As Integer = 2, Optional ByVal agent As String = "None") As String
+        Dim number = Answer("Reservations", "&ResAction=NewBooking").Split(ControlChars.Lf)(0)
+        Dim travel = Today.ToString("dd/MM/yyyy")
+        Answer("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&Method=" & method &
+               "&TravelAgent=" & agent & "&PartyName=" & party & "&Adults=" & adults & "&Amount=" & amount & "&Nett=" & nett &
+               "&TravelDate1=" & travel & "&TravelDate2=" & travel)
+        Return number
+    End Function
+
+    <Fact>
+    Public Sub ReservationRefundsOfTheMonthAreListed()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim smith = Book("Smith", 6, 2, 110)
+                   Dim jones = Book("Jones", 8, 1, 33)
+                   Book("Brown", 8, 1, 33)
+                   For Each refund In {smith & "&PaymentAmount=40", jones & "&PaymentAmount=33", smith & "&PaymentAmount=15.5"}
+                       Answer("ReservationUtils", "&SubAction=PayTransaction&PaymentType=2&BookingNumber=" & refund)
+                   Next
+                   Answer("ReservationUtils", "&SubAction=PayTransaction&PaymentType=0&PaymentAmount=33&BookingNumber=" & jones)
+
+                   main.mnuRefundsReservations.PerformClick()
+                   Dim refunds = Forms.frmRefundMonthly
+                   Dim shown = Date.Today.ToString("dd/MM/yyyy")
+                   Assert.Equal({smith & "|" & shown & "|Smith|40.00", jones & "|" & shown & "|Jones|33.00", smith & "|" & shown & "|Smith|15.50"},
+                                refunds.lv.Items.Cast(Of ListViewItem).Select(Function(l) String.Join("|", l.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
+                   Assert.Equal("Refunded: $ 88.50", refunds.labTotal.Text)
+                   refunds.comMonth.SelectedIndex = Today.Month Mod 12
+                   refunds.cmdShow.PerformClick()
+                   Assert.Empty(refunds.lv.Items)
+                   Assert.Equal("", refunds.labTotal.Text)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub TourEastSalesAreKeptForEachMonth()
         UI.Run(Sub()
