@@ -10,6 +10,7 @@ Partial Public Class QRSpecials
             Case "List" : Return QRFares.ListRows(req, "qr_specials", Columns, "1")
             Case "Add" : Return QRFares.AddRow(req, "qr_specials", Columns)
             Case "Delete" : Return QRFares.DeleteRow(req, "qr_specials", "Special")
+            Case "TouchSale" : Return TouchSale(req)
             Case "Touch"
                 ' The kiosk's list: id|name of each special in force today.
                 Return Request.Ok(String.Join(vbLf, req.Query("SELECT id, Name FROM qr_specials WHERE " & QRFares.InForce & " = 'Y' " &
