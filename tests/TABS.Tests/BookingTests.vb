@@ -226,6 +226,45 @@ Public Class BookingTests
     End Sub
 
     <Fact>
+    Public Sub TimetablerFindsTheTrainsForTheBookingsFlights()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   UI.Server.Seed("timetable.sql")
+                   NewContact(main, "Surf Resort", Sub(f)
+                                                       f.chkGoldCoast.Checked = True
+                                                       f.txtBASuburb.Text = "Surfers Paradise"
+                                                   End Sub)
+                   ' Out on a Monday after a flight at 08:00, back on the Saturday for a 13:00 international flight.
+                   Dim monday = Today.AddDays(7 + (8 - CInt(Today.DayOfWeek)) Mod 7)
+                   Dim booking = NewBooking(main, Function(b) b.rbACReturn, "Kim Park")
+                   Type(booking.txtTravelDate1, monday.ToString("dd/MM/yyyy"))
+                   Type(booking.txtFlightTime1, "0800")
+                   Type(booking.txtTravelDate2, monday.AddDays(5).ToString("dd/MM/yyyy"))
+                   Type(booking.txtFlightTime2, "1300")
+                   booking.comTerminal2.SelectedIndex = 1
+                   booking.tv.SelectedNode = booking.tv.Nodes("Accommodation")
+                   Choose(booking.comAccommodation1, "Surf Resort")
+
+                   booking.cmdTimer.PerformClick()
+                   Dim timetabler = Forms.frmDRADETOTimetabler
+                   Assert.Equal({monday.ToString("dd/MM/yyyy"), "08:00", "Surfers Paradise", "International"}, {timetabler.txtTravelDate1.Text, timetabler.txtFlightTime1.Text, timetabler.txtSuburb2.Text, timetabler.comTerminal2.Text})
+                   ' The weekday's trains that leave the airport after the flight; the Saturday's that reach the
+                   ' international terminal by the flight, the latest first.
+                   Assert.Equal({"A105|09:25|09:29|Ipswich", "A109|14:35|14:39|South Bank", "A111|18:50|18:54|Gold Coast"}, Trains(timetabler.lv1))
+                   Assert.Equal({"B208|South Bank|12:58|13:02", "B206|Ipswich|10:13|10:17", "B204|Central|08:43|08:47"}, Trains(timetabler.lv2))
+
+                   timetabler.txtTravelDate1.Text = "31/02/2027"
+                   timetabler.cmdSearch1.PerformClick()
+                   Assert.Equal({"Invalid travel date entered. Dates must be in dd/mm/yyyy format!"}, UI.Messages.ToArray())
+                   Assert.Empty(timetabler.lv1.Items)
+               End Sub)
+    End Sub
+
+    Private Shared Function Trains(ByVal lv As ListView) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
+    End Function
+
+    <Fact>
     Public Sub EntriesTheWindowOrServerRefuse()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
