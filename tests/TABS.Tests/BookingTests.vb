@@ -29,34 +29,6 @@ Public Class BookingTests
         Return Application.OpenForms.OfType(Of frmReservation)().Last()
     End Function
 
-    Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
-        Get
-            Return Global.TABS.My.MyProject.Forms
-        End Get
-    End Property
-
-    ' The server's reply to a call as another part's screen makes it.
-    Private Shared Function Send(ByVal action As String, ByVal args As String) As String
-        Dim myWeb As New Web
-        myWeb.Action = action
-        myWeb.ExtraArgs = args
-        myWeb.ConnectToWebServer()
-        Assert.True(myWeb.result, myWeb.serverMessage)
-        Return myWeb.serverMessage
-    End Function
-
-    ' A contact entered through Contacts > New Contact, as a user does once its lists have loaded.
-    Private Shared Sub NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd))
-        UI.Dialogs(GetType(frmUserAdd)) = Sub(f)
-                                              Dim dialog = CType(f, frmUserAdd)
-                                              UI.WaitFor(Function() dialog.comTABSUser.Items.Count > 0)
-                                              dialog.txtContact.Text = name
-                                              fill(dialog)
-                                              dialog.cmdOK.PerformClick()
-                                          End Sub
-        main.mnuNewContact.PerformClick()
-    End Sub
-
     ' A new booking from the Reservations menu, of the service its button gives, for a party.
     Private Shared Function NewBooking(ByVal main As frmMain, ByVal service As Func(Of frmReservation, RadioButton), ByVal party As String) As frmReservation
         main.NewReservationToolStripMenuItem.PerformClick()
@@ -68,11 +40,6 @@ Public Class BookingTests
         Type(booking.txtTravelDate1, Today.AddDays(7).ToString("dd/MM/yyyy"))
         Return booking
     End Function
-
-    ' The user brings the window to the front (a message box that closed took it away).
-    Private Shared Sub Activate(ByVal main As frmMain, ByVal booking As frmReservation)
-        GetType(Form).GetMethod("ActivateMdiChild", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {booking})
-    End Sub
 
     ' The print dialog's OK, which prints to the machine's printer.
     Private Shared Sub PrintOnOK()
@@ -95,12 +62,12 @@ Public Class BookingTests
     Public Sub NewBookingIsSavedReloadedAndChanged()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   NewContact(main, "Surf Resort", Sub(f)
+                   FaresTests.NewContact(main, "Surf Resort", Sub(f)
                                                        f.chkGoldCoast.Checked = True
                                                        f.txtBA1.Text = "1 Beach Rd"
                                                        f.txtBASuburb.Text = "Surfers Paradise"
                                                    End Sub)
-                   Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
+                   FaresTests.Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
                    main.NewReservationToolStripMenuItem.PerformClick()
                    Dim booking = Opened()
                    Assert.Equal("1", booking.labNumber.Text)
@@ -172,12 +139,10 @@ Public Class BookingTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    ' Zone 1 holds Central; Sunny Tours, a travel agent, earns 10 %.
-                   main.mnuQRStationList.PerformClick()
-                   Forms.frmFaresStations.cmdNewZone.PerformClick()
-                   Send("QRStations", "&QRAction=ZoneXRef&Zone=" & Forms.frmFaresStations.tv.Nodes(0).LastNode.Tag & "&Stations=1")
-                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
-                   NewContact(main, "Beach Club", Sub(f) f.chkAffiliateProgram.Checked = True)
-                   Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=1&Commission=10")
+                   FaresTests.NewZone(main, "1")
+                   Dim agent = FaresTests.NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   FaresTests.NewContact(main, "Beach Club", Sub(f) f.chkAffiliateProgram.Checked = True)
+                   FaresTests.Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=" & agent & "&Commission=10")
 
                    Dim booking = NewBooking(main, Function(b) b.rbQRReturn, "Gus Hill")
                    Choose(booking.comStation, "Central")
@@ -188,7 +153,7 @@ Public Class BookingTests
 
                    ' A fare kept in Fares reaches the open booking: 2 adults at 8.00, a child and a senior at 4.00 return.
                    main.mnuSuburbanBaseFare.PerformClick()
-                   Forms.frmFaresZonesBase.tv.SelectedNode = Forms.frmFaresZonesBase.tv.Nodes(0).Nodes("Zone 1")
+                   FaresTests.Forms.frmFaresZonesBase.tv.SelectedNode = FaresTests.Forms.frmFaresZonesBase.tv.Nodes(0).Nodes("Zone 1")
                    UI.Dialogs(GetType(frmFaresZonesAdd)) = Sub(f)
                                                                Dim fare = CType(f, frmFaresZonesAdd)
                                                                fare.txtStartDate.Text = Today.AddDays(-10).ToString("dd/MM/yyyy")
@@ -202,7 +167,7 @@ Public Class BookingTests
                                                                Next
                                                                fare.cmdOK.PerformClick()
                                                            End Sub
-                   Forms.frmFaresZonesBase.cmdNew.PerformClick()
+                   FaresTests.Forms.frmFaresZonesBase.cmdNew.PerformClick()
                    Assert.Equal({"Base Fare", "$ 24.00", "24.00", "24.00"}, {booking.labFareType.Text, booking.labCalculatedFare.Text, booking.txtAmount.Text, booking.txtNett.Text})
 
                    ' Through the agent the nett is less its commission, and the agent settles at the end of the month.
@@ -216,7 +181,7 @@ Public Class BookingTests
                    Choose(booking.comTravelAgent, "Sunny Tours")
 
                    Dim stopped = Today.AddDays(20).ToString("dd/MM/yyyy")
-                   Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
+                   FaresTests.Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
                    Type(booking.txtTravelDate1, stopped)
                    Assert.Equal({"The entered date falls on a stop-sell or trackwork date!" & vbCrLf & "Reason: Flood"}, UI.Messages.ToArray())
 
@@ -230,7 +195,7 @@ Public Class BookingTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    UI.Server.Seed("timetable.sql")
-                   NewContact(main, "Surf Resort", Sub(f)
+                   FaresTests.NewContact(main, "Surf Resort", Sub(f)
                                                        f.chkGoldCoast.Checked = True
                                                        f.txtBASuburb.Text = "Surfers Paradise"
                                                    End Sub)
@@ -246,7 +211,7 @@ Public Class BookingTests
                    Choose(booking.comAccommodation1, "Surf Resort")
 
                    booking.cmdTimer.PerformClick()
-                   Dim timetabler = Forms.frmDRADETOTimetabler
+                   Dim timetabler = FaresTests.Forms.frmDRADETOTimetabler
                    Assert.Equal({monday.ToString("dd/MM/yyyy"), "08:00", "Surfers Paradise", "International"}, {timetabler.txtTravelDate1.Text, timetabler.txtFlightTime1.Text, timetabler.txtSuburb2.Text, timetabler.comTerminal2.Text})
                    ' The weekday's trains that leave the airport after the flight; the Saturday's that reach the
                    ' international terminal by the flight, the latest first.
@@ -377,7 +342,7 @@ Public Class BookingTests
                    If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New FontResolver
                    Dim mail = IO.Path.Combine(UI.DataFolder, "mail")
                    Environment.SetEnvironmentVariable("TABS_MAIL_DIR", mail)
-                   NewContact(main, "Sunny Tours", Sub(f)
+                   FaresTests.NewContact(main, "Sunny Tours", Sub(f)
                                                        f.chkTravelAgent.Checked = True
                                                        f.txtBA1.Text = "10 Queen St"
                                                        f.txtBASuburb.Text = "Brisbane"
@@ -404,7 +369,6 @@ Public Class BookingTests
                    Dim printed = False
                    AddHandler booking.PrintDocument1.EndPrint, Sub() printed = True
                    PrintOnOK()
-                   Activate(main, booking)
                    booking.cmdInvoice.PerformClick()
                    Assert.Equal("An invoice description has not been entered!", UI.Messages(1))
                    Assert.Equal({"Sunny Tours Pty Ltd", "10 Queen St", "Brisbane", "QLD", "4000"}, {invoice.txtName.Text, invoice.txtAddress.Text, invoice.txtSuburb.Text, invoice.txtState.Text, invoice.txtPostcode.Text})
@@ -459,7 +423,6 @@ Public Class BookingTests
                    Dim printed = False
                    AddHandler booking.PrintDocument2.EndPrint, Sub() printed = True
                    PrintOnOK()
-                   Activate(main, booking)
                    main.mnuPrint.PerformClick()
                    Assert.True(printed)
 

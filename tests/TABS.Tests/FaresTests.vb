@@ -2,7 +2,7 @@
 ' agents' commissions, incentives and promo codes, and the QR stations' zones, lines and classes.
 Public Class FaresTests
 
-    Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
+    Friend Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
         Get
             Return Global.TABS.My.MyProject.Forms
         End Get
@@ -14,7 +14,7 @@ Public Class FaresTests
     End Sub
 
     ' The server's reply to a call as the screens make it.
-    Private Shared Function Send(ByVal action As String, ByVal args As String) As String
+    Friend Shared Function Send(ByVal action As String, ByVal args As String) As String
         Dim myWeb As New Web
         myWeb.Action = action
         myWeb.ExtraArgs = args
@@ -33,7 +33,7 @@ Public Class FaresTests
     End Function
 
     ' A new zone from Tools > QR Stations > Station List, with the stations (seed IDs) dropped into it.
-    Private Shared Function NewZone(ByVal main As frmMain, ByVal stationIDs As String) As TreeNode
+    Friend Shared Function NewZone(ByVal main As frmMain, ByVal stationIDs As String) As TreeNode
         main.mnuQRStationList.PerformClick()
         Forms.frmFaresStations.cmdNewZone.PerformClick()
         Dim zone = Forms.frmFaresStations.tv.Nodes(0).LastNode
@@ -42,7 +42,7 @@ Public Class FaresTests
     End Function
 
     ' A contact entered through Contacts > New Contact, once its lists have loaded; answers its ID.
-    Private Shared Function NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd)) As String
+    Friend Shared Function NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd)) As String
         OnDialog(Of frmUserAdd)(Sub(f)
                                     UI.WaitFor(Function() f.comTABSUser.Items.Count > 0)
                                     f.txtContact.Text = name
