@@ -293,7 +293,7 @@ Public Class frmReservationManifest
         Next
 
         For c As Integer = 0 To lv.Columns.Count - 1
-            e.Graphics.DrawString(lv.Columns(c).Text, headFont, Brushes.Black, New RectangleF(lefts(c), y, lv.Columns(c).Width * scale, rowHeight))
+            e.Graphics.DrawString(fitted(e.Graphics, lv.Columns(c).Text, headFont, lv.Columns(c).Width * scale), headFont, Brushes.Black, lefts(c), y)
         Next
         y += rowHeight
         e.Graphics.DrawLine(Pens.Black, area.Left, y - 2, area.Right, y - 2)
@@ -301,7 +301,7 @@ Public Class frmReservationManifest
         Do While printRow < lv.Items.Count AndAlso y + rowHeight <= area.Bottom
             Dim li As ListViewItem = lv.Items(printRow)
             For c As Integer = 0 To lv.Columns.Count - 1
-                e.Graphics.DrawString(li.SubItems(c).Text.Trim, rowFont, Brushes.Black, New RectangleF(lefts(c), y, lv.Columns(c).Width * scale, rowHeight))
+                e.Graphics.DrawString(fitted(e.Graphics, li.SubItems(c).Text.Trim, rowFont, lv.Columns(c).Width * scale), rowFont, Brushes.Black, lefts(c), y)
             Next
             y += rowHeight
             printRow += 1
@@ -314,6 +314,17 @@ Public Class frmReservationManifest
         e.HasMorePages = printRow < lv.Items.Count
 
     End Sub
+
+    ''' <summary>
+    ''' The text cut short to the column's width; drawn at a point, as a printer's page draws no text
+    ''' inside a clipping rectangle under Mono.
+    ''' </summary>
+    Private Function fitted(ByVal g As Graphics, ByVal text As String, ByVal f As Font, ByVal width As Single) As String
+        Do While text.Length > 0 AndAlso g.MeasureString(text, f).Width > width
+            text = text.Substring(0, text.Length - 1)
+        Loop
+        Return text
+    End Function
 
     ''' <summary>
     ''' Unlisted codes give an empty Service column.
