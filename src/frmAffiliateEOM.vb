@@ -94,7 +94,7 @@ Public Class frmAffiliateEOM
             amount += Val(li.SubItems(5).Text)
             last += Val(li.SubItems(6).Text)
         Next
-        labTotal.Text = lv.Items.Count.ToString & " bookings, amount $" & amount.ToString("0.00") & ", commission $" & last.ToString("0.00")
+        labTotal.Text = "Bookings: " & lv.Items.Count.ToString & "   Amount: $" & amount.ToString("0.00") & "   Commission: $" & last.ToString("0.00")
     End Sub
 
     Public Sub saveEOM(ByVal fileName As String)

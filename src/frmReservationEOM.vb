@@ -87,7 +87,7 @@ Public Class frmReservationEOM
             amount += Val(li.SubItems(5).Text)
             last += Val(li.SubItems(6).Text)
         Next
-        labTotal.Text = lv.Items.Count.ToString & " bookings, amount $" & amount.ToString("0.00") & ", nett $" & last.ToString("0.00")
+        labTotal.Text = "Bookings: " & lv.Items.Count.ToString & "   Amount: $" & amount.ToString("0.00") & "   Nett: $" & last.ToString("0.00")
     End Sub
 
     Public Sub saveEOM(ByVal fileName As String)

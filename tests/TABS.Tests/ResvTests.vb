@@ -341,17 +341,17 @@ Public Class ResvTests
                    Dim eom = Global.TABS.My.MyProject.Forms.frmReservationEOM
                    Assert.Equal({"Sunny Tours|" & first & "|" & day(5) & "|Smith Family|100.00|80.00", "Sunny Tours|" & second & "|" & day(20) & "|Jones|50.50|40.00"},
                                 Rows(eom.lv, 0, 1, 2, 3, 5, 6))
-                   Assert.Equal("2 bookings, amount $150.50, nett $120.00", eom.labTotal.Text)
+                   Assert.Equal("Bookings: 2   Amount: $150.50   Nett: $120.00", eom.labTotal.Text)
                    Dim file = IO.Path.Combine(UI.DataFolder, "eom.xls")
                    eom.saveEOM(file)
-                   Assert.Contains("2 bookings, amount $150.50", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file)))
+                   Assert.Contains("Bookings: 2   Amount: $150.50", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file)))
 
                    main.mnuAffiliateProgram.PerformClick()
                    Dim affiliates = Global.TABS.My.MyProject.Forms.frmAffiliateEOM
                    affiliates.udYear.Value = month.Year
                    affiliates.comMonth.SelectedIndex = month.Month - 1
                    Assert.Equal({"Beach Blog|" & referred & "|Brown|60.00|6.00"}, Rows(affiliates.lv, 0, 1, 3, 5, 6))
-                   Assert.Equal("1 bookings, amount $60.00, commission $6.00", affiliates.labTotal.Text)
+                   Assert.Equal("Bookings: 1   Amount: $60.00   Commission: $6.00", affiliates.labTotal.Text)
                    Assert.Equal({"Invalid year entered!" & vbCrLf & "Years must be entered as four digits, e.g. " & Today.Year}, UI.Messages.ToArray())
                End Sub)
     End Sub
