@@ -31,11 +31,12 @@ Public Class Program
         {"SMS", AddressOf SMS.Handle},
         {"Finance", AddressOf Finance.Handle},
         {"GreenTickets", AddressOf GreenTickets.Handle},
-        {"MYOB", AddressOf MYOB.Handle}
+        {"MYOB", AddressOf MYOB.Handle},
+        {"Email", AddressOf Email.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
@@ -88,7 +89,6 @@ Public Class Program
     End Sub
 
     Private Function Answer(ByVal http As HttpListenerRequest) As String
-        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim values = Request.ParseForm(http.Url.Query.TrimStart("?"c))
         If http.HasEntityBody Then
             Using reader As New StreamReader(http.InputStream, http.ContentEncoding)
@@ -97,6 +97,9 @@ Public Class Program
                 Next
             End Using
         End If
+        ' The card payment gateway's stand-in answers beside the server.
+        If http.Url.AbsolutePath.EndsWith("/vpcdps") Then Return Gateway.Answer(values)
+        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim req As New Request(values)
         Dim handler As Func(Of Request, String) = Nothing
         If Not actions.TryGetValue(req("Action"), handler) Then Return Request.Failed("Unknown action " & req("Action"))

@@ -22,6 +22,7 @@ Partial Public Class ReservationUtils
                 Dim rows = req.Query("SELECT DISTINCT b.id, b.servicetype, b.partyname FROM bookings b JOIN trips t ON t.bookingid = b.id " &
                     "WHERE b.active = 'Y' AND t.traveldate = @p0 ORDER BY b.id", Stored(req("StopSellDate")))
                 Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) String.Join("|", r))))
+            Case "PayTransaction" : Return PayTransaction(req)
             Case "CheckStopSell"
                 Return Request.Ok(StopReason(req, Stored(req("StopSellDate")), req("CheckTrackWork") = "Yes"))
         End Select

@@ -80,6 +80,99 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RefundAmountsOfThisYearAreKept()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuRefundsSpecify.PerformClick()
+                   Assert.Equal(Today.Year, Forms.frmFinanceRefunds.udYear.Value)
+                   Type(Forms.frmFinanceRefunds.txtCost, "310.4")
+                   Forms.frmFinanceRefunds.comMonth.SelectedIndex = (Today.Month Mod 12)
+                   Type(Forms.frmFinanceRefunds.txtCost, "95")
+                   Forms.frmFinanceRefunds.cmdOK.PerformClick()
+                   main.mnuRefundsSpecify.PerformClick()
+                   Assert.Equal("310.40", Forms.frmFinanceRefunds.txtCost.Text)
+                   Forms.frmFinanceRefunds.comMonth.SelectedIndex = (Today.Month Mod 12)
+                   Assert.Equal("95.00", Forms.frmFinanceRefunds.txtCost.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TourEastSalesAreKeptForEachMonth()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuTourEastSales.PerformClick()
+                   Dim screen = Forms.frmFinanceTourEast
+                   Type(screen.txtCBD, "5000")
+                   Type(screen.txtCBDTrips, "250")
+                   Type(screen.txtGoldCoast, "1200.5")
+                   screen.udYear.Value = Today.Year - 1
+                   Type(screen.txtGoldCoastTrips, "40")
+                   screen.cmdOK.PerformClick()
+                   Assert.False(screen.Visible)
+
+                   main.mnuTourEastSales.PerformClick()
+                   screen = Forms.frmFinanceTourEast
+                   Assert.Equal({"5000.00", "250", "1200.50", ""}, {screen.txtCBD.Text, screen.txtCBDTrips.Text, screen.txtGoldCoast.Text, screen.txtGoldCoastTrips.Text})
+                   screen.udYear.Value = Today.Year - 1
+                   Assert.Equal({"", "", "", "40"}, {screen.txtCBD.Text, screen.txtCBDTrips.Text, screen.txtGoldCoast.Text, screen.txtGoldCoastTrips.Text})
+               End Sub)
+    End Sub
+
+    ' Enters an external product contact through Contacts > New Contact, as a user does.
+    Private Shared Sub NewExternalProduct(ByVal main As frmMain, ByVal name As String)
+        UI.Dialogs(GetType(frmUserAdd)) =
+            Sub(f)
+                Dim dialog = CType(f, frmUserAdd)
+                UI.WaitFor(Function() dialog.comTABSUser.Items.Count > 0)
+                dialog.txtContact.Text = name
+                dialog.chkExternalProduct.Checked = True
+                dialog.cmdOK.PerformClick()
+            End Sub
+        main.mnuNewContact.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ExternalProductSalesAreRecordedAndTotalledForTheMonth()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.tsExternalProductRecordSale.PerformClick()
+                   Dim sale = Forms.frmExternalProduct
+                   Assert.Empty(sale.comProduct.Items)
+                   ' New external products join the open sale window.
+                   NewExternalProduct(main, "Reef Tours & Co")
+                   NewExternalProduct(main, "Koala Park")
+                   Assert.Equal({"Koala Park", "Reef Tours & Co"}, sale.comProduct.Items.Cast(Of String))
+
+                   sale.comProduct.SelectedIndex = 1
+                   Assert.Equal("None", sale.labRate.Text)
+                   sale.txtAmount.Text = "150"
+                   sale.cmdOK.PerformClick()
+                   Assert.Equal("", sale.txtAmount.Text)
+                   sale.comProduct.SelectedIndex = 0
+                   sale.txtAmount.Text = "80.5"
+                   sale.cmdOK.PerformClick()
+                   sale.txtAmount.Text = "20"
+                   sale.cmdOK.PerformClick()
+                   ' Refused before anything is sent.
+                   sale.txtAmount.Text = ""
+                   sale.cmdOK.PerformClick()
+                   sale.txtAmount.Text = "5"
+                   sale.txtDate.Text = "31/02/2026"
+                   sale.cmdOK.PerformClick()
+                   Assert.Equal({"A sale amount has not been entered!", "A valid sale date (dd/mm/yyyy) has not been entered!"}, UI.Messages.Select(Function(m) m.Trim()))
+
+                   main.mnuExternalProductMonthlyProgress.PerformClick()
+                   Dim progress = Forms.frmExternalProductMonthly
+                   Assert.Equal({"Koala Park|2|100.50|0.00", "Reef Tours & Co|1|150.00|0.00"},
+                                progress.lv.Items.Cast(Of ListViewItem).Select(Function(l) String.Join("|", l.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
+                   Assert.Equal("Sales: $ 250.50    Commission: $ 0.00", progress.labTotal.Text)
+                   progress.udYear.Value = Today.Year - 1
+                   progress.cmdShow.PerformClick()
+                   Assert.Empty(progress.lv.Items)
+               End Sub)
+    End Sub
+
     ' Adds a group of green tickets through the screen's New button and its dialog.
     Private Shared Sub AddGreenTickets(ByVal first As String, ByVal last As String)
         UI.Dialogs(GetType(frmManageGreenTicketsAdd)) =
@@ -140,6 +233,43 @@ Public Class FinanceTests
     End Sub
 
     <Fact>
+    Public Sub TicketEditorCorrectsAMissingGreenTicket()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuTicketMaintenance.PerformClick()
+                   AddGreenTickets("1000", "1009")
+                   Forms.frmManageGreenTickets.lv.Items(0).Selected = True
+                   Forms.frmManageGreenTickets.cmdFinish.PerformClick()
+
+                   main.mnuTicketEditor.PerformClick()
+                   Dim editor = Forms.frmTicketEditor
+                   editor.txtTicketNumber.Text = "1003"
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"DM TL", "1000 to 1009", "Missing"}, {editor.labSalePoint.Text, editor.labGroup.Text, editor.labStatus.Text})
+                   editor.txtOCNumber.Text = "5551234"
+                   editor.txtComments.Text = "Found & used"
+                   editor.chkMissing.Checked = False
+                   editor.cmdSave.PerformClick()
+
+                   editor.txtTicketNumber.Text = "1004"
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"Missing", ""}, {editor.labStatus.Text, editor.txtOCNumber.Text})
+                   editor.txtTicketNumber.Text = "1003"
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"Processed", "5551234", "Found & used"}, {editor.labStatus.Text, editor.txtOCNumber.Text, editor.txtComments.Text})
+                   Assert.False(editor.chkMissing.Checked)
+
+                   ' Another type's ticket of that number was never issued; a number is needed.
+                   editor.comTicketType.SelectedIndex = 1
+                   editor.cmdFind.PerformClick()
+                   editor.txtTicketNumber.Text = ""
+                   editor.cmdFind.PerformClick()
+                   Assert.Equal({"Green ticket 1003 of this type has not been issued!", "A ticket number has not been entered!"}, UI.Messages.Skip(1).Select(Function(m) m.Trim()))
+                   Assert.False(editor.cmdSave.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GreenTicketRangeMustRunUpwards()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
@@ -151,6 +281,111 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ' A MYOB company file as stubs/MYOB/myob.sql makes it, through the stand-in's ODBC driver.
+    Private Shared Function CompanyFile() As String
+        Dim file = IO.Path.Combine(UI.DataFolder, "company.myo")
+        Dim schema = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "MYOB", "myob.sql"))
+        Using myob As New Data.Odbc.OdbcConnection("DRIVER=MYOAU1001;Database=" & file)
+            myob.Open()
+            For Each statement In schema.Split(";"c).Where(Function(s) s.Trim() <> "")
+                Using command = myob.CreateCommand()
+                    command.CommandText = String.Join(vbLf, statement.Split(ControlChars.Lf).Where(Function(l) Not l.StartsWith("--")))
+                    command.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Return file
+    End Function
+
+    ' Tools > Options with the MYOB settings, tested; returns whether the MYOB invoice alert could
+    ' then be chosen.
+    Private Shared Function SetMYOB(ByVal main As frmMain, ByVal dataFile As String) As Boolean
+        Dim canChoose = False
+        UI.Dialogs(GetType(frmOptions)) =
+            Sub(f)
+                Dim options = CType(f, frmOptions)
+                options.ts.SelectedIndex = 1
+                options.txtMYOBDataFile.Text = dataFile
+                options.txtMYOBExecutable.Text = "/opt/myob/myobp.exe"
+                options.txtMYOBUserName.Text = "Administrator"
+                options.cmdTestConnection.PerformClick()
+                UI.WaitFor(Function() options.cmdOK.Enabled)
+                canChoose = options.chkAlertMYOBInvoices.Enabled
+                options.ts.SelectedIndex = 2
+
+                options.chkAlertMYOBInvoices.Checked = canChoose
+                options.cmdOK.PerformClick()
+                If options.Visible Then options.Close()
+            End Sub
+        main.OptionsToolStripMenuItem.PerformClick()
+        Return canChoose
+    End Function
+
+    ' The invoice the reservation window keeps when it could not put it into MYOB itself.
+    Private Shared Sub KeepInvoice(ByVal name As String, ByVal number As String, ByVal nett As Double)
+        Dim web As New Web
+        web.Action = "MYOB"
+        web.ExtraArgs = "&SubAction=NewInvoice&Name=" & name.Replace("&", "|") & "&Address=1 Queen St&Suburb=Brisbane&State=QLD&Postcode=4000" &
+            "&Order=PO7&Description=Terminal transfers&Number=" & number & "&Date=" & Today.ToString("dd/MM/yyyy") &
+            "&FullTotal=" & nett + 11 & "&FullTotalLessGST=" & nett & "&Commission=11&Subtotal=" & nett / 1.1 & "&GST=" & nett / 11 &
+            "&InvoiceTotal=" & nett & "&Uploaded=False"
+        web.ConnectToWebServer()
+        Assert.True(web.result, web.serverMessage)
+    End Sub
+
+    <Fact>
+    Public Sub MYOBInvoiceAlertIsEnteredIntoMYOB()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Assert.True(SetMYOB(main, CompanyFile()), String.Join("|", UI.Messages))
+                   Assert.Contains("Successfully connected to the MYOB data file!", UI.Messages)
+                   KeepInvoice("Smith & Co", "R1001", 44)
+                   KeepInvoice("Jones Travel", "R1002", 55)
+                   ' The main window asks for alerts every 300 ticks of its alert timer: this is the 300th.
+                   GetType(frmMain).GetField("alertSecond", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(main, 299)
+                   GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.timerAlert, {EventArgs.Empty})
+                   Assert.Equal(2, tabsAlerts.Count)
+
+
+                   main.mnuViewAlerts.PerformClick()
+                   Dim shown As String = ""
+                   UI.Dialogs(GetType(frmAlertsMYOBInvoice)) =
+                       Sub(f)
+                           Dim invoice = CType(f, frmAlertsMYOBInvoice)
+                           shown = invoice.txtName.Text & "|" & invoice.txtInvoiceNumber.Text & "|" & invoice.txtNettAmount.Text & "|" & invoice.txtGST.Text & "|" & invoice.txtTotalAmount.Text
+                           invoice.cmdOK.PerformClick()
+                       End Sub
+                   Forms.frmAlerts.lv.Items(0).Selected = True
+
+                   Forms.frmAlerts.cmdView.PerformClick()
+                   Assert.Equal("Smith & Co|R1001|40.00|4.00|44.00", shown)
+                   Assert.Equal(1, Forms.frmAlerts.lv.Items.Count)
+
+                   ' MYOB holds the card and the invoice; the alert is gone for good.
+                   Dim myob As New MYOB
+                   myob.CustomerName = "Smith & Co"
+                   myob.ReservationNumber = "R1001"
+                   Assert.True(myob.customerExists())
+                   Assert.True(myob.invoiceExists())
+                   myob.ReservationNumber = "R1002"
+                   Assert.False(myob.invoiceExists())
+                   myob.CloseConnection()
+                   tabsAlerts = New Alerts
+                   tabsAlerts.CheckForUpdates()
+                   Assert.Equal(1, tabsAlerts.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MYOBFileThatCannotBeOpenedIsRefused()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Assert.False(SetMYOB(main, IO.Path.Combine(UI.DataFolder, "missing", "company.myo")))
+                   Assert.False(Global.TABS.My.MySettings.Default.canUseMYOB)
+               End Sub)
+    End Sub
+
 End Class
+
 
 
