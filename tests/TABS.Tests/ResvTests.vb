@@ -20,11 +20,11 @@ Public Class ResvTests
         Return number
     End Function
 
-    ' The reservation window that a search opened, and the number it was opened on.
+    ' The number of the booking that a search opened in the reservation window, which it closes.
     Private Shared Function Opened() As String
-        Assert.Single(Application.OpenForms.OfType(Of frmReservation)())
-        Application.OpenForms.OfType(Of frmReservation)().Single().Close()
-        Return remoteID
+        Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+        booking.Close()
+        Return booking.labNumber.Text
     End Function
 
     Private Shared Function Rows(ByVal lv As ListView, ByVal ParamArray columns() As Integer) As String()
@@ -185,10 +185,21 @@ Public Class ResvTests
                    Dim today = Date.Today.ToString("dd/MM/yyyy")
                    Dim qantas = Book("Smith Family", today, "&FlightNumber1=QF123&FlightTime1=09:30&Terminal1=D&Voucher=V1")
                    Dim virgin = Book("Jones", today, "&FlightNumber1=VA400&FlightTime1=07:15&Terminal1=I")
+                   Dim jetstar = Book("Green", today, "&FlightNumber1=JQ9&FlightTime1=12:00")
                    Dim later = Book("Brown", Day1, "&FlightNumber1=JQ7&FlightTime1=11:00")
                    main.ManifestToolStripMenuItem.PerformClick()
                    Dim form = Global.TABS.My.MyProject.Forms.frmReservationManifest
-                   Assert.Equal({virgin & "|Jones|2||VA400|07:15|No", qantas & "|Smith Family|2|V1|QF123|09:30|No"}, Rows(form.lv, 0, 2, 3, 4, 5, 6, 7))
+                   Assert.Equal({virgin & "|Jones|2||VA400|07:15|No", qantas & "|Smith Family|2|V1|QF123|09:30|No", jetstar & "|Green|2||JQ9|12:00|No"},
+                                Rows(form.lv, 0, 2, 3, 4, 5, 6, 7))
+
+                   ' A booking opened from the manifest and cancelled leaves it.
+                   form.lv.Items(2).Selected = True
+                   form.cmdOpen.PerformClick()
+                   Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   Assert.Equal(jetstar, booking.labNumber.Text)
+                   UI.Dialogs(GetType(frmReservationCancel)) = Sub(f) CType(f, frmReservationCancel).cmdOK.PerformClick()
+                   booking.cmdDelete.PerformClick()
+                   Assert.Equal({virgin, qantas}, Rows(form.lv, 0))
 
                    ' Printed through File > Print on this machine's printer, here caught as preview pages.
                    Dim printDialog = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
@@ -384,6 +395,35 @@ Public Class ResvTests
                    form.Close()
                    main.mnuTrackworkDates.PerformClick()
                    Assert.Equal({Day1}, Rows(Global.TABS.My.MyProject.Forms.frmTimetablePublicHolidays.lvTrackwork, 0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheReservationFormWarnsOfStopSellAndTrackworkDates()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuStopSell.PerformClick()
+                   AddStopSell(Global.TABS.My.MyProject.Forms.frmReservationsBlackListedTravel, Day1, "Track closure")
+                   main.mnuTrackworkDates.PerformClick()
+                   UI.Dialogs(GetType(frmReservationsTrackworkAdd)) = Sub(f)
+                                                                         Dim dialog = CType(f, frmReservationsTrackworkAdd)
+                                                                         dialog.txtTravelDate.Text = Day2
+                                                                         dialog.txtURL.Text = "https://translink.example/notice"
+                                                                         dialog.cmdOK.PerformClick()
+                                                                     End Sub
+                   Global.TABS.My.MyProject.Forms.frmTimetablePublicHolidays.cmdNewTrackwork.PerformClick()
+                   main.NewReservationToolStripMenuItem.PerformClick()
+                   Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   booking.tv.SelectedNode = booking.tv.Nodes("Travel")
+                   For Each travelDate In {Day1, Today.AddDays(4).ToString("dd/MM/yyyy"), Day2}
+                       UI.Dialogs(GetType(frmDate)) = Sub(f)
+                                                          CType(f, frmDate).cal.SelectionStart = Date.ParseExact(travelDate, "dd/MM/yyyy", Nothing)
+                                                          CType(f, frmDate).cmdOK.PerformClick()
+                                                      End Sub
+                       booking.cmdDate.PerformClick()
+                   Next
+                   Dim warning = "The entered date falls on a stop-sell or trackwork date!" & vbNewLine & "Reason: "
+                   Assert.Equal({warning & "Track closure", warning & "Trackwork: https://translink.example/notice"}, UI.Messages.ToArray())
                End Sub)
     End Sub
 
