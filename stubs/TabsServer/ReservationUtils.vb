@@ -1,6 +1,6 @@
 ' Action=ReservationUtils: the stop-sell travel dates, on which no booking or walk-up sale is
 ' made, and the check that the reservation form, the walk-up sale and the kiosk make against them
-' and against the trackwork dates (kept through Timetable, Timetable.resv.vb).
+' and against the trackwork dates, which Timetable's trackwork sub-actions keep here (Trackwork).
 Partial Public Class ReservationUtils
     Public Const Tables As String =
         "CREATE TABLE IF NOT EXISTS stopsell (id INTEGER PRIMARY KEY, stopdate TEXT NOT NULL, reason TEXT NOT NULL);" &

@@ -11,7 +11,6 @@ Partial Public Class Reservations
 
     Public Shared Function Resv(ByVal req As Request) As String
         ' Dates and names come as the screens send them: dd/MM/yyyy, "&" as "|".
-        Dim name = req("TravelAgent").Replace("|", "&")
         Select Case req("ResAction")
             Case "SearchNumber"
                 Return Request.Ok(If(req.Query("SELECT id FROM bookings WHERE id = @p0", req("BookingNumber")).Count = 0, "0", req("BookingNumber")))
@@ -27,7 +26,7 @@ Partial Public Class Reservations
                 Return Request.Ok(String.Join(vbLf, req.Query("SELECT DISTINCT travelagent FROM bookings WHERE travelagent <> 'None' " &
                     "ORDER BY travelagent").Select(Function(r) r(0).ToString())))
             Case "SearchAgent"
-                Return Matches(req, "b.travelagent = @p0" & Between(req), name)
+                Return Matches(req, "b.travelagent = @p0" & Between(req), req("TravelAgent").Replace("|", "&"))
             Case "SearchVoucher"
                 Return Matches(req, "b.voucher = @p0 AND b.voucher <> ''", req("Voucher"))
             Case "SearchTravelDate"
