@@ -15,6 +15,8 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
+        {"Prebook", AddressOf Prebook.Handle},
+        {"DRADETO", AddressOf DRADETO.Handle},
         {"Reservations", AddressOf Reservations.Handle},
         {"Contacts", AddressOf Contacts.Handle},
         {"QRStations", AddressOf QRStations.Handle},
@@ -23,6 +25,7 @@ Public Class Program
         {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
         {"Suburbs", AddressOf Suburbs.Handle},
         {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
+        {"TicketBooks", AddressOf TicketBooks.Handle},
         {"Timetable", AddressOf Timetable.Handle},
         {"ReloadTrains", AddressOf ReloadTrains.Handle},
         {"Users", AddressOf Users.Handle},
@@ -36,7 +39,8 @@ Public Class Program
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables,
+        Prebook.Tables, ReservationUtils.PostcodeTables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
