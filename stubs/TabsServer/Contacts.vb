@@ -266,9 +266,20 @@ Partial Public Class Contacts
         Return Request.Ok(sent.ToString())
     End Function
 
-    ' The CBD tickets of the ticket books sold to the contact between two dates, and their total.
+    ' The CBD tickets of the ticket books sold to the contact between two dates (dd/MM/yyyy, both
+    ' days counted), and their invoiced total: "tickets|total". The sales are the TicketBooks
+    ' Action's (frmTicketBooks); none are kept until that Action keeps them.
     Private Shared Function CO2(ByVal req As Request) As String
-        Return Request.Failed("CO2")
+        Dim first, last As DateTime
+        If Not DateTime.TryParseExact(req("StartDate"), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, first) OrElse
+            Not DateTime.TryParseExact(req("EndDate"), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, last) Then
+            Return Request.Failed("Dates must be entered in dd/mm/yyyy format")
+        End If
+        If req.Query("SELECT 1 FROM sqlite_master WHERE name = 'ticket_book_sales'").Count = 0 Then Return Request.Ok("0|0")
+        Dim row = req.Query("SELECT IFNULL(SUM(total_tickets), 0), IFNULL(SUM(invoiced_amount), 0) FROM ticket_book_sales " &
+            "WHERE contact_id = @p0 AND book_type = 0 AND substr(sale_date_full, 1, 10) BETWEEN @p1 AND @p2",
+            req("ContactID"), first.ToString("yyyy-MM-dd"), last.ToString("yyyy-MM-dd"))(0)
+        Return Request.Ok(row(0) & "|" & CDbl(row(1)).ToString(Globalization.CultureInfo.InvariantCulture))
     End Function
 
     ' Every suburb, state or country that the contacts' addresses hold, or None.

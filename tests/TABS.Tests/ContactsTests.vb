@@ -2,6 +2,11 @@
 ' keywords, market segments, buckets, bulk email and reactivation.
 Public Class ContactsTests
 
+    ' PDFsharp's fonts, as the program's start gives them (My.MyApplication).
+    Shared Sub New()
+        If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New FontResolver
+    End Sub
+
     ' Enters a contact through Contacts > New Contact as a user does, once frmUserAdd has loaded
     ' its lists, and returns the card that opens.
     Private Shared Function NewContact(ByVal main As frmMain, ByVal name As String, Optional ByVal fill As Action(Of frmUserAdd) = Nothing) As frmUserCard
@@ -264,6 +269,84 @@ Public Class ContactsTests
                    Global.TABS.My.MyProject.Forms.frmUserSearchLocality.cmdOK.PerformClick()
                    Assert.Equal({"A contact name to search for has not been entered!", "The search did not find any matches!",
                                  "A suburb or postcode to search for has not been entered!"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
+    ' What a user enters in frmDateRange when the card asks for the statement's dates.
+    Private Shared Sub AnswerDateRange(ByVal first As String, ByVal last As String)
+        UI.Dialogs(GetType(frmDateRange)) =
+            Sub(f)
+                Dim range = CType(f, frmDateRange)
+                range.txtTravelDate1.Text = first
+                range.txtTravelDate2.Text = last
+                range.cmdOK.PerformClick()
+                If range.Visible Then range.cmdCancel.PerformClick()
+            End Sub
+    End Sub
+
+    ' The card's CO2 statement for a date range is written as a PDF, and mailed with that PDF.
+    <Fact>
+    Public Sub CO2StatementIsSavedAsPdfAndMailed()
+        UI.Run(Sub()
+                   Dim card = NewContact(UI.LogIn(), "Sunset Travel", Sub(f)
+                                                                          f.txtEmail.Text = "bookings@sunset.example"
+                                                                          f.chkTBCBD.Checked = True
+                                                                      End Sub)
+                   Assert.Equal("Ticket Books (CBD)", card.labClasses.Text)
+                   Dim pdf = IO.Path.Combine(UI.DataFolder, "statement.pdf")
+                   AnswerDateRange("01/07/2026", "31/07/2026")
+                   UI.AnswerFileDialog(pdf)
+                   Try
+                       card.PDFChecklistToolStripMenuItem.PerformClick()
+                   Catch ex As ComponentModel.Win32Exception
+                       ' Nothing on this machine opens a saved PDF.
+                   End Try
+                   Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdf), 0, 4))
+                   Dim mail = IO.Path.Combine(UI.DataFolder, "mail")
+                   Environment.SetEnvironmentVariable("TABS_MAIL_DIR", mail)
+                   AnswerDateRange("01/07/2026", "31/07/2026")
+                   card.EmailCarbonCertificateToolStripMenuItem.PerformClick()
+                   Environment.SetEnvironmentVariable("TABS_MAIL_DIR", Nothing)
+                   Dim sent = IO.Directory.GetDirectories(mail).Single()
+                   Assert.StartsWith("To: bookings@sunset.example" & vbLf & "Subject: Jalnonia CO2 Emissions Statement" & vbLf &
+                                     "Attachments: CO2_Emissions_Statement.pdf", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
+                   Assert.True(IO.File.Exists(IO.Path.Combine(sent, "CO2_Emissions_Statement.pdf")))
+                   Assert.Empty(UI.Messages)
+               End Sub)
+    End Sub
+
+    ' Dates out of order are refused by frmDateRange, and a contact without an email address gets no mail.
+    <Fact>
+    Public Sub CO2StatementNeedsDatesInOrderAndAnEmailAddress()
+        UI.Run(Sub()
+                   Dim card = NewContact(UI.LogIn(), "Walk In")
+                   AnswerDateRange("31/07/2026", "01/07/2026")
+                   card.EmailCarbonCertificateToolStripMenuItem.PerformClick()
+                   AnswerDateRange("01/07/2026", "31/07/2026")
+                   card.EmailCarbonCertificateToolStripMenuItem.PerformClick()
+                   Assert.Equal({"The start date is after the end date!", "An email address for this contact has not been entered!"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
+    ' Delete marks the contact inactive: its card closes, and open searches and reservations lose it.
+    <Fact>
+    Public Sub DeletedContactLeavesOpenWindows()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.NewReservationToolStripMenuItem.PerformClick()
+                   Dim reservation = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   Dim card = NewContact(main, "Sunset Travel", Sub(f) f.chkTravelAgent.Checked = True)
+                   NewContact(main, "Sunrise Travel").Close()
+                   main.NameSearchToolStripMenuItem.PerformClick()
+                   Dim search = Global.TABS.My.MyProject.Forms.frmUserSearchName
+                   search.txtContact.Text = "travel"
+                   search.cmdOK.PerformClick()
+                   Assert.Equal({"Sunrise Travel", "Sunset Travel"}, Listed(search.lv))
+                   card.cmdDelete.PerformClick()
+                   Assert.True(card.IsDisposed)
+                   Assert.Equal({"Sunrise Travel"}, Listed(search.lv))
+                   Assert.Empty(reservation.comTravelAgent.Items)
+                   Assert.Equal("2|Sunrise Travel", Contacts("SearchName&Contact=travel"))
                End Sub)
     End Sub
 End Class
