@@ -450,7 +450,8 @@ Public Class frmUserCard
         ' An existing file is removed first. If removal fails, the method returns without writing.
         If fileExists = True Then
             Try
-                My.Computer.FileSystem.DeleteFile(frmMain.sd.FileName, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                ' Mono's run-time takes the file for a directory in the overload with UI options.
+                My.Computer.FileSystem.DeleteFile(frmMain.sd.FileName)
             Catch ex As Exception
                 Exit Sub
             End Try
@@ -479,7 +480,7 @@ Public Class frmUserCard
 
         If fileExists = True Then
             Try
-                My.Computer.FileSystem.DeleteFile(fileName, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                My.Computer.FileSystem.DeleteFile(fileName)
             Catch ex As Exception
                 Exit Sub
             End Try

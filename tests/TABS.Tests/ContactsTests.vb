@@ -304,14 +304,18 @@ Public Class ContactsTests
                    Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdf), 0, 4))
                    Dim mail = IO.Path.Combine(UI.DataFolder, "mail")
                    Environment.SetEnvironmentVariable("TABS_MAIL_DIR", mail)
-                   AnswerDateRange("01/07/2026", "31/07/2026")
-                   card.EmailCarbonCertificateToolStripMenuItem.PerformClick()
+                   ' The second mail meets the first one's PDF, which it replaces.
+                   For Each mm In {"06", "07"}
+                       AnswerDateRange("01/" & mm & "/2026", "30/" & mm & "/2026")
+                       card.EmailCarbonCertificateToolStripMenuItem.PerformClick()
+                   Next
                    Environment.SetEnvironmentVariable("TABS_MAIL_DIR", Nothing)
-                   Dim sent = IO.Directory.GetDirectories(mail).Single()
+                   Assert.Empty(UI.Messages)
+                   Assert.Equal(2, IO.Directory.GetDirectories(mail).Length)
+                   Dim sent = IO.Directory.GetDirectories(mail).Max()
                    Assert.StartsWith("To: bookings@sunset.example" & vbLf & "Subject: Jalnonia CO2 Emissions Statement" & vbLf &
                                      "Attachments: CO2_Emissions_Statement.pdf", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
                    Assert.True(IO.File.Exists(IO.Path.Combine(sent, "CO2_Emissions_Statement.pdf")))
-                   Assert.Empty(UI.Messages)
                End Sub)
     End Sub
 
