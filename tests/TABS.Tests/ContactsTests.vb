@@ -353,4 +353,45 @@ Public Class ContactsTests
                    Assert.Equal("2|Sunrise Travel", Contacts("SearchName&Contact=travel"))
                End Sub)
     End Sub
+
+    ' Adds a journal entry through the journal's Add button and frmUserJournalAdd.
+    Private Shared Sub AddJournal(ByVal journal As frmUserJournal, ByVal title As String, ByVal text As String, ByVal isPrivate As Boolean)
+        UI.Dialogs(GetType(frmUserJournalAdd)) =
+            Sub(f)
+                Dim entry = CType(f, frmUserJournalAdd)
+                entry.txtTitle.Text = title
+                entry.txtJournal.Text = text
+                entry.chkPrivate.Checked = isPrivate
+                entry.cmdOK.PerformClick()
+                If entry.Visible Then entry.cmdCancel.PerformClick()
+            End Sub
+        journal.cmdAdd.PerformClick()
+    End Sub
+
+    ' The card's Notes button lists the journal; entries are added, and a private one is its author's.
+    <Fact>
+    Public Sub JournalEntriesAreAddedAndListed()
+        UI.Run(Sub()
+                   Dim card = NewContact(UI.LogIn(), "Sunset Travel")
+                   card.cmdNotes.PerformClick()
+                   Dim journal = Application.OpenForms.OfType(Of frmUserJournal)().Single()
+                   Assert.Equal("Sunset Travel", journal.labContact.Text)
+                   AddJournal(journal, "Rates agreed", "Net rates from July" & vbCrLf & "Confirmed by phone & email", False)
+                   AddJournal(journal, "Credit check", "Pays late", True)
+                   Assert.Equal({"Credit check|Alice Admin|Yes", "Rates agreed|Alice Admin|"},
+                                journal.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & "|" & i.SubItems(2).Text & "|" & i.SubItems(3).Text))
+                   Assert.Equal(Today.ToString("dd/MM/yyyy"), journal.lv.Items(0).Text.Substring(0, 10))
+                   journal.lv.Items(1).Selected = True
+                   Assert.Equal("Net rates from July" & vbCrLf & "Confirmed by phone & email", journal.txtEntry.Text)
+                   Assert.Equal("This contact has 2 journal entries", card.labJournal.Text)
+                   AddJournal(journal, " ", "No title", False)
+                   Assert.Equal({"A journal title is mandatory!"}, UI.Messages.ToArray())
+                   Assert.Equal(2, journal.lv.Items.Count)
+                   ' Another user sees the public entry only.
+                   journal.Close()
+                   UI.LogIn("editor", "editor123")
+                   card.cmdNotes.PerformClick()
+                   Assert.Equal({"Rates agreed"}, Application.OpenForms.OfType(Of frmUserJournal)().Single().lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+               End Sub)
+    End Sub
 End Class
