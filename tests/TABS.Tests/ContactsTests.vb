@@ -394,4 +394,81 @@ Public Class ContactsTests
                    Assert.Equal({"Rates agreed"}, Application.OpenForms.OfType(Of frmUserJournal)().Single().lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
                End Sub)
     End Sub
+
+    ' Presses Delete in a list, as a user removes an alias, key word or attachment.
+    Private Shared Sub PressDelete(ByVal form As Form, ByVal list As String)
+        form.GetType().GetMethod(list & "_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {Nothing, New KeyEventArgs(Keys.Delete)})
+    End Sub
+
+    ' The card's Aliases and Key Words buttons keep a contact's other names and key words, which
+    ' the name and keyword searches find; each is kept once.
+    <Fact>
+    Public Sub AliasesAndKeywordsAreKeptOnceAndDeleted()
+        UI.Run(Sub()
+                   Dim card = NewContact(UI.LogIn(), "Sunset Travel")
+                   card.cmdAliases.PerformClick()
+                   Dim aliases = Application.OpenForms.OfType(Of frmUserAlias)().Single()
+                   For Each name In {"Sunset Tours", "Sunset Coaches", "sunset tours"}
+                       aliases.txtAlias.Text = name
+                       aliases.cmdOK.PerformClick()
+                   Next
+                   card.cmdKeywords.PerformClick()
+                   Dim keywords = Application.OpenForms.OfType(Of frmUserKeywords)().Single()
+                   For Each word In {"Golf", "Surf", "golf"}
+                       keywords.txtKeyword.Text = word
+                       keywords.cmdOK.PerformClick()
+                   Next
+                   Assert.Equal({"This alias is already attached to this contact!", "This key word is already attached to this contact!"}, UI.Messages.ToArray())
+                   Assert.Equal("1|Sunset Travel", Contacts("SearchName&Contact=coaches"))
+                   Assert.Equal("1|Sunset Travel", Contacts("SearchKeyword&Contact=surf"))
+                   aliases.lbAlias.SelectedItem = "Sunset Coaches"
+                   PressDelete(aliases, "lbAlias")
+                   keywords.lbKeywords.SelectedItem = "Surf"
+                   PressDelete(keywords, "lbKeywords")
+                   Assert.Equal({"Sunset Tours"}, aliases.lbAlias.Items.Cast(Of String)())
+                   Assert.Equal({"Golf"}, keywords.lbKeywords.Items.Cast(Of String)())
+                   Assert.Equal("", Contacts("SearchName&Contact=coaches"))
+                   Assert.Equal("Golf", Contacts("ListKeywords"))
+               End Sub)
+    End Sub
+
+    ' The card's Files button keeps bookmarks to files: added through Browse, opened, and deleted.
+    <Fact>
+    Public Sub AttachmentsAreAddedOpenedAndDeleted()
+        UI.Run(Sub()
+                   Dim card = NewContact(UI.LogIn(), "Sunset Travel")
+                   Dim file = IO.Path.Combine(UI.DataFolder, "agreement.txt")
+                   IO.File.WriteAllText(file, "Agency agreement")
+                   card.cmdFiles.PerformClick()
+                   Dim files = Application.OpenForms.OfType(Of frmUserFiles)().Single()
+                   For Each description In {"Agency agreement", "agency AGREEMENT", "Price list"}
+                       UI.Dialogs(GetType(frmUserFilesAdd)) =
+                           Sub(f)
+                               Dim add = CType(f, frmUserFilesAdd)
+                               UI.AnswerFileDialog(If(description = "Price list", IO.Path.Combine(UI.DataFolder, "tabs.db"), file))
+                               add.cmdBrowse.PerformClick()
+                               add.txtDescription.Text = description
+                               add.cmdOK.PerformClick()
+                               If add.Visible Then add.cmdCancel.PerformClick()
+                           End Sub
+                       files.cmdAdd.PerformClick()
+                   Next
+                   Assert.Equal({"An attachment with this description already exists for this contact!"}, UI.Messages.ToArray())
+                   Assert.Equal({"Agency agreement", "Price list"}, files.lbAttachments.Items.Cast(Of String)())
+                   Assert.Equal("This contact has 2 attachments", card.labAttachments.Text)
+                   files.lbAttachments.SelectedIndex = 0
+                   Try
+                       files.cmdView.PerformClick()
+                   Catch ex As ComponentModel.Win32Exception
+                       ' Nothing on this machine opens a document.
+                   End Try
+                   IO.File.Delete(file)
+                   files.cmdView.PerformClick()
+                   Assert.StartsWith("The attachment can not be found at the specified location!", UI.Messages.Last())
+                   files.cmdDelete.PerformClick()
+                   Assert.Equal({"Price list"}, files.lbAttachments.Items.Cast(Of String)())
+                   Assert.Equal("This contact has 1 attachments", card.labAttachments.Text)
+                   Assert.Equal("2|Price list|" & IO.Path.Combine(UI.DataFolder, "tabs.db"), Contacts("Attachments&ContactID=1"))
+               End Sub)
+    End Sub
 End Class
