@@ -471,4 +471,53 @@ Public Class ContactsTests
                    Assert.Equal("2|Price list|" & IO.Path.Combine(UI.DataFolder, "tabs.db"), Contacts("Attachments&ContactID=1"))
                End Sub)
     End Sub
+
+    ' Drops contacts on a list as a user drags them from a search ("ContactSearch|id|name|...")
+    ' or from a bucket ("Buckets|id|name|...").
+    Private Shared Sub Drop(ByVal form As Form, ByVal list As ListView, ByVal contacts As String)
+        form.GetType().GetMethod("lv_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form,
+            {list, New DragEventArgs(New DataObject(DataFormats.Text, contacts), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+    End Sub
+
+    ' Contacts > Buckets: buckets hold contacts dropped from searches, and follow their edits.
+    <Fact>
+    Public Sub BucketsHoldDroppedContactsThatFollowEdits()
+        UI.Run(Sub()
+                   ' A program starts with no buckets.
+                   buckets = New Bucket
+                   Dim main = UI.LogIn()
+                   Dim card = NewContact(main, "Sunset Travel")
+                   NewContact(main, "Coral Motel").Close()
+                   main.mnuBuckets.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmUserBuckets
+                   form.cmdAdd.PerformClick()
+                   form.cmdAdd.PerformClick()
+                   Assert.Equal({"New Bucket", "New Bucket 2"}, form.tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+                   form.tv.SelectedNode = form.tv.Nodes(0)
+                   Drop(form, form.lv, "ContactSearch|1|Sunset Travel")
+                   Assert.Equal({"Select a bucket to drop contacts into!"}, UI.Messages.ToArray())
+                   ' A bucket renamed in the tree, as its label edit ends.
+                   Dim agents = form.tv.Nodes(0).Nodes(0)
+                   form.GetType().GetMethod("tv_AfterLabelEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form,
+                       {form.tv, New NodeLabelEditEventArgs(agents, "Agents")})
+                   agents.Text = "Agents"
+                   form.tv.SelectedNode = agents
+                   Drop(form, form.lv, "ContactSearch|1|Sunset Travel|2|Coral Motel")
+                   Drop(form, form.lv, "ContactSearch|1|Sunset Travel")
+                   Assert.Equal({"Coral Motel", "Sunset Travel"}, Listed(form.lv))
+                   EditContact(card, Sub(f) f.txtContact.Text = "Sunrise Travel")
+                   Assert.Equal({"Coral Motel", "Sunrise Travel"}, Listed(form.lv))
+                   form.tv.SelectedNode = form.tv.Nodes(0).Nodes(1)
+                   Assert.Empty(form.lv.Items)
+                   form.tv.SelectedNode = agents
+                   Assert.Equal({"Coral Motel", "Sunrise Travel"}, Listed(form.lv))
+                   card.cmdDelete.PerformClick()
+                   Assert.Equal({"Coral Motel"}, Listed(form.lv))
+                   Assert.Equal(1, buckets.ContactCount("Agents"))
+                   form.tv.SelectedNode = form.tv.Nodes(0).Nodes(1)
+                   form.GetType().GetMethod("tv_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {Nothing, New KeyEventArgs(Keys.Delete)})
+                   Assert.Equal({"Agents"}, form.tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+                   Assert.Equal(1, buckets.Count)
+               End Sub)
+    End Sub
 End Class
