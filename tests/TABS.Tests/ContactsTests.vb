@@ -520,4 +520,66 @@ Public Class ContactsTests
                    Assert.Equal(1, buckets.Count)
                End Sub)
     End Sub
+
+    ' What the stand-in server keeps, one row a line: the mail it was asked to send is seen nowhere else.
+    Private Shared Function Kept(ByVal sql As String) As String
+        Dim type = System.Type.GetType("Mono.Data.Sqlite.SqliteConnection, Mono.Data.Sqlite")
+        Using db = CType(Activator.CreateInstance(type, "Data Source=" & IO.Path.Combine(UI.DataFolder, "tabs.db")), Data.IDbConnection)
+            db.Open()
+            Using cmd = db.CreateCommand()
+                cmd.CommandText = sql
+                Dim rows As New List(Of String)
+                Using reader = cmd.ExecuteReader()
+                    While reader.Read()
+                        rows.Add(String.Join("|", Enumerable.Range(0, reader.FieldCount).Select(Function(i) reader.GetValue(i).ToString())))
+                    End While
+                End Using
+                Return String.Join(vbLf, rows)
+            End Using
+        End Using
+    End Function
+
+    ' Contacts > Bulk Email: contacts with an email address, dropped from a search or a bucket,
+    ' are each sent the message; the stand-in server keeps what it was asked to send.
+    <Fact>
+    Public Sub BulkEmailGoesToTheDroppedContactsWithAnAddress()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "Sunset Travel", Sub(f) f.txtEmail.Text = "bookings@sunset.example").Close()
+                   NewContact(main, "Coral Motel", Sub(f) f.txtEmail.Text = "stay@coral.example").Close()
+                   NewContact(main, "Walk In").Close()
+                   main.mnuBulkEmail.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmUserEmail
+                   Drop(form, form.lv, "ContactSearch|1|Sunset Travel|3|Walk In")
+                   Drop(form, form.lv, "Buckets|2|Coral Motel|1|Sunset Travel")
+                   Assert.Equal({"Sunset Travel", "Coral Motel"}, Listed(form.lv))
+                   form.txtTitle.Text = "Winter specials"
+                   form.txtMessage.Text = "Half price in June"
+                   form.cmdOK.PerformClick()
+                   UI.WaitFor(Function() form.IsDisposed)
+                   Assert.Empty(UI.Messages)
+                   Assert.Equal("1|bookings@sunset.example|Winter specials" & vbLf & "2|stay@coral.example|Winter specials",
+                                Kept("SELECT contact_id, email_address, title FROM contact_mail ORDER BY contact_id"))
+                   Assert.Contains("Half price in June", Kept("SELECT message FROM contact_mail WHERE contact_id = 2"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BulkEmailNeedsATitleAMessageAndContacts()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "Walk In").Close()
+                   main.mnuBulkEmail.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmUserEmail
+                   form.cmdOK.PerformClick()
+                   form.txtTitle.Text = "Winter specials"
+                   form.cmdOK.PerformClick()
+                   form.txtMessage.Text = "Half price in June"
+                   Drop(form, form.lv, "ContactSearch|1|Walk In")
+                   form.cmdOK.PerformClick()
+                   Assert.Equal({"No email title has been entered!", "No email message has been entered!",
+                                 "There are no contacts selected to receive the email!"}, UI.Messages.ToArray())
+                   Assert.Equal("", Kept("SELECT * FROM contact_mail"))
+               End Sub)
+    End Sub
 End Class
