@@ -582,4 +582,37 @@ Public Class ContactsTests
                    Assert.Equal("", Kept("SELECT * FROM contact_mail"))
                End Sub)
     End Sub
+
+    ' Contacts > Reactivate Contact lists the inactive contacts; one is made active again, and the
+    ' list is saved with File > Save to Spreadsheet.
+    <Fact>
+    Public Sub InactiveContactsAreListedReactivatedAndSaved()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   For Each name In {"Sunset Travel", "Coral Motel", "Reef Motel"}
+                       Dim card = NewContact(main, name)
+                       If name <> "Reef Motel" Then card.cmdDelete.PerformClick()
+                   Next
+                   UI.Messages.Clear()
+                   main.mnuReactivateContact.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmUserReactivate
+                   Assert.Equal({"Coral Motel", "Sunset Travel"}, Listed(form.lv))
+                   form.cmdReactivate.PerformClick()
+                   Assert.Empty(UI.Messages)
+                   form.lv.Items(0).Selected = True
+                   form.cmdReactivate.PerformClick()
+                   Assert.Equal({"Are you sure you wish to reactivate Coral Motel?"}, UI.Messages.ToArray())
+                   Assert.Equal({"Sunset Travel"}, Listed(form.lv))
+                   Assert.Equal("2|Coral Motel" & vbLf & "3|Reef Motel", Contacts("SearchName&Contact=motel"))
+                   Dim file = IO.Path.Combine(UI.DataFolder, "inactive.xls")
+                   Global.TABS.My.MySettings.Default.openExcelFile = False
+                   UI.AnswerFileDialog(file)
+                   main.mnuSave.PerformClick()
+                   Global.TABS.My.MySettings.Default.openExcelFile = True
+                   Dim saved = Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file))
+                   Assert.Contains("Inactive Contact", saved)
+                   Assert.Contains("Sunset Travel", saved)
+                   Assert.DoesNotContain("Coral Motel", saved)
+               End Sub)
+    End Sub
 End Class
