@@ -62,6 +62,28 @@ Public Class ContactsTests
                    Assert.Equal("Sunset Pty Ltd", card.labOrganisation.Text)
                    Assert.Equal("Travel Agent", card.labClasses.Text)
                    Assert.Contains("Sunset Travel & Tours", reservation.comTravelAgent.Items.Cast(Of String)())
+                   NewContact(main, "Coral Motel", Sub(f) f.chkGoldCoast.Checked = True)
+                   Assert.Contains("Coral Motel", reservation.comAccommodation1.Items.Cast(Of String)())
+               End Sub)
+    End Sub
+
+    ' A limousine driver is saved with the company chosen from the companies kept so far.
+    <Fact>
+    Public Sub LimousineDriverBelongsToACompany()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   NewContact(main, "City Limos", Sub(f) f.chkLimousineCompany.Checked = True).Close()
+                   NewContact(main, "Bay Limos", Sub(f) f.chkLimousineCompany.Checked = True).Close()
+                   Dim companies As String() = Nothing, company As String = Nothing
+                   Dim card = NewContact(main, "Dave Driver", Sub(f)
+                                                                 f.chkLimousineDriver.Checked = True
+                                                                 companies = f.comLC.Items.Cast(Of String)().ToArray()
+                                                                 f.comLC.SelectedIndex = 1
+                                                             End Sub)
+                   Assert.Equal({"Bay Limos", "City Limos"}, companies)
+                   Assert.Equal("Limousine Driver", card.labClasses.Text)
+                   EditContact(card, Sub(f) company = If(f.chkLimousineDriver.Checked, f.comLC.Text, ""))
+                   Assert.Equal("City Limos", company)
                End Sub)
     End Sub
 
@@ -167,12 +189,13 @@ Public Class ContactsTests
                    Dim search = Global.TABS.My.MyProject.Forms.frmUserSearchName
                    search.txtContact.Text = "sunset"
                    search.cmdOK.PerformClick()
+                   Dim loaded As String = Nothing
                    EditContact(card, Sub(f)
-                                         Assert.Equal("Sunset Travel", f.txtContact.Text)
-                                         Assert.True(f.chkTravelAgent.Checked)
+                                         loaded = f.txtContact.Text & "|" & f.chkTravelAgent.Checked
                                          f.chkTravelAgent.Checked = False
                                          f.chkAffiliateProgram.Checked = True
                                      End Sub)
+                   Assert.Equal("Sunset Travel|True", loaded)
                    Assert.Equal("Affiliate Program", card.labClasses.Text)
                    Assert.Empty(reservation.comTravelAgent.Items)
                    Assert.Equal({"Sunset Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
