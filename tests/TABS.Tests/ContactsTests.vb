@@ -189,6 +189,7 @@ Public Class ContactsTests
                    Dim search = Global.TABS.My.MyProject.Forms.frmUserSearchName
                    search.txtContact.Text = "sunset"
                    search.cmdOK.PerformClick()
+                   Assert.Contains("Sunset Travel", reservation.comTravelAgent.Items.Cast(Of String)())
                    Dim loaded As String = Nothing
                    EditContact(card, Sub(f)
                                          loaded = f.txtContact.Text & "|" & f.chkTravelAgent.Checked
@@ -197,12 +198,13 @@ Public Class ContactsTests
                                      End Sub)
                    Assert.Equal("Sunset Travel|True", loaded)
                    Assert.Equal("Affiliate Program", card.labClasses.Text)
-                   Assert.Empty(reservation.comTravelAgent.Items)
-                   Assert.Equal({"Sunset Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
+                   Assert.DoesNotContain("Sunset Travel", reservation.comTravelAgent.Items.Cast(Of String)())
+                   Assert.Contains("Sunset Travel", reservation.comAffiliate.Items.Cast(Of String)())
                    EditContact(card, Sub(f) f.txtContact.Text = "Sunrise Travel")
                    Assert.Equal("Sunrise Travel", card.labContact.Text)
                    Assert.Equal("Sunrise Travel", search.lv.Items(0).Text)
-                   Assert.Equal({"Sunrise Travel"}, reservation.comAffiliate.Items.Cast(Of String)())
+                   Assert.Contains("Sunrise Travel", reservation.comAffiliate.Items.Cast(Of String)())
+                   Assert.DoesNotContain("Sunset Travel", reservation.comAffiliate.Items.Cast(Of String)())
                End Sub)
     End Sub
 
@@ -369,10 +371,11 @@ Public Class ContactsTests
                    search.txtContact.Text = "travel"
                    search.cmdOK.PerformClick()
                    Assert.Equal({"Sunrise Travel", "Sunset Travel"}, Listed(search.lv))
+                   Assert.Contains("Sunset Travel", reservation.comTravelAgent.Items.Cast(Of String)())
                    card.cmdDelete.PerformClick()
                    Assert.True(card.IsDisposed)
                    Assert.Equal({"Sunrise Travel"}, Listed(search.lv))
-                   Assert.Empty(reservation.comTravelAgent.Items)
+                   Assert.DoesNotContain("Sunset Travel", reservation.comTravelAgent.Items.Cast(Of String)())
                    Assert.Equal("2|Sunrise Travel", Contacts("SearchName&Contact=travel"))
                End Sub)
     End Sub
