@@ -47,6 +47,40 @@ Partial Public Class frmMain
         frmPostcodeCapture.BringToFront()
     End Sub
 
+    Private Sub mnuTicketBookSale_Click(sender As Object, e As EventArgs) Handles mnuTicketBookSale.Click, tsTicketBookSale.Click
+        frmTicketBooks.MdiParent = Me
+        frmTicketBooks.Show()
+        frmTicketBooks.BringToFront()
+    End Sub
+
+    Private Sub MonthlyProgressToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonthlyProgressToolStripMenuItem.Click, tsTicketBookMonthlyProgress.Click
+        frmTicketBookMonthly.MdiParent = Me
+        frmTicketBookMonthly.Show()
+        frmTicketBookMonthly.BringToFront()
+    End Sub
+
+    ' Delete Transaction and Change Sale Number act on the sale selected in the monthly progress,
+    ' which enables them.
+    Private Sub mnuDeleteTicketbook_Click(sender As Object, e As EventArgs) Handles mnuDeleteTicketbook.Click
+        frmTicketBookMonthly.deleteSale()
+    End Sub
+
+    Private Sub mnuChangeTicketBook_Click(sender As Object, e As EventArgs) Handles mnuChangeTicketBook.Click
+        frmTicketBookMonthly.changeSaleNumber()
+    End Sub
+
+    Private Sub GreenTicketsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles GreenTicketsToolStripMenuItem1.Click
+        frmGreenTickets.MdiParent = Me
+        frmGreenTickets.Show()
+        frmGreenTickets.BringToFront()
+    End Sub
+
+    Private Sub QRFareCalculatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QRFareCalculatorToolStripMenuItem.Click, ToolStripButton26.Click
+        frmFaresQRCalculator.MdiParent = Me
+        frmFaresQRCalculator.Show()
+        frmFaresQRCalculator.BringToFront()
+    End Sub
+
     Private Sub JalnoniaConnectTripsToolStripMenuItem_Click(sender As Object, e As EventArgs)
         frmMonthRangeSelect.Text = "Jalnonia Connect Trips"
 

@@ -23,8 +23,8 @@ Public Class frmManageWorkers20
         lv.Items.Clear()
 
         Dim w As New Web
-        w.Action = "Workers20"
-        w.ExtraArgs = "&SubAction=ListGroups"
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=ListWorkersGroups"
         w.ConnectToWebServer()
 
         If w.result = False Then
@@ -80,8 +80,8 @@ Public Class frmManageWorkers20
         Me.Cursor = Cursors.WaitCursor
 
         Dim w As New Web
-        w.Action = "Workers20"
-        w.ExtraArgs = "&SubAction=AddGroup" & _
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=AddWorkersGroup" & _
             "&StartBook=" & txtStartBook.Text & _
             "&EndBook=" & txtEndBook.Text
         w.ConnectToWebServer()
@@ -113,8 +113,8 @@ Public Class frmManageWorkers20
         Me.Cursor = Cursors.WaitCursor
 
         Dim w As New Web
-        w.Action = "Workers20"
-        w.ExtraArgs = "&SubAction=DeleteGroup&GroupID=" & CStr(lv.SelectedItems(0).Tag)
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=DeleteWorkersGroup&GroupID=" & CStr(lv.SelectedItems(0).Tag)
         w.ConnectToWebServer()
 
         If w.result = False Then

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The ticket book sales of one month, with an invoice for a selected sale. frmTicketBookInvoice
 ''' reads the selected row: SubItems 5 (ticket type) and 6 (tickets). Each row's Tag holds its
-''' sale number.
+''' sale number. While a sale is selected, the main window's Delete Transaction and Change Sale
+''' Number act on it.
 ''' </summary>
 Public Class frmTicketBookMonthly
 
@@ -16,10 +17,18 @@ Public Class frmTicketBookMonthly
 
     Private Sub frmTicketBookMonthly_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         frmMain.mnuSave.Enabled = True
+        lv_SelectedIndexChanged(sender, e)
     End Sub
 
     Private Sub frmTicketBookMonthly_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         frmMain.mnuSave.Enabled = False
+        frmMain.mnuDeleteTicketbook.Enabled = False
+        frmMain.mnuChangeTicketBook.Enabled = False
+    End Sub
+
+    Private Sub lv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv.SelectedIndexChanged
+        frmMain.mnuDeleteTicketbook.Enabled = (lv.SelectedItems.Count > 0)
+        frmMain.mnuChangeTicketBook.Enabled = (lv.SelectedItems.Count > 0)
     End Sub
 
     Private Sub frmTicketBookMonthly_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -117,6 +126,52 @@ Public Class frmTicketBookMonthly
         If frmTicketBookInvoice.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         frmTicketBookInvoice.generateInvoice("T" & CStr(li.Tag), CDbl(li.SubItems(7).Text))
+
+    End Sub
+
+    ''' <summary>
+    ''' Delete Transaction: the selected sale drops out of the sales.
+    ''' </summary>
+    Public Sub deleteSale()
+
+        If lv.SelectedItems.Count = 0 Then Exit Sub
+        Dim li As ListViewItem = lv.SelectedItems(0)
+        If MsgBox("Are you sure you wish to delete sale " & li.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim w As New Web
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=DeleteSale&SaleID=" & CStr(li.Tag)
+        w.ConnectToWebServer()
+        If w.result = False Then
+            MsgBox(w.serverMessage, MsgBoxStyle.Exclamation)
+        Else
+            li.Remove()
+        End If
+        w = Nothing
+        Me.Cursor = Cursors.Default
+
+    End Sub
+
+    ''' <summary>
+    ''' Change Sale Number: the selected sale takes the number given in frmTicketBookChangeSale.
+    ''' </summary>
+    Public Sub changeSaleNumber()
+
+        If lv.SelectedItems.Count = 0 Then Exit Sub
+        If frmTicketBookChangeSale.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim w As New Web
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=ChangeSaleNumber&SaleID=" & CStr(lv.SelectedItems(0).Tag) & "&NewSaleID=" & frmTicketBookChangeSale.txtSaleNumber.Text
+        w.ConnectToWebServer()
+        Me.Cursor = Cursors.Default
+        If w.result = False Then
+            MsgBox(w.serverMessage, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        loadSales()
 
     End Sub
 

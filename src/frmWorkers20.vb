@@ -60,8 +60,8 @@ Public Class frmWorkers20
         lv.Items.Clear()
 
         Dim w As New Web
-        w.Action = "Workers20"
-        w.ExtraArgs = "&SubAction=ListBooks"
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=ListWorkersBooks"
         w.ConnectToWebServer()
 
         If w.result = False Then
@@ -106,8 +106,8 @@ Public Class frmWorkers20
         Me.Cursor = Cursors.WaitCursor
 
         Dim w As New Web
-        w.Action = "Workers20"
-        w.ExtraArgs = "&SubAction=SellBook" & _
+        w.Action = "TicketBooks"
+        w.ExtraArgs = "&SubAction=SellWorkersBook" & _
             "&GroupID=" & CStr(lv.SelectedItems(0).Tag) & _
             "&BookNumber=" & bookNumber & _
             "&ContactID=" & contactIDs(comContact.SelectedIndex)

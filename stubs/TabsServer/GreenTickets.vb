@@ -1,6 +1,6 @@
 ' Action=GreenTickets: the green ticket stock of each sale point. Finance adds a group (a run of
 ' ticket numbers of one ticket type), completes it (what was not processed goes missing) or deletes
-' it; the sale points process its tickets (ListTickets, ProcessTicket in GreenTickets.resv.vb).
+' it; the sale points process its tickets (ListTickets, ProcessTicket in GreenTickets.resv2.vb).
 Partial Public Class GreenTickets
     ' Sale points and ticket types are the positions of the client's lists. A group is active ('Y')
     ' until completed. Each ticket of a group has a row: processed 'Y' once a sale point used it
@@ -44,6 +44,8 @@ Partial Public Class GreenTickets
                                      "WHERE g.tickettype = @p0 AND t.ticketnumber = @p1 ORDER BY t.id DESC", req("TicketType"), CLng(req("TicketNumber")))
                 If rows.Count = 0 Then Return Request.Failed("Green ticket " & req("TicketNumber") & " of this type has not been issued!")
                 Return Request.Ok(String.Join("|", rows(0)))
+            Case "ListTickets" : Return ListTickets(req)
+            Case "ProcessTicket" : Return ProcessTicket(req)
             Case "SaveTicket"
                 ' A ticket given the other carrier's number has been used.
                 req.Execute("UPDATE green_tickets SET ocnumber = @p1, comments = @p2, missing = @p3, " &

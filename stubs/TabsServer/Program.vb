@@ -25,6 +25,7 @@ Public Class Program
         {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
         {"Suburbs", AddressOf Suburbs.Handle},
         {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
+        {"TicketBooks", AddressOf TicketBooks.Handle},
         {"Timetable", AddressOf Timetable.Handle},
         {"ReloadTrains", AddressOf ReloadTrains.Handle},
         {"Users", AddressOf Users.Handle},
@@ -39,7 +40,7 @@ Public Class Program
 
     ' Each Action file's tables.
     Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables,
-        Prebook.Tables, ReservationUtils.PostcodeTables}
+        Prebook.Tables, ReservationUtils.PostcodeTables, TicketBooks.Tables, ReservationUtils.TicketTables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String

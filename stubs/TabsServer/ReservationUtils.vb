@@ -25,6 +25,7 @@ Partial Public Class ReservationUtils
             Case "PayTransaction" : Return PayTransaction(req)
             Case "SavePostcode" : Return SavePostcode(req)
             Case "ListPostcodes" : Return ListPostcodes(req)
+            Case "QueryTBTickets", "QueryETickets", "ListETickets", "CancelETicket" : Return Tickets(req)
             Case "CheckStopSell"
                 Return Request.Ok(StopReason(req, Stored(req("StopSellDate")), req("CheckTrackWork") = "Yes"))
         End Select
