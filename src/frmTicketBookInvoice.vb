@@ -211,12 +211,14 @@ Public Class frmTicketBookInvoice
 
         e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
 
-        ' Positions are in A4 millimetres, scaled from the paper size in hundredths of an inch.
+        ' Positions are in A4 millimetres, scaled from the paper size in hundredths of an inch to
+        ' points: Mono's printer pages place text in points whatever the page unit.
+        e.Graphics.PageUnit = GraphicsUnit.Point
         Dim mmX As Single
         Dim mmY As Single
         With PrintDocument1.DefaultPageSettings.PaperSize
-            mmX = .Width / 210
-            mmY = .Height / 297
+            mmX = .Width * 0.72F / 210
+            mmY = .Height * 0.72F / 297
         End With
 
         Dim f10 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
@@ -246,9 +248,9 @@ Public Class frmTicketBookInvoice
         e.Graphics.DrawString("Amount:", f10, Brushes.Black, 122 * mmX, 111 * mmY)
         e.Graphics.DrawString("GST:", f10, Brushes.Black, 122 * mmX, 117 * mmY)
         e.Graphics.DrawString("Total inc GST:", f10b, Brushes.Black, 122 * mmX, 123 * mmY)
-        e.Graphics.DrawString("$ " & (invTotal - invGST).ToString("0.00"), f10, Brushes.Black, 150 * mmX, 111 * mmY)
-        e.Graphics.DrawString("$ " & invGST.ToString("0.00"), f10, Brushes.Black, 150 * mmX, 117 * mmY)
-        e.Graphics.DrawString("$ " & invTotal.ToString("0.00"), f10b, Brushes.Black, 150 * mmX, 123 * mmY)
+        e.Graphics.DrawString("$ " & (invTotal - invGST).ToString("0.00"), f10, Brushes.Black, 153 * mmX, 111 * mmY)
+        e.Graphics.DrawString("$ " & invGST.ToString("0.00"), f10, Brushes.Black, 153 * mmX, 117 * mmY)
+        e.Graphics.DrawString("$ " & invTotal.ToString("0.00"), f10b, Brushes.Black, 153 * mmX, 123 * mmY)
 
         f10.Dispose()
         f10b.Dispose()
