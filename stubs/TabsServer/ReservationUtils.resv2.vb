@@ -17,7 +17,7 @@ Partial Public Class ReservationUtils
         Dim ticket = req("TicketID")
         Select Case req("SubAction")
             Case "QueryTBTickets"
-                If req.Query("SELECT 1 FROM ticket_book_sales WHERE active = 'Y' AND startticket <= @p0 AND endticket >= @p0", Val(ticket)).Count = 0 Then
+                If req.Query("SELECT 1 FROM ticket_book_sales WHERE tb_active = 'Y' AND start_ticket <= @p0 AND end_ticket >= @p0", Val(ticket)).Count = 0 Then
                     Return Request.Failed("Ticket book ticket " & ticket & " has not been sold!")
                 End If
             Case "QueryETickets"
