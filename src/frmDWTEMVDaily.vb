@@ -5,6 +5,11 @@ Imports System.ComponentModel
 ''' </summary>
 Public Class frmDWTEMVDaily
 
+    ' frmDWTGoDaily totals the Go Card trips the same way; they have no first day.
+    Protected Overridable ReadOnly Property cardAction As String = "DWTEMV"
+    Protected Overridable ReadOnly Property cardSubAction As String = "EMVDaily"
+    Protected Overridable ReadOnly Property firstDay As Date = New Date(2023, 1, 1)
+
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -213,7 +218,7 @@ Public Class frmDWTEMVDaily
         End If
 
         ' As in the hourly totals, EMV results start on 1 January 2023.
-        If CDate(txtTravelDate1.Text) < New Date(2023, 1, 1) Then
+        If CDate(txtTravelDate1.Text) < firstDay Then
             MsgBox("EMV results start from 01/01/2023", MsgBoxStyle.Exclamation)
             TabControl1.SelectedIndex = 0
             txtTravelDate1.Focus()
@@ -234,7 +239,7 @@ Public Class frmDWTEMVDaily
 
         ' h is the column header row: Date, then the group column if any, then the fields in T1 to
         ' T9 order, as the server returns them.
-        Dim cmd As String = "&SubAction=EMVDaily"
+        Dim cmd As String = "&SubAction=" & cardSubAction
         Dim h As String = "Date"
 
         If rbNone.Checked = True Then
@@ -326,7 +331,7 @@ Public Class frmDWTEMVDaily
         p(0) = cmd
         p(1) = h
         p(2) = sd.FileName
-        p(3) = "DWTEMV"
+        p(3) = cardAction
         thread.RunWorkerAsync(p)
 
     End Sub

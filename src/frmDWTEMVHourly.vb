@@ -2,6 +2,11 @@ Imports System.ComponentModel
 
 Public Class frmDWTEMVHourly
 
+	' frmDWTGoHourly totals the Go Card trips the same way; they have no first day.
+	Protected Overridable ReadOnly Property cardAction As String = "DWTEMV"
+	Protected Overridable ReadOnly Property cardSubAction As String = "EMVHourly"
+	Protected Overridable ReadOnly Property firstDay As Date = New Date(2023, 1, 1)
+
 	Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
 
 		Call Me.Close()
@@ -212,7 +217,7 @@ Public Class frmDWTEMVHourly
 			Exit Sub
 		End If
 
-		Dim startEMVDay As New Date(2023, 1, 1)
+		Dim startEMVDay As Date = firstDay
 		Dim origTravelDate1 As Date = CDate(txtTravelDate1.Text)
 		' Start dates before 1 Jan 2023 are refused. The end date needs no separate check because
 		' it cannot be earlier than the start.
@@ -231,8 +236,8 @@ Public Class frmDWTEMVHourly
 
 		' NOW GOT A VALID DATE AND FILENAME, SO LET'S GO AND CALCULATE THE WORLD!
 
-		Dim webProcedureReport As String = "DWTEMV"
-		Dim webArgs As String = "&SubAction=EMVHourly"
+		Dim webProcedureReport As String = cardAction
+		Dim webArgs As String = "&SubAction=" & cardSubAction
 		' The headings must follow the server's column order: Time, then the grouping column if
 		' any, then the checked totals in T1 to T9 order.
 		Dim reportHeadings As Object = "Time"

@@ -2,6 +2,10 @@ Imports System.ComponentModel
 
 Public Class frmDWTEMVMonthly
 
+    ' frmDWTGoMonthly totals the Go Card trips the same way.
+    Protected Overridable ReadOnly Property cardAction As String = "DWTEMV"
+    Protected Overridable ReadOnly Property cardSubAction As String = "EMVMonthly"
+
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -221,7 +225,7 @@ Public Class frmDWTEMVMonthly
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
 
         ' build command for web server and spreadsheet column header (not sent)
-        Dim cmd As String = "&SubAction=EMVMonthly"
+        Dim cmd As String = "&SubAction=" & cardSubAction
         ' h is the column header row. Its order has to follow the order the grouping and field
         ' arguments are added here: Date, then the group column if any, then the fields in T1 to
         ' T9 order.
@@ -382,7 +386,7 @@ Public Class frmDWTEMVMonthly
         p(0) = cmd
         p(1) = h
         p(2) = sd.FileName
-        p(3) = "DWTEMV"
+        p(3) = cardAction
         thread.RunWorkerAsync(p)
 
     End Sub

@@ -1,5 +1,10 @@
 Public Class frmDWTEMVNominal
 
+    ' frmDWTGoNominal lists the Go Card trips the same way; they have no first day.
+    Protected Overridable ReadOnly Property cardAction As String = "DWTEMV"
+    Protected Overridable ReadOnly Property cardSubAction As String = "EMVNominal"
+    Protected Overridable ReadOnly Property firstDay As Date = New Date(2023, 1, 1)
+
 
     Private Sub cmdCancel_Click(sender As System.Object, e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
@@ -121,7 +126,7 @@ Public Class frmDWTEMVNominal
         End If
 
         'EMV Results will start from 1st January 2023
-        Dim sdate As New Date(2023, 1, 1)
+        Dim sdate As Date = firstDay
         Dim startdate As Date = CDate(txtTravelDate1.Text)
         ' Only the start date is checked here; the end date cannot be earlier because the start is
         ' already known not to be after it.
@@ -139,8 +144,8 @@ Public Class frmDWTEMVNominal
 
         ' Return transaction data into the selected spreadsheet
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
-        Dim ActionInformation As String = "DWTEMV"
-        Dim ExtraArguments As String = "&SubAction=EMVNominal"
+        Dim ActionInformation As String = cardAction
+        Dim ExtraArguments As String = "&SubAction=" & cardSubAction
         Dim ColumnNames As String = "Tap Date|Tap Time|Passenger Type|Fare Instrument ID|Jalnonia Revenue|Trip Count"
 
         ExtraArguments = ExtraArguments & "&StartDate=" & txtTravelDate1.Text

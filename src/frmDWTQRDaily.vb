@@ -2,6 +2,10 @@ Imports System.ComponentModel
 
 Public Class frmDWTQRDaily
 
+    ' frmDWTQRHourly totals the same sales by the hour of the day.
+    Protected Overridable ReadOnly Property totalsSubAction As String = "QRDaily"
+    Protected Overridable ReadOnly Property periodColumn As String = "Date"
+
     ''' <summary>
     ''' While a save is running, this button is disabled, so the form cannot be closed through it
     ''' mid-save.
@@ -334,11 +338,11 @@ Public Class frmDWTQRDaily
         Me.Refresh()
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
 
-        url = "&SubAction=QRDaily"
+        url = "&SubAction=" & totalsSubAction
         ' Header names are built in the same order as the query flags: Date, then the group column
         ' if any, then the checked totals in list order. DoWork writes headers and row values by
         ' position, so the server's column order must match this.
-        columns = "Date"
+        columns = periodColumn
         ' All grouping buttons share GroupBox1, so at most one Group argument is added. Only
         ' "None" sends no extra column name.
         If rbNone.Checked = True Then

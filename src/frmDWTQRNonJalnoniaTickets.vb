@@ -4,6 +4,9 @@ Imports System.Math
 
 Public Class frmDWTQRNonJalnoniaTickets
 
+    ' frmDWTQRNonTicketedTravel lists the travel that has no ticket number the same way.
+    Protected Overridable ReadOnly Property listingSubAction As String = "QRNonJalnonia"
+
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -229,7 +232,7 @@ Public Class frmDWTQRNonJalnoniaTickets
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
 
         ' Prepare query string for server side script
-        Dim pass As String = "&SubAction=QRNonJalnonia"
+        Dim pass As String = "&SubAction=" & listingSubAction
 
         If comSuburbanLine.Text <> "Select One" Then
             ' A literal "&" would start a new argument in the query string, so it is sent as "|".

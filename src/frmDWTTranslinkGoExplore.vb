@@ -4,6 +4,11 @@ Imports System.Threading
 
 Public Class frmDWTTranslinkGoExplore
 
+    ' The shift events, cash totals and add values screens list the Translink devices' other
+    ' transactions the same way.
+    Protected Overridable ReadOnly Property listingSubAction As String = "TranslinkGoExplore"
+    Protected Overridable ReadOnly Property listingHeaders As String = "Sale Date|Sale Time|Facility ID|Device ID|Nett Value|Jalnonia Staff|Card Type"
+
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -173,7 +178,7 @@ Public Class frmDWTTranslinkGoExplore
 
         'Start to read the transaction data, whilst reading it also write the output to file
         Dim action As String
-        action = "&SubAction=TranslinkGoExplore"
+        action = "&SubAction=" & listingSubAction
 
         'Add form items to the action statement
         If comSalePoint.Text <> "Select One" Then
@@ -187,8 +192,7 @@ Public Class frmDWTTranslinkGoExplore
 
         'Add the headers to the first element of the array
         Dim headers As String
-        headers = "Sale Date|Sale Time|Facility ID|Device ID"
-        headers &= "|Nett Value|Jalnonia Staff|Card Type"
+        headers = listingHeaders
 
         ' The worker reads this array by position: 0 holds the query arguments, 1 the header line
         ' and 2 the output file path.

@@ -30,6 +30,126 @@ Partial Public Class frmMain
         thread.RunWorkerAsync(worker)
     End Sub
 
+    Private Sub HourlyTotalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HourlyTotalsToolStripMenuItem.Click
+        frmDWTQRHourly.MdiParent = Me
+        frmDWTQRHourly.Show()
+        frmDWTQRHourly.BringToFront()
+    End Sub
+
+    Private Sub DailyTotalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DailyTotalsToolStripMenuItem.Click, ToolStripButton28.Click
+        frmDWTQRDaily.MdiParent = Me
+        frmDWTQRDaily.Show()
+        frmDWTQRDaily.BringToFront()
+    End Sub
+
+    Private Sub MonthlyTotalsToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles MonthlyTotalsToolStripMenuItem4.Click, ToolStripButton33.Click
+        frmDWTQRMonthly.MdiParent = Me
+        frmDWTQRMonthly.Show()
+        frmDWTQRMonthly.BringToFront()
+    End Sub
+
+    Private Sub DailyListingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DailyListingToolStripMenuItem.Click
+        frmDWTQRListing.MdiParent = Me
+        frmDWTQRListing.Show()
+        frmDWTQRListing.BringToFront()
+    End Sub
+
+    Private Sub DailyExceptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DailyExceptionsToolStripMenuItem.Click
+        frmDWTQRExceptions.MdiParent = Me
+        frmDWTQRExceptions.Show()
+        frmDWTQRExceptions.BringToFront()
+    End Sub
+
+    Private Sub NonJalnoniaTicketsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NonJalnoniaTicketsToolStripMenuItem.Click
+        frmDWTQRNonJalnoniaTickets.MdiParent = Me
+        frmDWTQRNonJalnoniaTickets.Show()
+        frmDWTQRNonJalnoniaTickets.BringToFront()
+    End Sub
+
+    Private Sub CancelledTicketsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CancelledTicketsToolStripMenuItem.Click
+        frmDWTQRCancelledTickets.MdiParent = Me
+        frmDWTQRCancelledTickets.Show()
+        frmDWTQRCancelledTickets.BringToFront()
+    End Sub
+
+    Private Sub NonTicketedTravelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NonTicketedTravelToolStripMenuItem.Click
+        frmDWTQRNonTicketedTravel.MdiParent = Me
+        frmDWTQRNonTicketedTravel.Show()
+        frmDWTQRNonTicketedTravel.BringToFront()
+    End Sub
+
+    Private Sub HoulyTotalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HoulyTotalsToolStripMenuItem.Click
+        frmDWTGoHourly.MdiParent = Me
+        frmDWTGoHourly.Show()
+        frmDWTGoHourly.BringToFront()
+    End Sub
+
+    Private Sub DailyTotalsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DailyTotalsToolStripMenuItem1.Click, ToolStripButton11.Click
+        frmDWTGoDaily.MdiParent = Me
+        frmDWTGoDaily.Show()
+        frmDWTGoDaily.BringToFront()
+    End Sub
+
+    Private Sub MonthlyTotalsToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles MonthlyTotalsToolStripMenuItem5.Click, ToolStripButton35.Click
+        frmDWTGoMonthly.MdiParent = Me
+        frmDWTGoMonthly.Show()
+        frmDWTGoMonthly.BringToFront()
+    End Sub
+
+    Private Sub DailyListingToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DailyListingToolStripMenuItem1.Click
+        frmDWTGoListing.MdiParent = Me
+        frmDWTGoListing.Show()
+        frmDWTGoListing.BringToFront()
+    End Sub
+
+    Private Sub NominalTripsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NominalTripsToolStripMenuItem.Click
+        frmDWTGoNominal.MdiParent = Me
+        frmDWTGoNominal.Show()
+        frmDWTGoNominal.BringToFront()
+    End Sub
+
+    Private Sub ShiftEvToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShiftEvToolStripMenuItem.Click
+        frmDWTTranslinkShiftEvents.MdiParent = Me
+        frmDWTTranslinkShiftEvents.Show()
+        frmDWTTranslinkShiftEvents.BringToFront()
+    End Sub
+
+    Private Sub CashTotalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CashTotalsToolStripMenuItem.Click
+        frmDWTTranslinkCashTotals.MdiParent = Me
+        frmDWTTranslinkCashTotals.Show()
+        frmDWTTranslinkCashTotals.BringToFront()
+    End Sub
+
+    Private Sub AddValuesDepositsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddValuesDepositsToolStripMenuItem.Click
+        frmDWTTranslinkAddValues.MdiParent = Me
+        frmDWTTranslinkAddValues.Show()
+        frmDWTTranslinkAddValues.BringToFront()
+    End Sub
+
+    Private Sub HourlyPrcentagesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HourlyPrcentagesToolStripMenuItem.Click
+        savePercentages("CBD vs. Suburban - Hourly Percentages", "TicketClass", "Hourly")
+    End Sub
+
+    Private Sub DailyPercentagesToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DailyPercentagesToolStripMenuItem1.Click
+        savePercentages("CBD vs. Suburban - Daily Percentages", "TicketClass", "Daily")
+    End Sub
+
+    Private Sub MonthlyPercentagesToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles MonthlyPercentagesToolStripMenuItem1.Click
+        savePercentages("CBD vs. Suburban - Monthly Percentages", "TicketClass", "Monthly")
+    End Sub
+
+    Private Sub HourlyPercentagesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HourlyPercentagesToolStripMenuItem.Click
+        savePercentages("Singles vs. Returns - Hourly Percentages", "TicketType", "Hourly")
+    End Sub
+
+    Private Sub DailyPercentagesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DailyPercentagesToolStripMenuItem.Click
+        savePercentages("Singles vs. Returns - Daily Percentages", "TicketType", "Daily")
+    End Sub
+
+    Private Sub MonthlyPercentagesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonthlyPercentagesToolStripMenuItem.Click
+        savePercentages("Singles vs. Returns - Monthly Percentages", "TicketType", "Monthly")
+    End Sub
+
     Private Sub HourlyTotalsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles HourlyTotalsToolStripMenuItem1.Click
         ' Each report window is a default instance, so a repeat click brings the open window
         ' forward instead of opening another.

@@ -14,17 +14,31 @@ Public Class Program
         {"Files", AddressOf Files.Handle},
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
-        {"Alerts", AddressOf Alerts.Handle}
+        {"Alerts", AddressOf Alerts.Handle},
+        {"DWTQR", AddressOf DWTQR.Handle},
+        {"DWTTL", AddressOf DWTTL.Handle},
+        {"DWTGoCard", AddressOf DWTGoCard.Handle},
+        {"DWTGoCardT2", AddressOf DWTGoCard.HandleT2},
+        {"DWTEMV", AddressOf DWTEMV.Handle},
+        {"DWTETicket", AddressOf DWTETicket.Handle},
+        {"DWTSpecial", AddressOf DWTSpecial.Handle},
+        {"QRFile", AddressOf QRFile.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables,
+        DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
+
+    ' Files of rows that reach the real server from other systems, which a run or a test names to
+    ' have them loaded into each database it opens (the arguments after the data folder).
+    Public Shared ReadOnly Seeds As New List(Of String)
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
 
     Public Shared Sub Main(ByVal args() As String)
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8080)
+        Seeds.AddRange(args.Skip(2))
         Dim server As New Program(port, If(args.Length > 1, args(1), "tabs-data"))
         Console.WriteLine("TABS stand-in server on http://localhost:" & port & "/tabs9.0/start.php")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
@@ -96,7 +110,8 @@ Public Class Program
         db.Open()
         Using cmd = db.CreateCommand()
             cmd.CommandText = String.Join(vbLf, tables) & vbLf &
-                IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql"))
+                IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql")) & vbLf &
+                String.Join(vbLf, Seeds.Select(Function(seed) IO.File.ReadAllText(seed)))
             cmd.ExecuteNonQuery()
         End Using
         Return db

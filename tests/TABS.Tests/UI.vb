@@ -37,6 +37,9 @@ Public Class UI
                          failure = ex
                      End Try
                      For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                         ' Form.Dispose leaves a form's components, its timers among them, running.
+                         Dim parts = form.GetType().GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance)
+                         CType(parts?.GetValue(form), IDisposable)?.Dispose()
                          form.Dispose()
                      Next
                      done.Set()
