@@ -9,7 +9,7 @@ Public Module DWTETicket
 
     Public Function Handle(ByVal req As Request) As String
         Dim source = "SELECT e.*, REPLACE(" & DWT.Direction("o", "d") & ", 'S', 'C') AS direction, " &
-                     DWTQR.LineAndClass(req, DWT.OtherEnd("o", "e.origin", "e.destination")) & " " &
+                     DWTQR.LineAndClass(DWT.OtherEnd("o", "e.origin", "e.destination")) & " " &
                      "FROM dwt_etickets e LEFT JOIN dwt_stations o ON o.name = e.origin LEFT JOIN dwt_stations d ON d.name = e.destination"
         Select Case req("SubAction")
             Case "ETicketDaily" : Return Request.Ok(DWT.Totals(req, source, "Daily", "passengers, trips", "paidfare", True))

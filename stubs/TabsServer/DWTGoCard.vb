@@ -31,7 +31,7 @@ Public Module DWTGoCard
 
     ' The sub-actions the card screens share, named prefix & Hourly, Daily, Monthly, Listing, Nominal.
     Public Function Cards(ByVal req As Request, ByVal system As String, ByVal prefix As String, ByVal columns As String) As String
-        Dim source = CardSource(req, system)
+        Dim source = CardSource(system)
         Const amounts As String = "basefare, loyalty, jalnoniarevenue, translinkrevenue"
         Select Case req("SubAction")
             Case prefix & "Hourly" : Return Request.Ok(DWT.Totals(req, source, "Hourly", "trips", amounts, False))
@@ -47,8 +47,8 @@ Public Module DWTGoCard
     End Function
 
     ' One card system's trips with the columns the criteria name.
-    Public Function CardSource(ByVal req As Request, ByVal system As String) As String
-        Return "SELECT c.*, " & DWT.Direction("o", "d") & " AS direction, " & DWTQR.LineAndClass(req, DWT.OtherEnd("o", "c.origin", "c.destination")) & " " &
+    Public Function CardSource(ByVal system As String) As String
+        Return "SELECT c.*, " & DWT.Direction("o", "d") & " AS direction, " & DWTQR.LineAndClass(DWT.OtherEnd("o", "c.origin", "c.destination")) & " " &
                "FROM dwt_cardtrips c LEFT JOIN dwt_stations o ON o.name = c.origin LEFT JOIN dwt_stations d ON d.name = c.destination " &
                "WHERE c.system = '" & system & "'"
     End Function

@@ -29,7 +29,7 @@ Public Module DWTQR
 
     ' The sub-actions DWTQR and DWTTL share; columns are what a listing shows.
     Public Function Tickets(ByVal req As Request, ByVal columns As String) As String
-        Dim source = TicketSource(req)
+        Dim source = TicketSource()
         Select Case req("SubAction")
             Case "LoadDWT" : Return LoadDWT(req)
             Case "QRHourly" : Return Request.Ok(DWT.Totals(req, source, "Hourly", counts, amounts, True))
@@ -48,25 +48,20 @@ Public Module DWTQR
     ' A ticket sale with the columns the criteria name: its direction, the line and class of its
     ' station, and its sale point (the selling station's terminal office or machines, where the
     ' ticket system does not name it).
-    Public Function TicketSource(ByVal req As Request) As String
+    Public Function TicketSource() As String
         Return "SELECT t.*, " & DWT.Direction("o", "d") & " AS direction, o.stopid AS originstop, d.stopid AS destinationstop, " &
-               LineAndClass(req, DWT.OtherEnd("o", "t.origin", "t.destination")) & ", " &
+               LineAndClass(DWT.OtherEnd("o", "t.origin", "t.destination")) & ", " &
                "COALESCE(t.salepointname, CASE WHEN s.terminal IS NULL THEN 'Queensland Rail' WHEN t.machinetype = 'AVVM' " &
                "THEN s.terminal || ' TVMs' ELSE s.terminal || ' Ticket Office' END) AS salepoint " &
                "FROM dwt_tickets t LEFT JOIN dwt_stations o ON o.name = t.origin LEFT JOIN dwt_stations d ON d.name = t.destination " &
                "LEFT JOIN dwt_stations s ON s.name = t.sellingstation"
     End Function
 
-    ' The QR suburban line and station class of a station, as the QR Stations screens keep them;
-    ' blank until those tables are there.
-    Public Function LineAndClass(ByVal req As Request, ByVal station As String) As String
-        If Not HasQRStations(req) Then Return "'' AS line, '' AS class"
-        Return "COALESCE((SELECT l.name FROM qr_stations q JOIN qr_lines l ON l.id = q.lineid WHERE q.name = " & station & "), '') AS line, " &
-               "COALESCE((SELECT c.name FROM qr_stations q JOIN qr_classes c ON c.id = q.classid WHERE q.name = " & station & "), '') AS class"
-    End Function
-
-    Private Function HasQRStations(ByVal req As Request) As Boolean
-        Return req.Query("SELECT name FROM sqlite_master WHERE name IN ('qr_stations', 'qr_lines', 'qr_classes')").Count = 3
+    ' The QR suburban line and station class of a station, as the QR Stations screens keep them
+    ' (Action QRStations).
+    Public Function LineAndClass(ByVal station As String) As String
+        Return "COALESCE((SELECT l.LineName FROM qr_stations q JOIN qr_lines l ON l.id = q.LineID WHERE q.StationName = " & station & "), '') AS line, " &
+               "COALESCE((SELECT c.ClassName FROM qr_stations q JOIN qr_classes c ON c.id = q.ClassID WHERE q.StationName = " & station & "), '') AS class"
     End Function
 
     ' Four lines: the stations, the QR suburban lines, the ticket classes and the staff names that
@@ -75,9 +70,8 @@ Public Module DWTQR
         Dim stations = req.Query("SELECT name FROM dwt_stations UNION SELECT origin FROM dwt_tickets UNION SELECT destination FROM dwt_tickets " &
                                  "UNION SELECT origin FROM dwt_cardtrips UNION SELECT destination FROM dwt_cardtrips WHERE destination <> '' ORDER BY 1")
         Dim names As New List(Of String) From {String.Join("|", stations.Select(Function(r) r(0).ToString()))}
-        For Each table In {"qr_lines", "qr_classes"}
-            Dim found = If(HasQRStations(req), req.Query("SELECT name FROM " & table & " ORDER BY name"), New List(Of Object()))
-            names.Add(String.Join("|", found.Select(Function(r) r(0).ToString())))
+        For Each query In {"SELECT LineName FROM qr_lines ORDER BY LineName", "SELECT ClassName FROM qr_classes ORDER BY ClassName"}
+            names.Add(String.Join("|", req.Query(query).Select(Function(r) r(0).ToString())))
         Next
         Dim staff = req.Query("SELECT staff FROM dwt_tickets WHERE staff <> '' UNION SELECT staff FROM dwt_tl_transactions WHERE staff <> '' ORDER BY 1")
         names.Add(String.Join("|", staff.Select(Function(r) r(0).ToString())))

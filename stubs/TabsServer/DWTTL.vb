@@ -27,11 +27,11 @@ Public Module DWTTL
             Case "TranslinkShiftEvents"
                 Return Request.Ok(DWT.Listing(req, transactions, device & ", kind, staff", "kind IN ('Shift Start', 'Shift End')"))
             Case "TranslinkCashTotals"
-                Return Request.Ok(DWT.Listing(req, CashSource(req), "strftime('%d/%m/%Y', saledate), facilityid, deviceid, staff, printf('%.2f', cash)", "cash <> 0"))
+                Return Request.Ok(DWT.Listing(req, CashSource(), "strftime('%d/%m/%Y', saledate), facilityid, deviceid, staff, printf('%.2f', cash)", "cash <> 0"))
             Case "TranslinkFareGap", "TranslinkOffpeakGap"
                 ' Go Card trips charged less than the full fare, and what Translink pays for the gap.
                 Dim condition = "basefare < fullfare" & If(req("SubAction") = "TranslinkOffpeakGap", " AND NOT " & DWT.Peak, "")
-                Return Request.Ok(DWT.Listing(req, DWTGoCard.CardSource(req, "GO"),
+                Return Request.Ok(DWT.Listing(req, DWTGoCard.CardSource("GO"),
                     "strftime('%d/%m/%Y', saledate), saletime, origin, destination, passengertype, printf('%.2f', fullfare), " &
                     "printf('%.2f', basefare), printf('%.2f', fullfare - basefare), trips", condition))
         End Select
@@ -39,10 +39,10 @@ Public Module DWTTL
     End Function
 
     ' The cash each device took in a day, from ticket sales paid in cash and cash transactions.
-    Private Function CashSource(ByVal req As Request) As String
+    Private Function CashSource() As String
         Dim ticketCash = String.Join(" + ", {1, 2, 3, 4}.Select(Function(n) "CASE WHEN pay" & n & "desc = 'Cash' THEN pay" & n & "amount ELSE 0 END"))
         Return "SELECT saledate, '' AS saletime, facilityid, deviceid, salepoint, staff, SUM(cash) AS cash FROM (" &
-               "SELECT saledate, facilityid, machinenumber AS deviceid, salepoint, staff, " & ticketCash & " AS cash FROM (" & DWTQR.TicketSource(req) & ") " &
+               "SELECT saledate, facilityid, machinenumber AS deviceid, salepoint, staff, " & ticketCash & " AS cash FROM (" & DWTQR.TicketSource() & ") " &
                "UNION ALL SELECT saledate, facilityid, deviceid, salepoint, staff, amount FROM dwt_tl_transactions WHERE payment = 'Cash') " &
                "GROUP BY saledate, facilityid, deviceid, salepoint, staff"
     End Function

@@ -1,6 +1,6 @@
 ' Stand-in for the TABS web server (tabs9.0/start.php), which can't be had here. It answers the
 ' calls the TABS client makes, one Action a file, from SQLite databases in a data folder.
-' Usage: mono TabsServer.exe [port] [data folder]
+' Usage: mono TabsServer.exe [port] [data folder] [seed file ...]
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -15,6 +15,17 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
+        {"Reservations", AddressOf Reservations.Handle},
+        {"Contacts", AddressOf Contacts.Handle},
+        {"QRStations", AddressOf QRStations.Handle},
+        {"QRFares", AddressOf QRFares.Handle},
+        {"QRSpecials", AddressOf QRSpecials.Handle},
+        {"TravelAgentFares", AddressOf TravelAgentFares.Handle},
+        {"Suburbs", AddressOf Suburbs.Handle},
+        {"JalnoniaConnectFares", AddressOf JalnoniaConnectFares.Handle},
+        {"Timetable", AddressOf Timetable.Handle},
+        {"ReloadTrains", AddressOf ReloadTrains.Handle},
+        {"Users", AddressOf Users.Handle},
         {"DWTQR", AddressOf DWTQR.Handle},
         {"DWTTL", AddressOf DWTTL.Handle},
         {"DWTGoCard", AddressOf DWTGoCard.Handle},
@@ -26,20 +37,18 @@ Public Class Program
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables,
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables,
         DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
-
-    ' Files of rows that reach the real server from other systems, which a run or a test names to
-    ' have them loaded into each database it opens (the arguments after the data folder).
-    Public Shared ReadOnly Seeds As New List(Of String)
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
 
     Public Shared Sub Main(ByVal args() As String)
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8080)
-        Seeds.AddRange(args.Skip(2))
         Dim server As New Program(port, If(args.Length > 1, args(1), "tabs-data"))
+        For Each file In args.Skip(2)
+            server.Seed(file)
+        Next
         Console.WriteLine("TABS stand-in server on http://localhost:" & port & "/tabs9.0/start.php")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
@@ -103,6 +112,18 @@ Public Class Program
         End Using
     End Function
 
+    ' Loads a file of plain rows that reach the real server from other systems (timetable.sql,
+    ' alerts.sql) into both databases; a name alone is looked for beside the server.
+    Public Sub Seed(ByVal file As String)
+        If Not IO.File.Exists(file) Then file = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, file)
+        For Each training In {False, True}
+            Using db = Open(training), cmd = db.CreateCommand()
+                cmd.CommandText = IO.File.ReadAllText(file)
+                cmd.ExecuteNonQuery()
+            End Using
+        Next
+    End Sub
+
     ' The live database, or the training one; a new one gets every table and the seed rows.
     Private Function Open(ByVal training As Boolean) As SqliteConnection
         Dim file = Path.Combine(dataFolder, If(training, "training.db", "tabs.db"))
@@ -110,8 +131,7 @@ Public Class Program
         db.Open()
         Using cmd = db.CreateCommand()
             cmd.CommandText = String.Join(vbLf, tables) & vbLf &
-                IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql")) & vbLf &
-                String.Join(vbLf, Seeds.Select(Function(seed) IO.File.ReadAllText(seed)))
+                IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.sql"))
             cmd.ExecuteNonQuery()
         End Using
         Return db

@@ -36,7 +36,10 @@ Public Class UI
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                     ' A default instance that a test read but never showed is not among the open forms.
+                     Dim made = GetType(Global.TABS.My.MyProject.MyForms).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).
+                         Select(Function(field) TryCast(field.GetValue(Global.TABS.My.MyProject.Forms), Form))
+                     For Each form In Application.OpenForms.Cast(Of Form).Concat(made).Where(Function(f) f IsNot Nothing).Distinct().ToList()
                          ' Form.Dispose leaves a form's components, its timers among them, running.
                          Dim parts = form.GetType().GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance)
                          CType(parts?.GetValue(form), IDisposable)?.Dispose()
@@ -65,6 +68,8 @@ Public Class UI
             End Sub)
         thread.IsBackground = True
         thread.SetApartmentState(ApartmentState.STA)
+        ' Dates are typed and read as dd/mm/yyyy, the program's regional settings.
+        thread.CurrentCulture = New Globalization.CultureInfo("en-AU")
         thread.Start()
     End Sub
 
@@ -88,6 +93,18 @@ Public Class UI
             Application.DoEvents()
             Thread.Sleep(10)
         End While
+    End Sub
+
+    ' What a user does in the next file dialog (Save to Spreadsheet, a Browse button): types the file
+    ' name and presses Save or Open.
+    Public Shared Sub AnswerFileDialog(ByVal fileName As String)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim formType = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+        Dialogs(formType) = Sub(f)
+                                Dim dialog = formType.GetField("owner", flags).GetValue(f)
+                                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = fileName
+                                CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                            End Sub
     End Sub
 
     Private Shared Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
