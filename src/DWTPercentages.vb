@@ -4,8 +4,12 @@
 ''' </summary>
 Module DWTPercentages
 
+    ' The server call and the spreadsheet run on a worker, as on the other data warehouse screens.
+    Friend WithEvents worker As New System.ComponentModel.BackgroundWorker
+
     ' group is TicketClass or TicketType; period is Hourly, Daily or Monthly.
     Sub savePercentages(ByVal title As String, ByVal group As String, ByVal period As String)
+        If worker.IsBusy Then Exit Sub
         Dim dateRange As String = ""
         Dim startDate As Date
 
@@ -44,12 +48,19 @@ Module DWTPercentages
         End With
 
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
-        Dim myWeb As New Web
         ' As on the other ticket screens, sales from 1 November 2011 are asked of DWTTL.
-        myWeb.Action = If(startDate < New Date(2011, 11, 1), "DWTQR", "DWTTL")
-        myWeb.ExtraArgs = "&SubAction=QRPercentages&Period=" & period & "&Group=" & group & "&DateRange=" & dateRange
+        Dim action As String = If(startDate < New Date(2011, 11, 1), "DWTQR", "DWTTL")
+        Dim headings As String = If(period = "Hourly", "Time", "Date") & "|" & If(group = "TicketClass", "Ticket Class", "Ticket Type") & "|Number of Passengers|Percentage"
+        worker.RunWorkerAsync(New String() {action, "&SubAction=QRPercentages&Period=" & period & "&Group=" & group & "&DateRange=" & dateRange, headings, frmMain.sd.FileName})
+    End Sub
+
+    ' The arguments are the action, the query, the headings and the file.
+    Private Sub worker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles worker.DoWork
+        Dim args() As String = CType(e.Argument, String())
+        Dim myWeb As New Web
+        myWeb.Action = args(0)
+        myWeb.ExtraArgs = args(1)
         myWeb.ConnectToWebServer()
-        frmMain.stopProgressBar()
         If myWeb.result = False Then
             MsgBox(myWeb.serverMessage, MsgBoxStyle.Exclamation)
             Exit Sub
@@ -60,10 +71,10 @@ Module DWTPercentages
         End If
 
         ' A line a period and group: the period, the class or type, its passengers, its percentage.
-        Dim headings() As String = {If(period = "Hourly", "Time", "Date"), If(group = "TicketClass", "Ticket Class", "Ticket Type"), "Number of Passengers", "Percentage"}
+        Dim headings() As String = args(2).Split("|"c)
         Dim rows() As String = myWeb.serverMessage.Split(CChar(vbLf))
         Dim xls As New Excel
-        If xls.OpenSpreadsheet(frmMain.sd.FileName) = False Then Exit Sub
+        If xls.OpenSpreadsheet(args(3)) = False Then Exit Sub
         xls.PrintGridLines(False)
         xls.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)
         xls.SetMargin(Excel.MarginTypes.xlsLeftMargin, 1.5)
@@ -84,7 +95,11 @@ Module DWTPercentages
         Next
         xls.CloseSpreadsheet()
 
-        If My.Settings.openExcelFile = True Then Process.Start(frmMain.sd.FileName)
+        If My.Settings.openExcelFile = True Then Process.Start(args(3))
+    End Sub
+
+    Private Sub worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles worker.RunWorkerCompleted
+        frmMain.stopProgressBar()
     End Sub
 
 End Module
