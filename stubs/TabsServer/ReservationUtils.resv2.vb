@@ -3,12 +3,9 @@
 ' may be cancelled (frmManageETickets). E-tickets reach the real server from the web booking site and
 ' scans from the station gates; here both come from etickets.sql.
 Partial Public Class ReservationUtils
-    ' dwt_etickets as DWTETicket.vb (dwt part) declares it: one copy stays when both have landed. A
-    ' scan's travel date is yyyy-MM-dd, its times HH:mm.
+    ' The e-tickets themselves are DWTETicket.vb's dwt_etickets. A scan's travel date is yyyy-MM-dd, its
+    ' times HH:mm.
     Public Const TicketTables As String =
-        "CREATE TABLE IF NOT EXISTS dwt_etickets (id INTEGER PRIMARY KEY, saledate TEXT NOT NULL, saletime TEXT NOT NULL, " &
-        "ticketnumber TEXT NOT NULL, bookingid TEXT NOT NULL DEFAULT '', tickettype TEXT NOT NULL, passengertype TEXT NOT NULL, " &
-        "passengers INTEGER NOT NULL, trips INTEGER NOT NULL, origin TEXT NOT NULL, destination TEXT NOT NULL, paidfare REAL NOT NULL);" &
         "CREATE TABLE IF NOT EXISTS dwt_ticket_scans (id INTEGER PRIMARY KEY, ticketnumber TEXT NOT NULL, traveldate TEXT NOT NULL, " &
         "origstation TEXT NOT NULL DEFAULT '', origtime TEXT NOT NULL DEFAULT '', deststation TEXT NOT NULL DEFAULT '', desttime TEXT NOT NULL DEFAULT '');" &
         "CREATE TABLE IF NOT EXISTS eticket_cancellations (ticketnumber TEXT PRIMARY KEY, canceldate TEXT NOT NULL, userid INTEGER NOT NULL);"
