@@ -35,12 +35,19 @@ Public Class Program
         {"Finance", AddressOf Finance.Handle},
         {"GreenTickets", AddressOf GreenTickets.Handle},
         {"MYOB", AddressOf MYOB.Handle},
-        {"Email", AddressOf Email.Handle}
+        {"Email", AddressOf Email.Handle},
+        {"DWTQR", AddressOf DWTQR.Handle},
+        {"DWTTL", AddressOf DWTTL.Handle},
+        {"DWTGoCard", AddressOf DWTGoCard.Handle},
+        {"DWTGoCardT2", AddressOf DWTGoCard.HandleT2},
+        {"DWTEMV", AddressOf DWTEMV.Handle},
+        {"DWTETicket", AddressOf DWTETicket.Handle},
+        {"DWTSpecial", AddressOf DWTSpecial.Handle},
+        {"QRFile", AddressOf QRFile.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables,
-        Prebook.Tables, ReservationUtils.PostcodeTables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables, Prebook.Tables, ReservationUtils.PostcodeTables, TicketBooks.Tables, ReservationUtils.TicketTables, DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
