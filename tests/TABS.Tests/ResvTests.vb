@@ -427,4 +427,55 @@ Public Class ResvTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BroadcastSMSReachesTheDaysBookingsThroughALinesStations()
+        UI.Run(Sub()
+                   UI.Server.Seed("timetable.sql")
+                   Dim main = UI.LogIn()
+                   ' The QR Stations screens' call puts Central on a suburban line.
+                   Dim web As New Web
+                   web.Action = "QRStations"
+                   web.ExtraArgs = "&QRAction=NewLine&Line=Airport Line"
+                   web.ConnectToWebServer()
+                   web.ExtraArgs = "&QRAction=LineXRef&Line=" & web.serverMessage & "&Stations=1"
+                   web.ConnectToWebServer()
+                   Dim inbound = Book("Smith Family", Day1, "&Station=Central&Mobile=0412 345 678")
+                   Dim outbound = Book("Jones", Day1, "&ServiceType=5&Station=Central&Mobile=12")
+                   Book("Brown", Day1, "&Station=Central")
+                   Book("Green", Day1, "&Station=Ipswich&Mobile=0400000001")
+                   Book("White", Day2, "&Station=Central&Mobile=0400000002")
+
+                   main.ToolStripMenuItem1.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmBroadcastSMS
+                   form.comSuburbanLine.SelectedItem = "Airport Line"
+                   Assert.Equal({"Central"}, form.lbStations.CheckedItems.Cast(Of String)().ToArray())
+                   form.txtTravelDate.Text = Day1
+                   form.comTravelDirection.SelectedIndex = 1
+                   Assert.Equal({inbound & "|Train Only|Smith Family|0412 345 678"}, Rows(form.lvBookings, 0, 1, 2, 3))
+                   form.comTravelDirection.SelectedIndex = 0
+                   Assert.Equal({inbound, outbound}, Rows(form.lvBookings, 0))
+                   form.txtSMS.Text = "Trains are running late today"
+                   form.cmdSendSMS.PerformClick()
+                   Assert.Equal({"1 text messages were successfully sent" & vbCrLf & "1 messages failed to send"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ETicketSearchOpensTheTicketsBooking()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   ' The web booking site's e-tickets 7000001 and 7000002 are for the first booking.
+                   Dim booked = Book("Smith Family", Day1, "&ServiceType=33&TravelDate2=" & Day2 & "&Station=Central")
+                   UI.Server.Seed("etickets.sql")
+                   main.ETicketNumberToolStripMenuItem.PerformClick()
+                   Dim search = Global.TABS.My.MyProject.Forms.frmReservationSearchETicket
+                   search.txtNumber.Text = "7000999"
+                   search.cmdOK.PerformClick()
+                   search.txtNumber.Text = "7000002"
+                   search.cmdOK.PerformClick()
+                   Assert.Equal(booked, Opened())
+                   Assert.Equal({"This e-ticket number does not exist!"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
 End Class
