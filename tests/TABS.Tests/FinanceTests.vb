@@ -189,13 +189,17 @@ Public Class FinanceTests
                    NewExternalProduct(main, "Reef Tours & Co")
                    NewExternalProduct(main, "Koala Park")
                    Assert.Equal({"Koala Park", "Reef Tours & Co"}, sale.comProduct.Items.Cast(Of String))
+                   ' Reef's commission, as Fares > External Product Commissions keeps it.
+                   Dim reef = Answer("Finance", "&SubAction=ListExternalCommissions").Split(ControlChars.Lf).Single(Function(l) l.Contains("Reef")).Split("|"c)(0)
+                   Answer("Finance", "&SubAction=UpdateExternalCommission&ExternalProduct=" & reef & "&Commission=10")
 
                    sale.comProduct.SelectedIndex = 1
-                   Assert.Equal("None", sale.labRate.Text)
+                   Assert.Equal("10 %", sale.labRate.Text)
                    sale.txtAmount.Text = "150"
                    sale.cmdOK.PerformClick()
                    Assert.Equal("", sale.txtAmount.Text)
                    sale.comProduct.SelectedIndex = 0
+                   Assert.Equal("None", sale.labRate.Text)
                    sale.txtAmount.Text = "80.5"
                    sale.cmdOK.PerformClick()
                    sale.txtAmount.Text = "20"
@@ -210,9 +214,9 @@ Public Class FinanceTests
 
                    main.mnuExternalProductMonthlyProgress.PerformClick()
                    Dim progress = Forms.frmExternalProductMonthly
-                   Assert.Equal({"Koala Park|2|100.50|0.00", "Reef Tours & Co|1|150.00|0.00"},
+                   Assert.Equal({"Koala Park|2|100.50|0.00", "Reef Tours & Co|1|150.00|15.00"},
                                 progress.lv.Items.Cast(Of ListViewItem).Select(Function(l) String.Join("|", l.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
-                   Assert.Equal("Sales: $ 250.50    Commission: $ 0.00", progress.labTotal.Text)
+                   Assert.Equal("Sales: $ 250.50    Commission: $ 15.00", progress.labTotal.Text)
                    progress.udYear.Value = Today.Year - 1
                    progress.cmdShow.PerformClick()
                    Assert.Empty(progress.lv.Items)
