@@ -15,6 +15,8 @@ Public Class Program
         {"CheckConnectivity", AddressOf Connectivity.Handle},
         {"Notifications", AddressOf Notifications.Handle},
         {"Alerts", AddressOf Alerts.Handle},
+        {"Prebook", AddressOf Prebook.Handle},
+        {"DRADETO", AddressOf DRADETO.Handle},
         {"Reservations", AddressOf Reservations.Handle},
         {"Contacts", AddressOf Contacts.Handle},
         {"QRStations", AddressOf QRStations.Handle},
@@ -26,6 +28,13 @@ Public Class Program
         {"Timetable", AddressOf Timetable.Handle},
         {"ReloadTrains", AddressOf ReloadTrains.Handle},
         {"Users", AddressOf Users.Handle},
+        {"ReservationUtils", AddressOf ReservationUtils.Handle},
+        {"Manifest", AddressOf Manifest.Handle},
+        {"SMS", AddressOf SMS.Handle},
+        {"Finance", AddressOf Finance.Handle},
+        {"GreenTickets", AddressOf GreenTickets.Handle},
+        {"MYOB", AddressOf MYOB.Handle},
+        {"Email", AddressOf Email.Handle},
         {"DWTQR", AddressOf DWTQR.Handle},
         {"DWTTL", AddressOf DWTTL.Handle},
         {"DWTGoCard", AddressOf DWTGoCard.Handle},
@@ -37,8 +46,8 @@ Public Class Program
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables,
-        DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables,
+        Prebook.Tables, ReservationUtils.PostcodeTables, DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
@@ -91,7 +100,6 @@ Public Class Program
     End Sub
 
     Private Function Answer(ByVal http As HttpListenerRequest) As String
-        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim values = Request.ParseForm(http.Url.Query.TrimStart("?"c))
         If http.HasEntityBody Then
             Using reader As New StreamReader(http.InputStream, http.ContentEncoding)
@@ -100,6 +108,9 @@ Public Class Program
                 Next
             End Using
         End If
+        ' The card payment gateway's stand-in answers beside the server.
+        If http.Url.AbsolutePath.EndsWith("/vpcdps") Then Return Gateway.Answer(values)
+        If Not http.Url.AbsolutePath.EndsWith("/tabs9.0/start.php") Then Return Request.Failed("Not found")
         Dim req As New Request(values)
         Dim handler As Func(Of Request, String) = Nothing
         If Not actions.TryGetValue(req("Action"), handler) Then Return Request.Failed("Unknown action " & req("Action"))

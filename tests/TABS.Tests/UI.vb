@@ -36,20 +36,28 @@ Public Class UI
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     ' A default instance that a test read but never showed is not among the open forms.
-                     Dim made = GetType(Global.TABS.My.MyProject.MyForms).GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).
-                         Select(Function(field) TryCast(field.GetValue(Global.TABS.My.MyProject.Forms), Form))
-                     For Each form In Application.OpenForms.Cast(Of Form).Concat(made).Where(Function(f) f IsNot Nothing).Distinct().ToList()
-                         ' Form.Dispose leaves a form's components, its timers among them, running.
-                         Dim parts = form.GetType().GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance)
-                         CType(parts?.GetValue(form), IDisposable)?.Dispose()
-                         form.Dispose()
+                     For Each form In Application.OpenForms.Cast(Of Form).ToList()
+                         Close(form)
+                     Next
+                     ' Hidden default instances too.
+                     Dim forms = Global.TABS.My.MyProject.Forms
+                     For Each field In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Where(Function(f) f.GetValue(forms) IsNot Nothing)
+                         Close(CType(field.GetValue(forms), Form))
+                         field.SetValue(forms, Nothing)
                      Next
                      done.Set()
                  End Sub)
         done.WaitOne()
         Server.Stop()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ' Disposes a form with its timers: frmMain has no Dispose of its own that would stop them, and
+    ' they would call a later test's server.
+    Private Shared Sub Close(ByVal form As Form)
+        Dim components = form.GetType().GetField("components", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If components IsNot Nothing Then CType(components.GetValue(form), IDisposable)?.Dispose()
+        form.Dispose()
     End Sub
 
     ' Mono's forms keep their message queue on the thread that made the first one, so every test's
