@@ -118,6 +118,91 @@ Public Class FinanceTests
         Return number
     End Function
 
+    ' Opens Finance > Monthly Summary on this month, or another month chosen as a user does, and
+    ' waits for its figures.
+    Private Shared Function Summary(ByVal main As frmMain, Optional ByVal year As Integer = 0, Optional ByVal month As Integer = 0) As frmMonthlySummary
+        main.Button1ToolStripMenuItem.PerformClick()
+        Dim screen = Forms.frmMonthlySummary
+        UI.WaitFor(Function() screen.groupMonth.Enabled)
+        If year <> 0 Then
+            screen.udYear.Value = year
+            UI.WaitFor(Function() screen.groupMonth.Enabled)
+            screen.comMonth.SelectedIndex = month - 1
+            UI.WaitFor(Function() screen.groupMonth.Enabled)
+        End If
+        Return screen
+    End Function
+
+    <Fact>
+    Public Sub MonthlySummaryTotalsTheMonthAgainstItsTargets()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Book("Smith", 6, 2, 110)
+                   Book("Reef", 0, 1, 55, 40, method:=4)
+                   Book("Lee", 8, 1, 33, 30, agent:="Sunset Travel")
+                   Dim month = Today.ToString("01/MM/yyyy")
+                   Answer("Finance", "&SubAction=SaveTargets&TargetMonths=" & month & "&Target0=20000&Target5=8000" &
+                          String.Concat({1, 2, 3, 4, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19}.Select(Function(i) "&Target" & i & "=")))
+                   Answer("Finance", "&SubAction=SaveTourEast&TourEastMonths=" & month & "&TourEastCBD=1000&TourEastCBDTrips=50&TourEastGoldCoast=500&TourEastGoldCoastTrips=10")
+                   Answer("Finance", "&SubAction=SaveLimoSurcharge&LimoMonths=" & month & "&LimoCosts=10")
+                   Answer("Finance", "&SubAction=SaveActuals&ActualMonths=" & Today.AddYears(-1).ToString("01/MM/yyyy") & "&ActualCosts=2000")
+                   ' Airline staff transfers at the airline transfer fare in force.
+                   Answer("Finance", "&SubAction=TTAddFare&StartDate=" & Today.AddMonths(-1).ToString("dd/MM/yyyy") & "&EndDate=&Amount=5")
+                   Answer("Finance", "&SubAction=SaveTransfers&TransferDates=" & Today.ToString("dd/MM/yyyy") & "&QantasTrips=10&VirginTrips=4")
+
+                   Dim screen = Summary(main)
+                   Assert.Equal({"50", "50"}, {screen.labJalnoniaConnect.Text, screen.labWalkUpTotal.Text})
+                   Assert.Equal({"100", "30", "1,700 **"}, {screen.labOfflineCBD.Text, screen.labOfflineSuburban.Text, screen.labOfflineTotal.Text})
+                   Assert.Equal({"-10", "-303"}, {screen.labCostLimousine.Text, screen.labCostAgentCommissions.Text})
+                   Assert.Equal({"28,000", "2,000"}, {screen.labGrandTarget.Text, screen.labRevenue2.Text})
+                   Assert.Equal("80", screen.labTotalTrips.Text)
+                   Dim transfers = screen.lvTransfers.Items(Today.Day - 1)
+                   Assert.Equal({"14", "70", "10", "50", "4", "20"}, transfers.SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(2).Select(Function(s) s.Text))
+
+                   ' The ticket offices' sales reach the data warehouse from the ticket system.
+                   UI.Server.Seed("dwt-seed.sql")
+                   screen = Summary(main, 2024, 5)
+                   Assert.Equal({"7", "49", "0"}, {screen.labInboundCBD.Text, screen.labOutboundCBD.Text, screen.labOfflineCBD.Text})
+                   Dim day = screen.lvDailySales.Items(12)
+                   Assert.Equal({"Monday", "13/05/2024", "7", "49"}, {day.Text, day.SubItems(1).Text, day.SubItems(3).Text, day.SubItems(4).Text})
+
+                   ' File > Save writes the tab's list.
+                   Dim file = IO.Path.Combine(UI.DataFolder, "walkup.xls")
+                   screen.tc.SelectedIndex = 3
+                   Global.TABS.My.MySettings.Default.openExcelFile = False
+                   UI.AnswerFileDialog(file)
+                   main.mnuSave.PerformClick()
+                   Global.TABS.My.MySettings.Default.openExcelFile = True
+                   Assert.Contains("13/05/2024", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file)))
+               End Sub)
+    End Sub
+
+    ' A ticket sale is placed by the station at its other end: on the QR line named Gold Coast, in
+    ' the city's fare zone, or suburban; weeklies and terminal transfers go apart.
+    <Fact>
+    Public Sub MonthlySummaryPlacesEachTicketSale()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   UI.Server.Seed("dwt-seed.sql")
+                   Dim line = Answer("QRStations", "&QRAction=NewLine&Line=Gold Coast")
+                   Answer("QRStations", "&QRAction=LineXRef&Line=" & line & "&Stations=8")
+                   Dim sold = Today.ToString("dd/MM/yyyy")
+                   Dim sales = {"Domestic Airport|Sandgate|TOT|D01|Domestic Airport|" & sold & "|09:00|T1|Single|Adult|1|22|22|5.5|16.5|1",
+                                "Central|Domestic Airport|TOT|D01|Central|" & sold & "|09:10|T2|Weekly|Adult|1|44|44|0|44|10",
+                                "Domestic Airport|International Airport|TOT|D01|Domestic Airport|" & sold & "|09:20|T3|Single|Adult|1|5.5|5.5|0|5.5|1",
+                                "International Airport|Roma Street|TOT|I01|International Airport|" & sold & "|09:30|T4|Single|Adult|2|33|33|0|33|2",
+                                "Nundah|Domestic Airport|TOT|D01|Nundah|" & sold & "|09:40|T5|Single|Child|1|0|0|0|0|1"}
+                   Answer("QRFile", "&TicketCache=" & String.Join(vbCr & "!", sales))
+
+                   Dim screen = Summary(main)
+                   Assert.Equal({"15", "30", "0", "40", "5", "90"}, {screen.labInboundGoldCoast.Text, screen.labInboundCBD.Text, screen.labOutboundSuburban.Text,
+                                                                   screen.labWeeklyTickets.Text, screen.labTerminalTransfers.Text, screen.labWalkUpTotal.Text})
+                   Dim day = screen.lvTrips.Items(Today.Day - 1)
+                   Assert.Equal({"15", "2", "1", "1", "10", "1"}, {day.SubItems(2).Text, day.SubItems(3).Text, day.SubItems(5).Text, day.SubItems(8).Text,
+                                                                 day.SubItems(9).Text, day.SubItems(10).Text})
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ReservationRefundsOfTheMonthAreListed()
         UI.Run(Sub()
