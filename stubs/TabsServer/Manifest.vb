@@ -28,7 +28,8 @@ Partial Public Class Manifest
     End Function
 
     ' Each trip on ManifestDate: number|leg|travel agent|service|party name|voucher|flight|pax|
-    ' flight time|terminal transfer (Y/N)|taken (Yes/No). ManifestMode is frmReservationManifestDisplay's
+    ' flight time|Gold Coast shuttle transfer, services 4 to 7, which the kiosk leaves to the
+    ' transfer drivers (Y/N)|taken (Yes/No). ManifestMode is frmReservationManifestDisplay's
     ' choice: 0 all, 1 domestic, 2 QANTAS, 3 Virgin Blue, 4 JetStar, 5 no flight given, 6 international.
     Private Shared Function Trips(ByVal req As Request) As List(Of Object())
         Dim filter = {"", "AND t.terminal = 'D'", "AND upper(t.flightnumber) LIKE 'QF%'",
@@ -38,7 +39,7 @@ Partial Public Class Manifest
         Integer.TryParse(req("ManifestMode"), mode)
         Return req.Query("SELECT b.id, t.leg, b.travelagent, b.servicetype, b.partyname, b.voucher, t.flightnumber, " &
             "ifnull(b.adults, 0) + ifnull(b.children, 0) + ifnull(b.concession, 0) + ifnull(b.infants, 0), t.flighttime, " &
-            "CASE WHEN b.servicetype IN (15, 16) THEN 'Y' ELSE 'N' END, CASE t.taken WHEN 'Y' THEN 'Yes' ELSE 'No' END " &
+            "CASE WHEN b.servicetype IN (4, 5, 6, 7) THEN 'Y' ELSE 'N' END, CASE t.taken WHEN 'Y' THEN 'Yes' ELSE 'No' END " &
             "FROM trips t JOIN bookings b ON b.id = t.bookingid WHERE b.active = 'Y' AND t.traveldate = @p0 " &
             If(mode > 0 AndAlso mode < filter.Length, filter(mode), "") & " ORDER BY t.flighttime, b.id", ReservationUtils.Stored(req("ManifestDate")))
     End Function
