@@ -147,7 +147,9 @@ Partial Public Class frmMain
         If Not Me.IsDisposed Then
             My.Forms.frmLogin.Close()
         Else
-            ' The alerts held belong to the user who left.
+            ' This window's timers and tray icon go with it, and the alerts held belong to the user
+            ' who left.
+            components.Dispose()
             General.tabsAlerts = New Alerts
         End If
     End Sub

@@ -16,15 +16,6 @@ Partial Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
-    ' The timers and the tray icon stop with the window (after Swap User, say).
-    <System.Diagnostics.DebuggerNonUserCode()> _
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso components IsNot Nothing Then
-            components.Dispose()
-        End If
-        MyBase.Dispose(disposing)
-    End Sub
-
     Friend WithEvents WelcomeMessagesToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As ToolStripSeparator

@@ -128,6 +128,7 @@ Public Class ShellTests
                    main.ChangePasswordToolStripMenuItem.PerformClick()
                    main.SwapUserToolStripMenuItem.PerformClick()
                    Assert.True(main.IsDisposed)
+                   Assert.False(main.timerAlert.Enabled Or main.TimerNotification.Enabled)
                    Dim login = Forms.frmLogin
                    Assert.True(login.Visible)
                    login.txtUserName.Text = "admin"
