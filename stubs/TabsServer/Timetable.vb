@@ -48,8 +48,6 @@ Public Module Timetable
             Case "DeletePublicHoliday"
                 req.Execute("DELETE FROM publicholidays WHERE id = @p0", req("HolidayID"))
                 Return Request.Ok("")
-            Case "ListTrackwork", "AddTrackwork", "DeleteTrackwork"
-                Return ReservationUtils.Trackwork(req)
         End Select
         Return Request.Failed("Unknown Timetable sub-action " & req("SubAction"))
     End Function
