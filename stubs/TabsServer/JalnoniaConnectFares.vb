@@ -6,6 +6,7 @@ Partial Public Class JalnoniaConnectFares
         "MinChildren INTEGER, StartDate TEXT, EndDate TEXT, AdultSingle REAL, AdultReturn REAL, ChildSingle REAL, ChildReturn REAL);"
 
     Public Shared Function Handle(ByVal req As Request) As String
+        If req("ACAction") = "SpecialFareDetails" Then Return SpecialFareDetails(req)
         If req("ACAction") = "CurrentSpecials" Then
             ' id|name|least adults|least children|last day, for each special in force today.
             Dim rows = req.Query("SELECT id, FareName, IFNULL(MinAdults, 0), IFNULL(MinChildren, 0), EndDate FROM connect_specials WHERE " &

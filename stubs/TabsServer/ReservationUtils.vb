@@ -23,6 +23,9 @@ Partial Public Class ReservationUtils
                     "WHERE b.active = 'Y' AND t.traveldate = @p0 ORDER BY b.id", Stored(req("StopSellDate")))
                 Return Request.Ok(String.Join(vbLf, rows.Select(Function(r) String.Join("|", r))))
             Case "PayTransaction" : Return PayTransaction(req)
+            Case "SavePostcode" : Return SavePostcode(req)
+            Case "ListPostcodes" : Return ListPostcodes(req)
+            Case "QueryTBTickets", "QueryETickets", "ListETickets", "CancelETicket" : Return Tickets(req)
             Case "CheckStopSell"
                 Return Request.Ok(StopReason(req, Stored(req("StopSellDate")), req("CheckTrackWork") = "Yes"))
         End Select
