@@ -47,7 +47,7 @@ Public Class Program
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables, Prebook.Tables, ReservationUtils.PostcodeTables, TicketBooks.Tables, ReservationUtils.TicketTables, DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables, Prebook.Tables, ReservationUtils.PostcodeTables, TicketBooks.Tables, TicketBooks.AlertTables, ReservationUtils.TicketTables, DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String

@@ -19,6 +19,7 @@ Partial Public Class TicketBooks
         Select Case req("SubAction")
             Case "ListFares", "AddFare", "UpdateFare", "FareDetails", "DeleteFare" : Return Fares(req)
             Case "SaveSale" : Return SaveSale(req)
+            Case "JobSheet" : Return JobSheet(req)
             Case "ListMonthly"
                 ' sale|date|customer|method|seller|type|tickets|amount|payment status.
                 Dim rows = req.Query("SELECT s.sale_id, substr(s.sale_date_full, 1, 10), IFNULL(c.contact_name, ''), s.sale_method, IFNULL(u.fullname, ''), " &

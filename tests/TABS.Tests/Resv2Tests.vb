@@ -86,7 +86,8 @@ Public Class Resv2Tests
                    Assert.True(sale.invoiceGenerated)
                    ' MYOB can't be reached, so the invoice waits in an alert for a user with MYOB.
                    UI.WaitFor(Function() Not invoice.myob.IsBusy)
-                   Dim kept = Send("MYOB", "&SubAction=InvoiceDetails&AlertID=1").Split(CChar(vbLf))
+                   ' Alert 1 is the sale's OC ticket entry.
+                   Dim kept = Send("MYOB", "&SubAction=InvoiceDetails&AlertID=2").Split(CChar(vbLf))
                    Assert.Equal({"T1", "150"}, {kept(7), kept(11)})
 
                    ' A ticket is sold once of each type.

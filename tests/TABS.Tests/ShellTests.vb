@@ -321,6 +321,50 @@ Public Class ShellTests
                End Sub)
     End Sub
 
+    ' A ticket book sale asks for its tickets to be rung up on the OC machine; the job sheet prints.
+    <Fact>
+    Public Sub TicketBookSaleRaisesAnOCTicketEntryJobSheet()
+        UI.Run(Sub()
+                   tabsAlerts = New Alerts
+                   Dim main = UI.LogIn()
+                   UI.Dialogs(GetType(frmUserAdd)) = Sub(f)
+                                                         Dim contact = CType(f, frmUserAdd)
+                                                         UI.WaitFor(Function() contact.comTABSUser.Items.Count > 0)
+                                                         contact.txtContact.Text = "Harbour Hotel"
+                                                         contact.chkTBGoldCoast.Checked = True
+                                                         contact.cmdOK.PerformClick()
+                                                     End Sub
+                   main.mnuNewContact.PerformClick()
+                   main.tsTicketBookSale.PerformClick()
+                   Dim sale = Forms.frmTicketBooks
+                   sale.cmdNew.PerformClick()
+                   sale.comTicketType.SelectedIndex = 1
+                   sale.comContact.SelectedItem = "Harbour Hotel"
+                   sale.comMethod.SelectedIndex = 0
+                   sale.txtStartTicket.Text = "200001"
+                   sale.txtEndTicket.Text = "200020"
+                   sale.txtAmount.Text = "300"
+                   sale.rbPaid.Checked = True
+                   sale.cmdSave.PerformClick()
+                   Subscribe("&Alert2=true")
+                   CheckAlertsNow(main)
+                   Assert.Equal("Ticket Books need to be entered into the OC machine. Click here for details", main.tray.BalloonTipText)
+                   main.mnuViewAlerts.PerformClick()
+                   Dim shown As String = ""
+                   UI.Dialogs(GetType(frmAlertsOCTicketEntry)) =
+                       Sub(f)
+                           Dim sheet = CType(f, frmAlertsOCTicketEntry)
+                           shown = sheet.labNumber.Text & "|" & sheet.labType.Text & "|" & sheet.labOriginator.Text
+                           UI.Dialogs(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)) = Sub(d) d.AcceptButton.PerformClick()
+                           sheet.cmdOK.PerformClick()
+                       End Sub
+                   Forms.frmAlerts.lv.Items(0).Selected = True
+                   Forms.frmAlerts.cmdView.PerformClick()
+                   Assert.Equal("20|Gold Coast|Alice Admin", shown)
+                   Assert.Equal("", AlertCheck())
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub CheckConnectivityReportsTheServer()
         UI.Run(Sub()
