@@ -350,6 +350,7 @@ Public Class BookingTests
                                                        f.txtBAPostcode.Text = "4000"
                                                        f.txtMYOBName.Text = "Sunny Tours Pty Ltd"
                                                    End Sub)
+                   Dim companyFile = Global.TABS.My.MySettings.Default.myobDataFile
                    Assert.True(FinanceTests.SetMYOB(main, FinanceTests.CompanyFile()))
                    Dim booking = NewBooking(main, Function(b) b.rbACReturn, "Hal Ives")
                    Choose(booking.comTravelAgent, "Sunny Tours")
@@ -382,6 +383,8 @@ Public Class BookingTests
                    Assert.True(myob.customerExists())
                    Assert.True(myob.invoiceExists())
                    myob.CloseConnection()
+                   ' Later tests meet MYOB as they found it.
+                   Global.TABS.My.MySettings.Default.myobDataFile = companyFile
 
                    ' Email sends the invoice as a PDF to the booking's address.
                    booking.tv.SelectedNode = booking.tv.Nodes("Payment")

@@ -20,11 +20,11 @@ Public Class ResvTests
         Return number
     End Function
 
-    ' The reservation window that a search opened, and the number it was opened on.
+    ' The number of the booking that a search opened in the reservation window, which it closes.
     Private Shared Function Opened() As String
-        Assert.Single(Application.OpenForms.OfType(Of frmReservation)())
-        Application.OpenForms.OfType(Of frmReservation)().Single().Close()
-        Return remoteID
+        Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+        booking.Close()
+        Return booking.labNumber.Text
     End Function
 
     Private Shared Function Rows(ByVal lv As ListView, ByVal ParamArray columns() As Integer) As String()
@@ -185,10 +185,21 @@ Public Class ResvTests
                    Dim today = Date.Today.ToString("dd/MM/yyyy")
                    Dim qantas = Book("Smith Family", today, "&FlightNumber1=QF123&FlightTime1=09:30&Terminal1=D&Voucher=V1")
                    Dim virgin = Book("Jones", today, "&FlightNumber1=VA400&FlightTime1=07:15&Terminal1=I")
+                   Dim jetstar = Book("Green", today, "&FlightNumber1=JQ9&FlightTime1=12:00")
                    Dim later = Book("Brown", Day1, "&FlightNumber1=JQ7&FlightTime1=11:00")
                    main.ManifestToolStripMenuItem.PerformClick()
                    Dim form = Global.TABS.My.MyProject.Forms.frmReservationManifest
-                   Assert.Equal({virgin & "|Jones|2||VA400|07:15|No", qantas & "|Smith Family|2|V1|QF123|09:30|No"}, Rows(form.lv, 0, 2, 3, 4, 5, 6, 7))
+                   Assert.Equal({virgin & "|Jones|2||VA400|07:15|No", qantas & "|Smith Family|2|V1|QF123|09:30|No", jetstar & "|Green|2||JQ9|12:00|No"},
+                                Rows(form.lv, 0, 2, 3, 4, 5, 6, 7))
+
+                   ' A booking opened from the manifest and cancelled leaves it.
+                   form.lv.Items(2).Selected = True
+                   form.cmdOpen.PerformClick()
+                   Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   Assert.Equal(jetstar, booking.labNumber.Text)
+                   UI.Dialogs(GetType(frmReservationCancel)) = Sub(f) CType(f, frmReservationCancel).cmdOK.PerformClick()
+                   booking.cmdDelete.PerformClick()
+                   Assert.Equal({virgin, qantas}, Rows(form.lv, 0))
 
                    ' Printed through File > Print on this machine's printer, here caught as preview pages.
                    Dim printDialog = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
@@ -341,17 +352,17 @@ Public Class ResvTests
                    Dim eom = Global.TABS.My.MyProject.Forms.frmReservationEOM
                    Assert.Equal({"Sunny Tours|" & first & "|" & day(5) & "|Smith Family|100.00|80.00", "Sunny Tours|" & second & "|" & day(20) & "|Jones|50.50|40.00"},
                                 Rows(eom.lv, 0, 1, 2, 3, 5, 6))
-                   Assert.Equal("2 bookings, amount $150.50, nett $120.00", eom.labTotal.Text)
+                   Assert.Equal("Bookings: 2   Amount: $150.50   Nett: $120.00", eom.labTotal.Text)
                    Dim file = IO.Path.Combine(UI.DataFolder, "eom.xls")
                    eom.saveEOM(file)
-                   Assert.Contains("2 bookings, amount $150.50", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file)))
+                   Assert.Contains("Bookings: 2   Amount: $150.50", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file)))
 
                    main.mnuAffiliateProgram.PerformClick()
                    Dim affiliates = Global.TABS.My.MyProject.Forms.frmAffiliateEOM
                    affiliates.udYear.Value = month.Year
                    affiliates.comMonth.SelectedIndex = month.Month - 1
                    Assert.Equal({"Beach Blog|" & referred & "|Brown|60.00|6.00"}, Rows(affiliates.lv, 0, 1, 3, 5, 6))
-                   Assert.Equal("1 bookings, amount $60.00, commission $6.00", affiliates.labTotal.Text)
+                   Assert.Equal("Bookings: 1   Amount: $60.00   Commission: $6.00", affiliates.labTotal.Text)
                    Assert.Equal({"Invalid year entered!" & vbCrLf & "Years must be entered as four digits, e.g. " & Today.Year}, UI.Messages.ToArray())
                End Sub)
     End Sub
@@ -384,6 +395,86 @@ Public Class ResvTests
                    form.Close()
                    main.mnuTrackworkDates.PerformClick()
                    Assert.Equal({Day1}, Rows(Global.TABS.My.MyProject.Forms.frmTimetablePublicHolidays.lvTrackwork, 0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheReservationFormWarnsOfStopSellAndTrackworkDates()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   main.mnuStopSell.PerformClick()
+                   AddStopSell(Global.TABS.My.MyProject.Forms.frmReservationsBlackListedTravel, Day1, "Track closure")
+                   main.mnuTrackworkDates.PerformClick()
+                   UI.Dialogs(GetType(frmReservationsTrackworkAdd)) = Sub(f)
+                                                                         Dim dialog = CType(f, frmReservationsTrackworkAdd)
+                                                                         dialog.txtTravelDate.Text = Day2
+                                                                         dialog.txtURL.Text = "https://translink.example/notice"
+                                                                         dialog.cmdOK.PerformClick()
+                                                                     End Sub
+                   Global.TABS.My.MyProject.Forms.frmTimetablePublicHolidays.cmdNewTrackwork.PerformClick()
+                   main.NewReservationToolStripMenuItem.PerformClick()
+                   Dim booking = Application.OpenForms.OfType(Of frmReservation)().Single()
+                   booking.tv.SelectedNode = booking.tv.Nodes("Travel")
+                   For Each travelDate In {Day1, Today.AddDays(4).ToString("dd/MM/yyyy"), Day2}
+                       UI.Dialogs(GetType(frmDate)) = Sub(f)
+                                                          CType(f, frmDate).cal.SelectionStart = Date.ParseExact(travelDate, "dd/MM/yyyy", Nothing)
+                                                          CType(f, frmDate).cmdOK.PerformClick()
+                                                      End Sub
+                       booking.cmdDate.PerformClick()
+                   Next
+                   Dim warning = "The entered date falls on a stop-sell or trackwork date!" & vbNewLine & "Reason: "
+                   Assert.Equal({warning & "Track closure", warning & "Trackwork: https://translink.example/notice"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BroadcastSMSReachesTheDaysBookingsThroughALinesStations()
+        UI.Run(Sub()
+                   UI.Server.Seed("timetable.sql")
+                   Dim main = UI.LogIn()
+                   ' The QR Stations screens' call puts Central on a suburban line.
+                   Dim web As New Web
+                   web.Action = "QRStations"
+                   web.ExtraArgs = "&QRAction=NewLine&Line=Airport Line"
+                   web.ConnectToWebServer()
+                   web.ExtraArgs = "&QRAction=LineXRef&Line=" & web.serverMessage & "&Stations=1"
+                   web.ConnectToWebServer()
+                   Dim inbound = Book("Smith Family", Day1, "&Station=Central&Mobile=0412 345 678")
+                   Dim outbound = Book("Jones", Day1, "&ServiceType=5&Station=Central&Mobile=12")
+                   Book("Brown", Day1, "&Station=Central")
+                   Book("Green", Day1, "&Station=Ipswich&Mobile=0400000001")
+                   Book("White", Day2, "&Station=Central&Mobile=0400000002")
+
+                   main.ToolStripMenuItem1.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmBroadcastSMS
+                   form.comSuburbanLine.SelectedItem = "Airport Line"
+                   Assert.Equal({"Central"}, form.lbStations.CheckedItems.Cast(Of String)().ToArray())
+                   form.txtTravelDate.Text = Day1
+                   form.comTravelDirection.SelectedIndex = 1
+                   Assert.Equal({inbound & "|Train Only|Smith Family|0412 345 678"}, Rows(form.lvBookings, 0, 1, 2, 3))
+                   form.comTravelDirection.SelectedIndex = 0
+                   Assert.Equal({inbound, outbound}, Rows(form.lvBookings, 0))
+                   form.txtSMS.Text = "Trains are running late today"
+                   form.cmdSendSMS.PerformClick()
+                   Assert.Equal({"1 text messages were successfully sent" & vbCrLf & "1 messages failed to send"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ETicketSearchOpensTheTicketsBooking()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   ' The web booking site's e-tickets 7000001 and 7000002 are for the first booking.
+                   Dim booked = Book("Smith Family", Day1, "&ServiceType=33&TravelDate2=" & Day2 & "&Station=Central")
+                   UI.Server.Seed("etickets.sql")
+                   main.ETicketNumberToolStripMenuItem.PerformClick()
+                   Dim search = Global.TABS.My.MyProject.Forms.frmReservationSearchETicket
+                   search.txtNumber.Text = "7000999"
+                   search.cmdOK.PerformClick()
+                   search.txtNumber.Text = "7000002"
+                   search.cmdOK.PerformClick()
+                   Assert.Equal(booked, Opened())
+                   Assert.Equal({"This e-ticket number does not exist!"}, UI.Messages.ToArray())
                End Sub)
     End Sub
 
