@@ -150,11 +150,11 @@ Public Class frmFaresStations
         lvZone.EndUpdate()
 
         ' The selection is still the set that was dragged; each Remove shifts the next to index 0.
-        lvAvailable.BeginUpdate()
+        ' No BeginUpdate here: Mono's ListView loses its focused item when items go while updates
+        ' are held.
         For i = 0 To lvAvailable.SelectedItems.Count - 1
             lvAvailable.SelectedItems(0).Remove()
         Next
-        lvAvailable.EndUpdate()
         faresHaveChanged()
         Me.Cursor = Cursors.Default
 

@@ -415,7 +415,7 @@ Public Class frmFaresTramGap
 
     Public Sub saveListView(ByVal fileName As String)
         Me.Cursor = Cursors.WaitCursor
-        General.saveListViewContents(lv, fileName, "Suburban Zones Base Fares")
+        General.saveListViewContents(lv, fileName, "Tram Gap (Zone 1) Fares")
         Me.Cursor = Cursors.Default
     End Sub
 

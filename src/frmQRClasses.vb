@@ -170,14 +170,13 @@ Public Class frmQRClasses
         lvClass.EndUpdate()
 
         'Update Available
-        lvAvailable.BeginUpdate()
         ' The count is fixed when the loop starts and each Remove shrinks SelectedItems, so index
         ' 0 is always the next one to remove. This relies on the selection still being the set
-        ' that was dragged.
+        ' that was dragged. No BeginUpdate here: Mono's ListView loses its focused item when items
+        ' go while updates are held.
         For i = 0 To lvAvailable.SelectedItems.Count - 1
             lvAvailable.SelectedItems(0).Remove()
         Next
-        lvAvailable.EndUpdate()
 
         Me.Cursor = Cursors.Default
 

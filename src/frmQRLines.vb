@@ -174,15 +174,13 @@ Public Class frmQRLines
 
         'We now remove from the available view
 
-        lvAvailable.BeginUpdate()
-
         ' The count is fixed when the loop starts, and each removal shifts the next item to index
-        ' 0. The selection is the same set that built the drag text.
+        ' 0. The selection is the same set that built the drag text. No BeginUpdate here: Mono's
+        ' ListView loses its focused item when items go while updates are held.
         For y As Integer = 0 To lvAvailable.SelectedItems.Count - 1
             lvAvailable.SelectedItems(0).Remove()
         Next
 
-        lvAvailable.EndUpdate()
         Me.Cursor = Cursors.Default
 
     End Sub
