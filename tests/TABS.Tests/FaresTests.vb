@@ -63,6 +63,17 @@ Public Class FaresTests
         Raise(form, handler, target, New DragEventArgs(New DataObject(DataFormats.Text, text), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
     End Sub
 
+    ' Types the percentage into frmFaresCommissionsAdd as the edit button opens it; a refused one is
+    ' cancelled after its message.
+    Private Shared Sub EditPercent(ByVal edit As Button, ByVal percent As String)
+        OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
+                                                f.txtPercent.Text = percent
+                                                f.cmdOK.PerformClick()
+                                                If f.Visible Then f.cmdCancel.PerformClick()
+                                            End Sub)
+        edit.PerformClick()
+    End Sub
+
     ' Edits the node's label as the user does: select it, type the name, press Enter.
     Private Shared Sub Rename(ByVal node As TreeNode, ByVal name As String)
         node.TreeView.SelectedNode = node
@@ -128,6 +139,13 @@ Public Class FaresTests
                    fares.cmdDelete.PerformClick()
                    Assert.Equal(1, fares.lv.Items.Count)
                    Assert.Equal("1|1|Zone 1", Send("QRFares", "&QRAction=BaseListZones"))
+
+                   ' A zone deleted here takes its fares with it and frees its stations.
+                   Raise(fares, "tv_KeyDown", fares.tv, New KeyEventArgs(Keys.Delete))
+                   Assert.Equal(0, fares.tv.Nodes(0).Nodes.Count)
+                   Assert.Equal("", Send("QRFares", "&QRAction=BaseListZones"))
+                   Assert.Equal(0, Forms.frmFaresStations.tv.Nodes(0).Nodes.Count)
+                   Assert.StartsWith("4|Bowen Hills|1|Central|", Send("QRStations", "&QRAction=ListZones"))
                End Sub)
     End Sub
 
@@ -295,14 +313,8 @@ Public Class FaresTests
                    Dim commissions = Forms.frmExternalCommissions
                    Assert.Equal({"Reef Cruises|"}, Rows(commissions.lv))
                    commissions.lv.Items(0).Selected = True
-                   For Each percent In {"101", "12.5"}
-                       OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
-                                                               f.txtPercent.Text = percent
-                                                               f.cmdOK.PerformClick()
-                                                               If f.Visible Then f.cmdCancel.PerformClick()
-                                                           End Sub)
-                       commissions.cmdEdit.PerformClick()
-                   Next
+                   EditPercent(commissions.cmdEdit, "101")
+                   EditPercent(commissions.cmdEdit, "12.5")
                    Assert.Equal({"The commission cannot be more than 100%!"}, UI.Messages.ToArray())
                    Assert.Equal({"Reef Cruises|12.50 %"}, Rows(commissions.lv))
                    Assert.Equal("12.5 %", sale.labRate.Text)
@@ -339,11 +351,7 @@ Public Class FaresTests
                    Dim commissions = Forms.frmFaresCommissions
                    Assert.Equal({"Sunny Tours|"}, Rows(commissions.lv))
                    commissions.lv.Items(0).Selected = True
-                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
-                                                           f.txtPercent.Text = "15"
-                                                           f.cmdOK.PerformClick()
-                                                       End Sub)
-                   commissions.cmdEdit.PerformClick()
+                   EditPercent(commissions.cmdEdit, "15")
                    Assert.Equal({"Sunny Tours|15.00 %"}, Rows(commissions.lv))
                    Assert.Equal({"10.00", "8.50"}, {booking.txtAmount.Text, booking.txtNett.Text})
 
@@ -351,11 +359,7 @@ Public Class FaresTests
                    Dim specials = Forms.frmFaresCommissionSpecials
                    Assert.Equal({"Sunny Tours|"}, Rows(specials.lv))
                    specials.lv.Items(0).Selected = True
-                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
-                                                           f.txtPercent.Text = "20"
-                                                           f.cmdOK.PerformClick()
-                                                       End Sub)
-                   specials.cmdEdit.PerformClick()
+                   EditPercent(specials.cmdEdit, "20")
                    Assert.Equal({"Sunny Tours|20.00 %"}, Rows(specials.lv))
                    Assert.Equal(Send("Contacts", "&ContactAction=SearchName&Contact=Sunny").Split("|"c)(0) & "|Sunny Tours|15.00", Send("TravelAgentFares", "&TAAction=ListCommissions"))
                End Sub)
