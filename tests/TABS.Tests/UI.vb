@@ -45,6 +45,10 @@ Public Class UI
                          Close(CType(field.GetValue(forms), Form))
                          field.SetValue(forms, Nothing)
                      Next
+                     ' The forms' fonts are finalized now, while this thread waits: libgdiplus frees a font
+                     ' on the finalizer thread unsafely beside one being made here.
+                     GC.Collect()
+                     GC.WaitForPendingFinalizers()
                      done.Set()
                  End Sub)
         done.WaitOne()
@@ -119,13 +123,20 @@ Public Class UI
         For Each form In Application.OpenForms.Cast(Of Form).ToList()
             Dim text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim act As Action(Of Form) = Nothing
-            If text IsNot Nothing Then
+            If text IsNot Nothing AndAlso form.Visible Then
                 Messages.Add(CStr(text.GetValue(form)))
                 form.Close()
             ElseIf form.Visible AndAlso Dialogs.TryGetValue(form.GetType(), act) Then
                 Dialogs.Remove(form.GetType())
-                ' After this tick, so that this timer can close the message boxes the action opens.
-                form.BeginInvoke(act, form)
+                ' After this tick, so that this timer can close the message boxes the action opens; on
+                ' a timer of its own, as Mono now and then loses a BeginInvoke made inside a dialog.
+                Dim later As New System.Windows.Forms.Timer With {.Interval = 1}
+                Dim dialog = form
+                AddHandler later.Tick, Sub()
+                                           later.Dispose()
+                                           act(dialog)
+                                       End Sub
+                later.Start()
             End If
         Next
     End Sub
