@@ -1,5 +1,10 @@
 Public Class frmDWTReservationsDonations
 
+    ' The web mailing list and the voucher listings are this form with another sub-action and
+    ' headings.
+    Protected Overridable ReadOnly Property listSubAction As String = "ReservationsDonations"
+    Protected Overridable ReadOnly Property listHeadings As String = "Booking Number|Booking Date|Payment Method|Donation Amount"
+
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
@@ -99,9 +104,9 @@ Public Class frmDWTReservationsDonations
 
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
 
-        Dim args As String = "&SubAction=ReservationsDonations"
+        Dim args As String = "&SubAction=" & listSubAction
         Dim fileData As String = ""
-        Dim fileHeaders As String = "Booking Number|Booking Date|Payment Method|Donation Amount"
+        Dim fileHeaders As String = listHeadings
 
         ' A date left empty omits its parameter, leaving the range open on that side.
         If txtBookingDate1.Text <> "" Then args &= "&BookingDate1=" & txtBookingDate1.Text

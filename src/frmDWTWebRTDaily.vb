@@ -1,5 +1,10 @@
 Public Class frmDWTWebRTDaily
 
+    ' The arrivals listing is this form with another action, sub-action and headings.
+    Protected Overridable ReadOnly Property dailyAction As String = "DWTWebRT"
+    Protected Overridable ReadOnly Property dailySubAction As String = "WebDaily"
+    Protected Overridable ReadOnly Property dailyHeadings As String = "Date|Market Segment|Trips|Revenue"
+
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         'close this form
@@ -177,10 +182,10 @@ Public Class frmDWTWebRTDaily
 
         'add the action type and sub
         ExtraArgs = _
-            "&SubAction=WebDaily"
+            "&SubAction=" & dailySubAction
 
         'set the titles
-        titles = "Date|Market Segment|Trips|Revenue"
+        titles = dailyHeadings
 
         'create the date range
         dtStartDate = CDate(txtTravelDate1.Text)
@@ -216,7 +221,7 @@ Public Class frmDWTWebRTDaily
         Dim params() As String = CType(e.Argument, String())
         'run the report
         Dim web As New Web
-        web.Action = "DWTWebRT"
+        web.Action = dailyAction
         web.ExtraArgs = params(0)
         Call web.ConnectToWebServer()
 

@@ -1,5 +1,11 @@
 Public Class frmDWTWebRTMonthly
 
+    ' The monthly totals of reservations, ticket books and postcodes are this form with another
+    ' action, sub-action and headings.
+    Protected Overridable ReadOnly Property totalsAction As String = "DWTWebRT"
+    Protected Overridable ReadOnly Property totalsSubAction As String = "WebMonthly"
+    Protected Overridable ReadOnly Property totalsHeadings As String = "Date|Market Segment|Trips|Revenue"
+
     Private Sub cmdCancel_Click(sender As System.Object, e As System.EventArgs) Handles cmdCancel.Click
 
         Me.Close()
@@ -154,8 +160,8 @@ Public Class frmDWTWebRTMonthly
 
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
 
-        sArgument = "&SubAction=WebMonthly"
-        sHeadings = "Date|Market Segment|Trips|Revenue"
+        sArgument = "&SubAction=" & totalsSubAction
+        sHeadings = totalsHeadings
 
         Dim iIndex = CInt((udStartYear.Value * 12) + comStartMonth.SelectedIndex)
         Dim iEnd = CInt((udEndYear.Value * 12) + comEndMonth.SelectedIndex)
@@ -242,7 +248,7 @@ Public Class frmDWTWebRTMonthly
 
         aSched = New Web
 
-        aSched.Action = "DWTWebRT"
+        aSched.Action = totalsAction
         aSched.ExtraArgs = MyArgs(0)
 
         aSched.ConnectToWebServer()

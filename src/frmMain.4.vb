@@ -276,6 +276,19 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' File > Save Report: the active report's page, as frmReports holds it, written to a file.
+    ''' </summary>
+    Private Sub mnuSaveReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveReport.Click
+        If Not TypeOf ActiveMdiChild Is frmReports Then Exit Sub
+        Dim report As frmReports = ActiveMdiChild
+        sd.DefaultExt = "*.html"
+        sd.FileName = ""
+        sd.Filter = "Web Page (*.html)|*.html"
+        If sd.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        My.Computer.FileSystem.WriteAllText(sd.FileName, report.myHTML, False)
+    End Sub
+
     Private Sub FullTimetableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FullTimetableToolStripMenuItem.Click
         frmTimetableFull.MdiParent = Me
         frmTimetableFull.Show()

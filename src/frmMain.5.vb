@@ -41,6 +41,78 @@ Partial Public Class frmMain
         frmDWTDailyTakings.BringToFront()
     End Sub
 
+    Private Sub ItemisedListingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ItemisedListingToolStripMenuItem.Click, ToolStripButton5.Click
+        frmDWTReservationsItemised.MdiParent = Me
+        frmDWTReservationsItemised.Show()
+        frmDWTReservationsItemised.BringToFront()
+    End Sub
+
+    Private Sub MonthlyTotalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonthlyTotalsToolStripMenuItem.Click, ToolStripButton27.Click
+        frmDWTReservationsMonthly.MdiParent = Me
+        frmDWTReservationsMonthly.Show()
+        frmDWTReservationsMonthly.BringToFront()
+    End Sub
+
+    Private Sub ArrivalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArrivalsToolStripMenuItem.Click
+        frmDWTReservationsArrivals.MdiParent = Me
+        frmDWTReservationsArrivals.Show()
+        frmDWTReservationsArrivals.BringToFront()
+    End Sub
+
+    Private Sub WebMailingListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WebMailingListToolStripMenuItem.Click
+        frmDWTWebMailingList.MdiParent = Me
+        frmDWTWebMailingList.Show()
+        frmDWTWebMailingList.BringToFront()
+    End Sub
+
+    Private Sub ItemisedListingToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ItemisedListingToolStripMenuItem1.Click, ToolStripButton24.Click
+        frmDWTTicketBooksItemised.MdiParent = Me
+        frmDWTTicketBooksItemised.Show()
+        frmDWTTicketBooksItemised.BringToFront()
+    End Sub
+
+    Private Sub MonthlyTotalsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles MonthlyTotalsToolStripMenuItem1.Click, ToolStripButton29.Click
+        frmDWTTicketBooksMonthly.MdiParent = Me
+        frmDWTTicketBooksMonthly.Show()
+        frmDWTTicketBooksMonthly.BringToFront()
+    End Sub
+
+    Private Sub GreenTicketsToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles GreenTicketsToolStripMenuItem2.Click
+        frmDWTGreenTickets.MdiParent = Me
+        frmDWTGreenTickets.Show()
+        frmDWTGreenTickets.BringToFront()
+    End Sub
+
+    Private Sub SmartPassToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles SmartPassToolStripMenuItem2.Click
+        frmDWTVouchersSmartPass.MdiParent = Me
+        frmDWTVouchersSmartPass.Show()
+        frmDWTVouchersSmartPass.BringToFront()
+    End Sub
+
+    Private Sub ExternalProductsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExternalProductsToolStripMenuItem.Click
+        frmDWTVouchersExternal.MdiParent = Me
+        frmDWTVouchersExternal.Show()
+        frmDWTVouchersExternal.BringToFront()
+    End Sub
+
+    Private Sub ContactsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ContactsToolStripMenuItem1.Click, ToolStripButton4.Click
+        frmDWTContacts.MdiParent = Me
+        frmDWTContacts.Show()
+        frmDWTContacts.BringToFront()
+    End Sub
+
+    Private Sub PostcodesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PostcodesToolStripMenuItem.Click, ToolStripButton37.Click
+        frmDWTPostcodes.MdiParent = Me
+        frmDWTPostcodes.Show()
+        frmDWTPostcodes.BringToFront()
+    End Sub
+
+    Private Sub TableExportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TableExportToolStripMenuItem.Click
+        frmDWTTableExport.MdiParent = Me
+        frmDWTTableExport.Show()
+        frmDWTTableExport.BringToFront()
+    End Sub
+
     Private Sub PostcodeCaptureToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PostcodeCaptureToolStripMenuItem.Click
         frmPostcodeCapture.MdiParent = Me
         frmPostcodeCapture.Show()
@@ -193,6 +265,113 @@ Partial Public Class frmMain
         startProgressBar("Loading Customer Sales History Report...")
         Cursor = Cursors.WaitCursor
         thread.RunWorkerAsync("Reports_CustomerSalesCBDCount")
+    End Sub
+
+    ' The reports that take no range, as the trip count above.
+    Private Sub CustomerSalesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CBDTicketBooksToolStripMenuItem.Click, JalnoniaConnectToolStripMenuItem3.Click, SmartPassToolStripMenuItem1.Click, BrisbanePassToolStripMenuItem2.Click
+        startProgressBar("Loading Customer Sales History Report...")
+        Cursor = Cursors.WaitCursor
+        If sender Is CBDTicketBooksToolStripMenuItem Then
+            thread.RunWorkerAsync("Reports_CustomerSalesCBD")
+        ElseIf sender Is JalnoniaConnectToolStripMenuItem3 Then
+            thread.RunWorkerAsync("Reports_CustomerSalesAC")
+        ElseIf sender Is SmartPassToolStripMenuItem1 Then
+            thread.RunWorkerAsync("Reports_CustomerSalesSP")
+        Else
+            thread.RunWorkerAsync("Reports_CustomerSalesBP")
+        End If
+    End Sub
+
+    Private Sub MarketSegmentTripsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MarketSegmentTripsToolStripMenuItem.Click
+        startProgressBar("Loading Offline Sales Report...")
+        Cursor = Cursors.WaitCursor
+        thread.RunWorkerAsync("Reports_OfflineSales")
+    End Sub
+
+    Private Sub CBDVsSuburbanMonthylToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CBDVsSuburbanMonthylToolStripMenuItem.Click
+        startProgressBar("Loading CBD vs Suburban Monthly Report...")
+        Cursor = Cursors.WaitCursor
+        thread.RunWorkerAsync("Reports_CBDvsSuburbanMonthly")
+    End Sub
+
+    Private Sub SinglesVsReturnsMonthlyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SinglesVsReturnsMonthlyToolStripMenuItem.Click
+        startProgressBar("Loading Singles vs Returns Monthly Report...")
+        Cursor = Cursors.WaitCursor
+        thread.RunWorkerAsync("Reports_SinglesvsReturnsMonthly")
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a month range and runs the report on it, remoteName holding the range's label, its
+    ''' first day and its last. As Travel By Hour chooses, a range from November 2011 runs the
+    ''' report's Translink variant (TL) and one after 2012 its second (TLT2), where the report has
+    ''' them.
+    ''' </summary>
+    Private Sub monthReport(ByVal title As String, ByVal reportName As String, ByVal variants() As String)
+        frmMonthRangeSelect.Text = title
+        If frmMonthRangeSelect.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+
+        With frmMonthRangeSelect
+            Dim firstDay As New Date(CInt(.udStartYear.Value), .comStartMonth.SelectedIndex + 1, 1)
+            Dim lastDay As Date = New Date(CInt(.udEndYear.Value), .comEndMonth.SelectedIndex + 1, 1).AddMonths(1).AddDays(-1)
+            Dim label As String = .comStartMonth.Text & " " & .udStartYear.Value.ToString
+            If firstDay.AddMonths(1).AddDays(-1) <> lastDay Then label &= " - " & .comEndMonth.Text & " " & .udEndYear.Value.ToString
+            If firstDay.Year > 2012 And variants.Contains("TLT2") Then
+                reportName &= "TLT2"
+            ElseIf firstDay >= New Date(2011, 11, 1) And variants.Contains("TL") Then
+                reportName &= "TL"
+            End If
+            remoteName = label & "," & firstDay.ToString("dd/MM/yyyy") & "," & lastDay.ToString("dd/MM/yyyy")
+        End With
+
+        startProgressBar("Loading " & title & " Report...")
+        Cursor = Cursors.WaitCursor
+        thread.RunWorkerAsync(reportName)
+    End Sub
+
+    Private Sub TravelByLineToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TravelByLineToolStripMenuItem.Click
+        monthReport("Travel By Line", "Reports_TravelByLine", {"TL", "TLT2"})
+    End Sub
+
+    Private Sub TravelByAirportStationsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TravelByAirportStationsToolStripMenuItem.Click
+        monthReport("Travel By Airport Stations", "Reports_TravelByAirport", {"TL", "TLT2"})
+    End Sub
+
+    Private Sub TravelByStationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TravelByStationToolStripMenuItem.Click
+        monthReport("Travel By All Stations", "Reports_TravelByStation", {"TL", "TLT2"})
+    End Sub
+
+    Private Sub BalanceSheetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BalanceSheetToolStripMenuItem.Click
+        monthReport("Nett Revenue", "Reports_BalanceSheet", {"TL", "TLT2"})
+    End Sub
+
+    Private Sub QRReimbursementToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QRReimbursementToolStripMenuItem.Click
+        monthReport("QR-Translink Invoice", "Reports_QRInvoice", {})
+    End Sub
+
+    Private Sub CBDVsSuburbanByStationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CBDVsSuburbanByStationToolStripMenuItem.Click
+        monthReport("CBD vs Suburban by Station", "Reports_CBDvsSuburbanByStation", {"TL"})
+    End Sub
+
+    Private Sub SinglesVsReturnsByStationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SinglesVsReturnsByStationToolStripMenuItem.Click
+        monthReport("Singles vs Returns by Station", "Reports_SinglesvsReturnsByStation", {"TL"})
+    End Sub
+
+    Private Sub DailyTakingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DailyTakingsToolStripMenuItem.Click
+        frmDateRange.Text = "Daily Takings"
+        If frmDateRange.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+
+        ' Every day of the range, joined by "|"; from November 2011 the Translink variant.
+        Dim firstDay As Date = CDate(frmDateRange.txtTravelDate1.Text)
+        Dim thisDay As Date = firstDay
+        remoteName = thisDay.ToString("dd/MM/yyyy")
+        Do While thisDay < CDate(frmDateRange.txtTravelDate2.Text)
+            thisDay = thisDay.AddDays(1)
+            remoteName &= "|" & thisDay.ToString("dd/MM/yyyy")
+        Loop
+
+        startProgressBar("Loading Daily Takings Report...")
+        Cursor = Cursors.WaitCursor
+        thread.RunWorkerAsync(If(firstDay < New Date(2011, 11, 1), "Reports_DailyTakings", "Reports_DailyTakingsTL"))
     End Sub
 
     Private Sub TravelByHourToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TravelByHourToolStripMenuItem.Click

@@ -14,6 +14,7 @@ Public Module DWTETicket
         Select Case req("SubAction")
             Case "ETicketDaily" : Return Request.Ok(DWT.Totals(req, source, "Daily", "passengers, trips", "paidfare", True))
             Case "ETicketMonthly" : Return Request.Ok(DWT.Totals(req, source, "Monthly", "passengers, trips", "paidfare", True))
+            Case "ScanEvents", "UnusedTickets" : Return DWTETicketScans.Handle(req)
         End Select
         Return Request.Failed("Unknown DWTETicket sub-action " & req("SubAction"))
     End Function

@@ -20,6 +20,7 @@ Public Module DWTTL
     Public Function Handle(ByVal req As Request) As String
         Dim transactions = "SELECT * FROM dwt_tl_transactions"
         Select Case req("SubAction")
+            Case "DailyTakings" : Return DWTTakings.Handle(req)
             Case "TranslinkGoExplore"
                 Return Request.Ok(DWT.Listing(req, transactions, device & ", printf('%.2f', amount), staff, cardtype", "kind = 'Go Explore'"))
             Case "TranslinkAddValues"

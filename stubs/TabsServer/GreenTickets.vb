@@ -46,6 +46,7 @@ Partial Public Class GreenTickets
                 Return Request.Ok(String.Join("|", rows(0)))
             Case "ListTickets" : Return ListTickets(req)
             Case "ProcessTicket" : Return ProcessTicket(req)
+            Case "DWT" : Return Listing(req)
             Case "SaveTicket"
                 ' A ticket given the other carrier's number has been used.
                 req.Execute("UPDATE green_tickets SET ocnumber = @p1, comments = @p2, missing = @p3, " &

@@ -43,11 +43,19 @@ Public Class Program
         {"DWTEMV", AddressOf DWTEMV.Handle},
         {"DWTETicket", AddressOf DWTETicket.Handle},
         {"DWTSpecial", AddressOf DWTSpecial.Handle},
-        {"QRFile", AddressOf QRFile.Handle}
+        {"QRFile", AddressOf QRFile.Handle},
+        {"Reports", AddressOf Reports.Handle},
+        {"DWTReservations", AddressOf DWTReservations.Handle},
+        {"DWTTicketBooks", AddressOf DWTTicketBooks.Handle},
+        {"DWTTBTicket", AddressOf DWTTBTicket.Handle},
+        {"DWTContacts", AddressOf DWTContacts.Handle},
+        {"DWTATC", AddressOf DWTATC.Handle},
+        {"DWTWebRT", AddressOf DWTWebRT.Handle},
+        {"DWTTables", AddressOf DWTTables.Handle}
     }
 
     ' Each Action file's tables.
-    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables, Prebook.Tables, ReservationUtils.PostcodeTables, TicketBooks.Tables, ReservationUtils.TicketTables, DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables}
+    Private Shared ReadOnly tables As New List(Of String) From {Login.Tables, Notifications.Tables, Alerts.Tables, Reservations.Tables, Contacts.Tables, QRStations.Tables, QRFares.Tables, QRSpecials.Tables, TravelAgentFares.Tables, Finance.FaresTables, TicketBooks.FaresTables, Suburbs.Tables, JalnoniaConnectFares.Tables, Timetable.Tables, ReservationUtils.Tables, Manifest.Tables, SMS.Tables, Reservations.ResvTables, Finance.Tables, GreenTickets.Tables, MYOB.Tables, Email.Tables, Prebook.Tables, ReservationUtils.PostcodeTables, TicketBooks.Tables, ReservationUtils.TicketTables, DWT.Tables, DWTQR.Tables, DWTTL.Tables, DWTGoCard.Tables, DWTETicket.Tables, DWTReservations.Tables}
 
     Private listener As HttpListener
     Private ReadOnly dataFolder As String
