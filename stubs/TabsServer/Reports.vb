@@ -60,7 +60,9 @@ Public Module Reports
                 Dim headings = {names(0) & " Passengers", names(1) & " Passengers", names(0) & " %", names(1) & " %"}
                 Dim title = If(cbd, "CBD vs Suburban", "Singles vs Returns")
                 If kind.EndsWith("Monthly") Then
-                    Return Grouped(req, title & " Monthly", {"Month"}.Concat(headings), {"strftime('%Y-%m', saledate)"}, sums, source, "1 = 1")
+                    Dim monthName = DWTExport.Names("CAST(strftime('%m', saledate) AS INTEGER) - 1", "January", "February", "March", "April", "May", "June",
+                                                    "July", "August", "September", "October", "November", "December") & " || ' ' || strftime('%Y', saledate)"
+                    Return Grouped(req, title & " Monthly", {"Month"}.Concat(headings), {monthName}, sums, source, "1 = 1", order:="MIN(saledate)")
                 End If
                 Return Grouped(req, title & " by Station - " & month(0), {"Station"}.Concat(headings), {"station"}, sums, source, inMonth, first, last)
             Case "MultiplePassengers"

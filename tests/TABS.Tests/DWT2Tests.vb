@@ -174,7 +174,7 @@ Public Class DWT2Tests
                 Assert.Equal({"Source|Gross (inc GST)|Deductions (inc GST)|Nett (inc GST)|Nett (no GST)", "Paper Tickets|81.50|24.00|57.50|52.27",
                               "Go Card Trips|46.25|6.75|39.50|35.91", "EMV Trips|60.00|9.00|51.00|46.36", "Total|187.75|39.75|148.00|134.55"},
                              Cells(Report(main, main.BalanceSheetToolStripMenuItem)))
-                Assert.Equal({"Month|CBD Passengers|Suburban Passengers|CBD %|Suburban %", "2024-05|4|1|80.00|20.00", "2024-09|1|1|50.00|50.00",
+                Assert.Equal({"Month|CBD Passengers|Suburban Passengers|CBD %|Suburban %", "May 2024|4|1|80.00|20.00", "September 2024|1|1|50.00|50.00",
                               "Total|5|2|71.43|28.57"}, Cells(Report(main, main.CBDVsSuburbanMonthylToolStripMenuItem)))
                 Months(5, 5)
                 Assert.Equal({"Station|Singles Passengers|Returns Passengers|Singles %|Returns %", "Central|2|2|50.00|50.00", "Fortitude Valley|-1|0|100.00|0.00",
