@@ -29,34 +29,6 @@ Public Class BookingTests
         Return Application.OpenForms.OfType(Of frmReservation)().Last()
     End Function
 
-    Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
-        Get
-            Return Global.TABS.My.MyProject.Forms
-        End Get
-    End Property
-
-    ' The server's reply to a call as another part's screen makes it.
-    Private Shared Function Send(ByVal action As String, ByVal args As String) As String
-        Dim myWeb As New Web
-        myWeb.Action = action
-        myWeb.ExtraArgs = args
-        myWeb.ConnectToWebServer()
-        Assert.True(myWeb.result, myWeb.serverMessage)
-        Return myWeb.serverMessage
-    End Function
-
-    ' A contact entered through Contacts > New Contact, as a user does once its lists have loaded.
-    Private Shared Sub NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd))
-        UI.Dialogs(GetType(frmUserAdd)) = Sub(f)
-                                              Dim dialog = CType(f, frmUserAdd)
-                                              UI.WaitFor(Function() dialog.comTABSUser.Items.Count > 0)
-                                              dialog.txtContact.Text = name
-                                              fill(dialog)
-                                              dialog.cmdOK.PerformClick()
-                                          End Sub
-        main.mnuNewContact.PerformClick()
-    End Sub
-
     ' A new booking from the Reservations menu, of the service its button gives, for a party.
     Private Shared Function NewBooking(ByVal main As frmMain, ByVal service As Func(Of frmReservation, RadioButton), ByVal party As String) As frmReservation
         main.NewReservationToolStripMenuItem.PerformClick()
@@ -68,11 +40,6 @@ Public Class BookingTests
         Type(booking.txtTravelDate1, Today.AddDays(7).ToString("dd/MM/yyyy"))
         Return booking
     End Function
-
-    ' The user brings the window to the front (a message box that closed took it away).
-    Private Shared Sub Activate(ByVal main As frmMain, ByVal booking As frmReservation)
-        GetType(Form).GetMethod("ActivateMdiChild", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {booking})
-    End Sub
 
     ' The print dialog's OK, which prints to the machine's printer.
     Private Shared Sub PrintOnOK()
@@ -95,11 +62,12 @@ Public Class BookingTests
     Public Sub NewBookingIsSavedReloadedAndChanged()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   NewContact(main, "Surf Resort", Sub(f)
+                   FaresTests.NewContact(main, "Surf Resort", Sub(f)
                                                        f.chkGoldCoast.Checked = True
                                                        f.txtBA1.Text = "1 Beach Rd"
                                                        f.txtBASuburb.Text = "Surfers Paradise"
                                                    End Sub)
+                   FaresTests.Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
                    main.NewReservationToolStripMenuItem.PerformClick()
                    Dim booking = Opened()
                    Assert.Equal("1", booking.labNumber.Text)
@@ -123,6 +91,7 @@ Public Class BookingTests
                    Type(booking.txtMeetAndGreet, "Ann & Bob Smith")
                    Type(booking.txtAdults, "2a")
                    Type(booking.txtInfants, "1")
+                   Type(booking.txtVoucher, "V123")
                    Type(booking.txtTravelDate1, "1/3/2027")
                    Type(booking.txtFlightTime1, "930")
                    Type(booking.txtTravelDate2, "8/3/2027")
@@ -139,6 +108,8 @@ Public Class BookingTests
                    Choose(booking.comAccommodation2, "Private Address")
                    Type(booking.txtAddress3, "2 Hill St")
 
+                   booking.tv.SelectedNode = booking.tv.Nodes("Conferences")
+                   Choose(booking.comConference, "Tourism Expo")
                    booking.tv.SelectedNode = booking.tv.Nodes("Passengers")
                    Type(booking.txtMobile, "0412 345 678")
                    booking.cmdNewZealand.PerformClick()
@@ -149,7 +120,7 @@ Public Class BookingTests
                    Assert.Equal("1", booking.labNumber.Text)
                    Assert.True(booking.rbACReturn.Checked)
                    Assert.True(booking.panelConfirmation.Visible)
-                   Assert.Equal("Ann && Bob Smith", booking.labConMeetAndGreet.Text)
+                   Assert.Equal({"Ann && Bob Smith", "V123", "Tourism Expo"}, {booking.labConMeetAndGreet.Text, booking.labConVoucherNumber.Text, booking.labConConference.Text})
                    Assert.Equal({"2", "1", "01/03/2027", "09:30", "08/03/2027", "International", "Phone", "64412345678"}, {booking.txtAdults.Text, booking.txtInfants.Text, booking.txtTravelDate1.Text, booking.txtFlightTime1.Text, booking.txtTravelDate2.Text, booking.comTerminal2.Text, booking.comMethod.Text, booking.txtMobile.Text})
                    Assert.Equal({"Surf Resort", "1 Beach Rd", "Surfers Paradise", "Private Address", "2 Hill St"}, {booking.comAccommodation1.Text, booking.txtAddress1.Text, booking.comSuburb1.Text, booking.comAccommodation2.Text, booking.txtAddress3.Text})
                    Assert.False(booking.chkUseSameAddress.Checked)
@@ -168,11 +139,10 @@ Public Class BookingTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    ' Zone 1 holds Central; Sunny Tours, a travel agent, earns 10 %.
-                   main.mnuQRStationList.PerformClick()
-                   Forms.frmFaresStations.cmdNewZone.PerformClick()
-                   Send("QRStations", "&QRAction=ZoneXRef&Zone=" & Forms.frmFaresStations.tv.Nodes(0).LastNode.Tag & "&Stations=1")
-                   NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
-                   Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=1&Commission=10")
+                   FaresTests.NewZone(main, "1")
+                   Dim agent = FaresTests.NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
+                   FaresTests.NewContact(main, "Beach Club", Sub(f) f.chkAffiliateProgram.Checked = True)
+                   FaresTests.Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=" & agent & "&Commission=10")
 
                    Dim booking = NewBooking(main, Function(b) b.rbQRReturn, "Gus Hill")
                    Choose(booking.comStation, "Central")
@@ -183,7 +153,7 @@ Public Class BookingTests
 
                    ' A fare kept in Fares reaches the open booking: 2 adults at 8.00, a child and a senior at 4.00 return.
                    main.mnuSuburbanBaseFare.PerformClick()
-                   Forms.frmFaresZonesBase.tv.SelectedNode = Forms.frmFaresZonesBase.tv.Nodes(0).Nodes("Zone 1")
+                   FaresTests.Forms.frmFaresZonesBase.tv.SelectedNode = FaresTests.Forms.frmFaresZonesBase.tv.Nodes(0).Nodes("Zone 1")
                    UI.Dialogs(GetType(frmFaresZonesAdd)) = Sub(f)
                                                                Dim fare = CType(f, frmFaresZonesAdd)
                                                                fare.txtStartDate.Text = Today.AddDays(-10).ToString("dd/MM/yyyy")
@@ -197,7 +167,7 @@ Public Class BookingTests
                                                                Next
                                                                fare.cmdOK.PerformClick()
                                                            End Sub
-                   Forms.frmFaresZonesBase.cmdNew.PerformClick()
+                   FaresTests.Forms.frmFaresZonesBase.cmdNew.PerformClick()
                    Assert.Equal({"Base Fare", "$ 24.00", "24.00", "24.00"}, {booking.labFareType.Text, booking.labCalculatedFare.Text, booking.txtAmount.Text, booking.txtNett.Text})
 
                    ' Through the agent the nett is less its commission, and the agent settles at the end of the month.
@@ -205,8 +175,13 @@ Public Class BookingTests
                    Assert.Equal({"24.00", "21.60", "Reconciled"}, {booking.txtAmount.Text, booking.txtNett.Text, booking.labConPaymentStatus.Text})
                    Assert.False(booking.groupCreditCard.Enabled)
 
+                   ' An affiliate takes the agent's place, booked on the web; the agent comes back.
+                   Choose(booking.comAffiliate, "Beach Club")
+                   Assert.Equal({"None", "Web", "Beach Club", "24.00"}, {booking.comTravelAgent.Text, booking.comMethod.Text, booking.labConTravelAgent.Text, booking.txtNett.Text})
+                   Choose(booking.comTravelAgent, "Sunny Tours")
+
                    Dim stopped = Today.AddDays(20).ToString("dd/MM/yyyy")
-                   Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
+                   FaresTests.Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
                    Type(booking.txtTravelDate1, stopped)
                    Assert.Equal({"The entered date falls on a stop-sell or trackwork date!" & vbCrLf & "Reason: Flood"}, UI.Messages.ToArray())
 
@@ -214,6 +189,45 @@ Public Class BookingTests
                    Assert.Equal({"Sunny Tours", "Central", "24.00", "21.60", "$ 24.00 / $ 21.60"}, {booking.comTravelAgent.Text, booking.comStation.Text, booking.txtAmount.Text, booking.txtNett.Text, booking.labConFareAmount.Text})
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TimetablerFindsTheTrainsForTheBookingsFlights()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   UI.Server.Seed("timetable.sql")
+                   FaresTests.NewContact(main, "Surf Resort", Sub(f)
+                                                       f.chkGoldCoast.Checked = True
+                                                       f.txtBASuburb.Text = "Surfers Paradise"
+                                                   End Sub)
+                   ' Out on a Monday after a flight at 08:00, back on the Saturday for a 13:00 international flight.
+                   Dim monday = Today.AddDays(7 + (8 - CInt(Today.DayOfWeek)) Mod 7)
+                   Dim booking = NewBooking(main, Function(b) b.rbACReturn, "Kim Park")
+                   Type(booking.txtTravelDate1, monday.ToString("dd/MM/yyyy"))
+                   Type(booking.txtFlightTime1, "0800")
+                   Type(booking.txtTravelDate2, monday.AddDays(5).ToString("dd/MM/yyyy"))
+                   Type(booking.txtFlightTime2, "1300")
+                   booking.comTerminal2.SelectedIndex = 1
+                   booking.tv.SelectedNode = booking.tv.Nodes("Accommodation")
+                   Choose(booking.comAccommodation1, "Surf Resort")
+
+                   booking.cmdTimer.PerformClick()
+                   Dim timetabler = FaresTests.Forms.frmDRADETOTimetabler
+                   Assert.Equal({monday.ToString("dd/MM/yyyy"), "08:00", "Surfers Paradise", "International"}, {timetabler.txtTravelDate1.Text, timetabler.txtFlightTime1.Text, timetabler.txtSuburb2.Text, timetabler.comTerminal2.Text})
+                   ' The weekday's trains that leave the airport after the flight; the Saturday's that reach the
+                   ' international terminal by the flight, the latest first.
+                   Assert.Equal({"A105|09:25|09:29|Ipswich", "A109|14:35|14:39|South Bank", "A111|18:50|18:54|Gold Coast"}, Trains(timetabler.lv1))
+                   Assert.Equal({"B208|South Bank|12:58|13:02", "B206|Ipswich|10:13|10:17", "B204|Central|08:43|08:47"}, Trains(timetabler.lv2))
+
+                   timetabler.txtTravelDate1.Text = "31/02/2027"
+                   timetabler.cmdSearch1.PerformClick()
+                   Assert.Equal({"Invalid travel date entered. Dates must be in dd/mm/yyyy format!"}, UI.Messages.ToArray())
+                   Assert.Empty(timetabler.lv1.Items)
+               End Sub)
+    End Sub
+
+    Private Shared Function Trains(ByVal lv As ListView) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
+    End Function
 
     <Fact>
     Public Sub EntriesTheWindowOrServerRefuse()
@@ -321,14 +335,14 @@ Public Class BookingTests
     End Sub
 
     <Fact>
-    Public Sub InvoiceIsPrintedAndEmailedAsPdf()
+    Public Sub InvoiceIsPrintedSentToMYOBAndEmailedAsPdf()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    ' PDF fonts as the program's start (My.Application's Startup) gives them.
                    If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New FontResolver
                    Dim mail = IO.Path.Combine(UI.DataFolder, "mail")
                    Environment.SetEnvironmentVariable("TABS_MAIL_DIR", mail)
-                   NewContact(main, "Sunny Tours", Sub(f)
+                   FaresTests.NewContact(main, "Sunny Tours", Sub(f)
                                                        f.chkTravelAgent.Checked = True
                                                        f.txtBA1.Text = "10 Queen St"
                                                        f.txtBASuburb.Text = "Brisbane"
@@ -336,6 +350,8 @@ Public Class BookingTests
                                                        f.txtBAPostcode.Text = "4000"
                                                        f.txtMYOBName.Text = "Sunny Tours Pty Ltd"
                                                    End Sub)
+                   Dim companyFile = Global.TABS.My.MySettings.Default.myobDataFile
+                   Assert.True(FinanceTests.SetMYOB(main, FinanceTests.CompanyFile()))
                    Dim booking = NewBooking(main, Function(b) b.rbACReturn, "Hal Ives")
                    Choose(booking.comTravelAgent, "Sunny Tours")
                    booking.tv.SelectedNode = booking.tv.Nodes("Payment")
@@ -349,24 +365,37 @@ Public Class BookingTests
                                                                     invoice.txtDescription.Text = ""
                                                                     invoice.cmdOK.PerformClick()
                                                                     invoice.txtDescription.Text = "Airport transfer, 2 adults"
-                                                                    invoice.chkMYOB.Checked = True
                                                                     invoice.cmdOK.PerformClick()
                                                                 End Sub
                    Dim printed = False
                    AddHandler booking.PrintDocument1.EndPrint, Sub() printed = True
                    PrintOnOK()
-                   Activate(main, booking)
                    booking.cmdInvoice.PerformClick()
-                   Assert.Equal({"An invoice description has not been entered!"}, UI.Messages.ToArray())
+                   Assert.Equal("An invoice description has not been entered!", UI.Messages(1))
                    Assert.Equal({"Sunny Tours Pty Ltd", "10 Queen St", "Brisbane", "QLD", "4000"}, {invoice.txtName.Text, invoice.txtAddress.Text, invoice.txtSuburb.Text, invoice.txtState.Text, invoice.txtPostcode.Text})
                    Assert.True(printed)
+
+                   ' MYOB holds the agent's card and the invoice, 110.00 with 10.00 GST.
+                   UI.WaitFor(Function() Not booking.myob.IsBusy)
+                   Dim myob As New MYOB
+                   myob.CustomerName = "Sunny Tours Pty Ltd"
+                   myob.ReservationNumber = "R1"
+                   Assert.True(myob.customerExists())
+                   Assert.True(myob.invoiceExists())
+                   myob.CloseConnection()
+                   ' Later tests meet MYOB as they found it.
+                   Global.TABS.My.MySettings.Default.myobDataFile = companyFile
 
                    ' Email sends the invoice as a PDF to the booking's address.
                    booking.tv.SelectedNode = booking.tv.Nodes("Payment")
                    booking.cmdEmail.PerformClick()
                    Assert.Equal("An email address for this reservation has not been entered!", UI.Messages.Last())
                    booking.txtEmail.Text = "hal@example.com"
-                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f) CType(f, frmReservationInvoice).cmdOK.PerformClick()
+                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f)
+                                                                    ' It is in MYOB already, so it is not sent again.
+                                                                    Assert.True(CType(f, frmReservationInvoice).chkMYOB.Checked)
+                                                                    CType(f, frmReservationInvoice).cmdOK.PerformClick()
+                                                                End Sub
                    booking.cmdEmail.PerformClick()
                    Dim sent = IO.Directory.GetDirectories(mail).Single()
                    Assert.StartsWith("To: hal@example.com" & vbLf & "Subject: Tax Invoice R1", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
@@ -397,7 +426,6 @@ Public Class BookingTests
                    Dim printed = False
                    AddHandler booking.PrintDocument2.EndPrint, Sub() printed = True
                    PrintOnOK()
-                   Activate(main, booking)
                    main.mnuPrint.PerformClick()
                    Assert.True(printed)
 

@@ -2,7 +2,7 @@
 ' agents' commissions, incentives and promo codes, and the QR stations' zones, lines and classes.
 Public Class FaresTests
 
-    Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
+    Friend Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
         Get
             Return Global.TABS.My.MyProject.Forms
         End Get
@@ -14,7 +14,7 @@ Public Class FaresTests
     End Sub
 
     ' The server's reply to a call as the screens make it.
-    Private Shared Function Send(ByVal action As String, ByVal args As String) As String
+    Friend Shared Function Send(ByVal action As String, ByVal args As String) As String
         Dim myWeb As New Web
         myWeb.Action = action
         myWeb.ExtraArgs = args
@@ -33,7 +33,7 @@ Public Class FaresTests
     End Function
 
     ' A new zone from Tools > QR Stations > Station List, with the stations (seed IDs) dropped into it.
-    Private Shared Function NewZone(ByVal main As frmMain, ByVal stationIDs As String) As TreeNode
+    Friend Shared Function NewZone(ByVal main As frmMain, ByVal stationIDs As String) As TreeNode
         main.mnuQRStationList.PerformClick()
         Forms.frmFaresStations.cmdNewZone.PerformClick()
         Dim zone = Forms.frmFaresStations.tv.Nodes(0).LastNode
@@ -42,7 +42,7 @@ Public Class FaresTests
     End Function
 
     ' A contact entered through Contacts > New Contact, once its lists have loaded; answers its ID.
-    Private Shared Function NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd)) As String
+    Friend Shared Function NewContact(ByVal main As frmMain, ByVal name As String, ByVal fill As Action(Of frmUserAdd)) As String
         OnDialog(Of frmUserAdd)(Sub(f)
                                     UI.WaitFor(Function() f.comTABSUser.Items.Count > 0)
                                     f.txtContact.Text = name
@@ -61,6 +61,17 @@ Public Class FaresTests
     ' Drops the text on a list, as a drag from another list or window does.
     Private Shared Sub Drop(ByVal form As Form, ByVal handler As String, ByVal target As Control, ByVal text As String)
         Raise(form, handler, target, New DragEventArgs(New DataObject(DataFormats.Text, text), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
+    End Sub
+
+    ' Types the percentage into frmFaresCommissionsAdd as the edit button opens it; a refused one is
+    ' cancelled after its message.
+    Private Shared Sub EditPercent(ByVal edit As Button, ByVal percent As String)
+        OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
+                                                f.txtPercent.Text = percent
+                                                f.cmdOK.PerformClick()
+                                                If f.Visible Then f.cmdCancel.PerformClick()
+                                            End Sub)
+        edit.PerformClick()
     End Sub
 
     ' Edits the node's label as the user does: select it, type the name, press Enter.
@@ -128,6 +139,13 @@ Public Class FaresTests
                    fares.cmdDelete.PerformClick()
                    Assert.Equal(1, fares.lv.Items.Count)
                    Assert.Equal("1|1|Zone 1", Send("QRFares", "&QRAction=BaseListZones"))
+
+                   ' A zone deleted here takes its fares with it and frees its stations.
+                   Raise(fares, "tv_KeyDown", fares.tv, New KeyEventArgs(Keys.Delete))
+                   Assert.Equal(0, fares.tv.Nodes(0).Nodes.Count)
+                   Assert.Equal("", Send("QRFares", "&QRAction=BaseListZones"))
+                   Assert.Equal(0, Forms.frmFaresStations.tv.Nodes(0).Nodes.Count)
+                   Assert.StartsWith("4|Bowen Hills|1|Central|", Send("QRStations", "&QRAction=ListZones"))
                End Sub)
     End Sub
 
@@ -295,14 +313,8 @@ Public Class FaresTests
                    Dim commissions = Forms.frmExternalCommissions
                    Assert.Equal({"Reef Cruises|"}, Rows(commissions.lv))
                    commissions.lv.Items(0).Selected = True
-                   For Each percent In {"101", "12.5"}
-                       OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
-                                                               f.txtPercent.Text = percent
-                                                               f.cmdOK.PerformClick()
-                                                               If f.Visible Then f.cmdCancel.PerformClick()
-                                                           End Sub)
-                       commissions.cmdEdit.PerformClick()
-                   Next
+                   EditPercent(commissions.cmdEdit, "101")
+                   EditPercent(commissions.cmdEdit, "12.5")
                    Assert.Equal({"The commission cannot be more than 100%!"}, UI.Messages.ToArray())
                    Assert.Equal({"Reef Cruises|12.50 %"}, Rows(commissions.lv))
                    Assert.Equal("12.5 %", sale.labRate.Text)
@@ -339,11 +351,7 @@ Public Class FaresTests
                    Dim commissions = Forms.frmFaresCommissions
                    Assert.Equal({"Sunny Tours|"}, Rows(commissions.lv))
                    commissions.lv.Items(0).Selected = True
-                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
-                                                           f.txtPercent.Text = "15"
-                                                           f.cmdOK.PerformClick()
-                                                       End Sub)
-                   commissions.cmdEdit.PerformClick()
+                   EditPercent(commissions.cmdEdit, "15")
                    Assert.Equal({"Sunny Tours|15.00 %"}, Rows(commissions.lv))
                    Assert.Equal({"10.00", "8.50"}, {booking.txtAmount.Text, booking.txtNett.Text})
 
@@ -351,11 +359,7 @@ Public Class FaresTests
                    Dim specials = Forms.frmFaresCommissionSpecials
                    Assert.Equal({"Sunny Tours|"}, Rows(specials.lv))
                    specials.lv.Items(0).Selected = True
-                   OnDialog(Of frmFaresCommissionsAdd)(Sub(f)
-                                                           f.txtPercent.Text = "20"
-                                                           f.cmdOK.PerformClick()
-                                                       End Sub)
-                   specials.cmdEdit.PerformClick()
+                   EditPercent(specials.cmdEdit, "20")
                    Assert.Equal({"Sunny Tours|20.00 %"}, Rows(specials.lv))
                    Assert.Equal(Send("Contacts", "&ContactAction=SearchName&Contact=Sunny").Split("|"c)(0) & "|Sunny Tours|15.00", Send("TravelAgentFares", "&TAAction=ListCommissions"))
                End Sub)
