@@ -9,9 +9,11 @@ Partial Public Class Reservations
     ' that LoadBooking's caller reads. Its one or two trips (leg 1 forward, leg 2 return) hold the
     ' travel date (yyyy-MM-dd), terminal ('D' or 'I'), flight, address or station of each leg; taken
     ' is 'Y' once the passengers have travelled it. Its transactions' types are 0 payment,
-    ' 1 upgrade, 2 refund, 3 end of month.
+    ' 1 upgrade, 2 refund, 3 end of month. Booking numbers have seven digits (frmBookingSMS takes no
+    ' other), so the first is 1000001.
     Public Const Tables As String =
         "CREATE TABLE IF NOT EXISTS bookingnumbers (id INTEGER PRIMARY KEY AUTOINCREMENT, issued TEXT NOT NULL, userid INTEGER NOT NULL);" &
+        "INSERT INTO sqlite_sequence (name, seq) SELECT 'bookingnumbers', 1000000 WHERE NOT EXISTS (SELECT 1 FROM sqlite_sequence WHERE name = 'bookingnumbers');" &
         "CREATE TABLE IF NOT EXISTS bookings (id INTEGER PRIMARY KEY, active TEXT NOT NULL DEFAULT 'Y', bookingdate TEXT NOT NULL, " &
         "userid INTEGER NOT NULL, servicetype INTEGER NOT NULL, travelagent TEXT NOT NULL DEFAULT 'None', method INTEGER, " &
         "conference TEXT NOT NULL DEFAULT 'None', voucher TEXT NOT NULL DEFAULT '', partyname TEXT NOT NULL DEFAULT '', " &

@@ -70,7 +70,7 @@ Public Class BookingTests
                    FaresTests.Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
                    main.NewReservationToolStripMenuItem.PerformClick()
                    Dim booking = Opened()
-                   Assert.Equal("1", booking.labNumber.Text)
+                   Assert.Equal("1000001", booking.labNumber.Text)
                    Assert.Equal("Alice Admin", booking.labMadeBy.Text)
 
                    ' Next and Back step through the booking a panel at a time.
@@ -117,7 +117,7 @@ Public Class BookingTests
                    booking.txtEmail.Text = "ann@example.com"
 
                    booking = SaveAndReload(main, booking)
-                   Assert.Equal("1", booking.labNumber.Text)
+                   Assert.Equal("1000001", booking.labNumber.Text)
                    Assert.True(booking.rbACReturn.Checked)
                    Assert.True(booking.panelConfirmation.Visible)
                    Assert.Equal({"Ann && Bob Smith", "V123", "Tourism Expo"}, {booking.labConMeetAndGreet.Text, booking.labConVoucherNumber.Text, booking.labConConference.Text})
@@ -379,7 +379,7 @@ Public Class BookingTests
                    UI.WaitFor(Function() Not booking.myob.IsBusy)
                    Dim myob As New MYOB
                    myob.CustomerName = "Sunny Tours Pty Ltd"
-                   myob.ReservationNumber = "R1"
+                   myob.ReservationNumber = "R1000001"
                    Assert.True(myob.customerExists())
                    Assert.True(myob.invoiceExists())
                    myob.CloseConnection()
@@ -398,8 +398,8 @@ Public Class BookingTests
                                                                 End Sub
                    booking.cmdEmail.PerformClick()
                    Dim sent = IO.Directory.GetDirectories(mail).Single()
-                   Assert.StartsWith("To: hal@example.com" & vbLf & "Subject: Tax Invoice R1", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
-                   Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(sent, "Invoice R1.pdf")))
+                   Assert.StartsWith("To: hal@example.com" & vbLf & "Subject: Tax Invoice R1000001", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
+                   Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(sent, "Invoice R1000001.pdf")))
                End Sub)
     End Sub
 

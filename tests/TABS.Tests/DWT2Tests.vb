@@ -231,11 +231,11 @@ Public Class DWT2Tests
                 form.comSort1.Text = "Party Name"
                 Assert.Equal({"Reservation Number|Travel Agent / Affiliate|Product Type|Voucher Number|Party Name|Promo Code|Travel Date|" &
                               "Total Charge (inc GST)|Travel Agent Commission (inc GST)|Invoiced Amount (inc GST)",
-                              "2|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20",
-                              "1|Sunny Tours|Return Jalnonia Connect - Airport||Smith|WINTER24|20/05/2024|110|11|99"}, Save(form.cmdOK))
+                              "1000002|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20",
+                              "1000001|Sunny Tours|Return Jalnonia Connect - Airport||Smith|WINTER24|20/05/2024|110|11|99"}, Save(form.cmdOK))
 
                 form.comTravelAgent.Text = "No Travel Agent"
-                Assert.Equal({"2|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20"}, Save(form.cmdOK).Skip(1))
+                Assert.Equal({"1000002|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20"}, Save(form.cmdOK).Skip(1))
                 form.txtTravelDate1.Text = "32/05/2024"
                 Assert.Empty(Save(form.cmdOK))
                 Assert.Equal("Invalid travel start date entered!", UI.Messages.Last())
@@ -287,7 +287,7 @@ Public Class DWT2Tests
                 arrivals.txtTravelDate1.Text = "20/05/2024"
                 arrivals.txtTravelDate2.Text = "24/05/2024"
                 Assert.Equal({"Travel Date|Flight Number|Flight Time|Reservation Number|Party Name|Passengers|Station / Accommodation|Suburb",
-                              "20/05/2024|VA12|08:15|3|Brown|3|Roma Street", "20/05/2024|QF500|09:30|1|Smith|2|Central"}, Save(arrivals.cmdOK))
+                              "20/05/2024|VA12|08:15|1000003|Brown|3|Roma Street", "20/05/2024|QF500|09:30|1000001|Smith|2|Central"}, Save(arrivals.cmdOK))
 
                 main.WebMailingListToolStripMenuItem.PerformClick()
                 Dim today = Date.Today.ToString("dd/MM/yyyy")
@@ -296,7 +296,7 @@ Public Class DWT2Tests
 
                 main.DonationsToolStripMenuItem.PerformClick()
                 Dim donations = Global.TABS.My.MyProject.Forms.frmDWTReservationsDonations
-                Assert.Equal({"Booking Number|Booking Date|Payment Method|Donation Amount", "1|" & today & "|Visa|5", "2|" & today & "|Mastercard|2.5"},
+                Assert.Equal({"Booking Number|Booking Date|Payment Method|Donation Amount", "1000001|" & today & "|Visa|5", "1000002|" & today & "|Mastercard|2.5"},
                              Save(donations.cmdOK))
                 donations.txtBookingDate1.Text = "1/13/2024"
                 Assert.Empty(Save(donations.cmdOK))
@@ -304,8 +304,8 @@ Public Class DWT2Tests
             End Sub)
     End Sub
 
-    ' The e-tickets of bookings 1 and 2 (etickets.sql): the gates' scans, and those never scanned
-    ' until one is cancelled.
+    ' The e-tickets of bookings 1000001 and 1000002 (etickets.sql): the gates' scans, and those never
+    ' scanned until one is cancelled.
     <Fact>
     Public Sub ETicketScanEventsAndUnusedETickets()
         Run(Sub(main)
@@ -317,7 +317,7 @@ Public Class DWT2Tests
                 scans.txtTravelDate1.Text = "20/05/2024"
                 scans.txtTravelDate2.Text = "31/05/2024"
                 Assert.Equal({"Booking ID|Ticket Number|Travel Date|Origin Scan Station|Origin Scan Time|Destination Scan Station|Destination Scan Time",
-                              "1|7000001|20/05/2024|Domestic Airport|09:05|Central|09:29", "1|7000001|24/05/2024|Central|15:40|Domestic Airport|16:02"},
+                              "1000001|7000001|20/05/2024|Domestic Airport|09:05|Central|09:29", "1000001|7000001|24/05/2024|Central|15:40|Domestic Airport|16:02"},
                              Save(scans.cmdOK))
                 scans.txtTravelDate1.Text = ""
                 Assert.Empty(Save(scans.cmdOK))
@@ -328,10 +328,10 @@ Public Class DWT2Tests
                 unused.txtTravelDate1.Text = "20/05/2024"
                 unused.txtTravelDate2.Text = "31/05/2024"
                 Dim header = "Booking ID|Ticket Number|Travel Date|Origin Station|Destination Station|Passenger Type"
-                Assert.Equal({header, "1|7000002|20/05/2024|Domestic Airport|Central|Child", "2|7000003|22/05/2024|Roma Street|International Airport|Adult"},
+                Assert.Equal({header, "1000001|7000002|20/05/2024|Domestic Airport|Central|Child", "1000002|7000003|22/05/2024|Roma Street|International Airport|Adult"},
                              Save(unused.cmdOK))
                 Ask("ReservationUtils", "&SubAction=CancelETicket&TicketID=7000002")
-                Assert.Equal({header, "2|7000003|22/05/2024|Roma Street|International Airport|Adult"}, Save(unused.cmdOK))
+                Assert.Equal({header, "1000002|7000003|22/05/2024|Roma Street|International Airport|Adult"}, Save(unused.cmdOK))
             End Sub)
     End Sub
 
@@ -453,7 +453,7 @@ Public Class DWT2Tests
                 Book("&ServiceType=8&Method=0&PartyName=Kim&Adults=1&Amount=10&Nett=10&TravelDate1=20/05/2024")
                 main.SmartPassToolStripMenuItem2.PerformClick()
                 Dim today = Date.Today.ToString("dd/MM/yyyy")
-                Assert.Equal({"Booking Number|Booking Date|Product Type|Voucher Number|Party Name|Total Charge (inc GST)", "1|" & today & "|5 Day SmartPass|SP-123|Lee|250"},
+                Assert.Equal({"Booking Number|Booking Date|Product Type|Voucher Number|Party Name|Total Charge (inc GST)", "1000001|" & today & "|5 Day SmartPass|SP-123|Lee|250"},
                              Save(Global.TABS.My.MyProject.Forms.frmDWTVouchersSmartPass.cmdOK))
 
                 Ask("Contacts", "&ContactAction=Add&ContactName=Dreamworld&ExternalProduct=1")
@@ -477,7 +477,7 @@ Public Class DWT2Tests
                 Assert.Empty(Save(export.cmdOK))
                 Assert.Equal("A table has not been selected!", UI.Messages.Last())
                 export.comTable.Text = "dwt_web_bookings"
-                Assert.Equal({"bookingid|promocode|donation|paymentmethod", "1|WINTER24|5|Visa", "2||2.5|Mastercard"}, Save(export.cmdOK))
+                Assert.Equal({"bookingid|promocode|donation|paymentmethod", "1000001|WINTER24|5|Visa", "1000002||2.5|Mastercard"}, Save(export.cmdOK))
             End Sub)
     End Sub
 

@@ -305,7 +305,7 @@ Public Class Resv2Tests
                    Assert.Equal("This e-ticket has already been cancelled!", UI.Messages.Last())
                    manage.cmdSearch.PerformClick()
                    Assert.Equal("No", manage.lvETickets.Items(2).SubItems(6).Text)
-                   manage.txtBookingID.Text = "99"
+                   manage.txtBookingID.Text = "9999999"
                    manage.cmdSearch.PerformClick()
                    Assert.Equal("There are no e-tickets for this booking!", UI.Messages.Last())
                End Sub)
