@@ -461,6 +461,30 @@ Public Class ResvTests
     End Sub
 
     <Fact>
+    Public Sub IndividualSMSGoesToTheBookingsMobile()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   Dim smith = Book("Smith Family", Day1, "&Mobile=0412 345 678")
+                   Dim jones = Book("Jones", Day1, "&Mobile=12")
+                   main.IndividualBookingSMSToolStripMenuItem.PerformClick()
+                   Dim form = Global.TABS.My.MyProject.Forms.frmBookingSMS
+                   ' A number of other than seven digits is not looked up.
+                   form.txtNumber.Text = smith.Substring(1)
+                   form.cmdOK.PerformClick()
+                   Assert.Empty(form.lvBookings.Items)
+                   form.txtNumber.Text = smith
+                   form.cmdOK.PerformClick()
+                   Assert.Equal({smith & "|Train Only|Smith Family|0412 345 678"}, Rows(form.lvBookings, 0, 1, 2, 3))
+                   form.txtSMS.Text = "Your train leaves at 9"
+                   form.cmdSendSMS.PerformClick()
+                   form.txtNumber.Text = jones
+                   form.cmdOK.PerformClick()
+                   form.cmdSendSMS.PerformClick()
+                   Assert.Equal({"An SMS has been successfully sent!", "Invalid mobile number: 12"}, UI.Messages.ToArray())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ETicketSearchOpensTheTicketsBooking()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
