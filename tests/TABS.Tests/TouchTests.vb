@@ -304,4 +304,37 @@ Public Class TouchTests
                                    End Sub)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TerminalTransfersAreTakenUpLegByLeg()
+        UI.Run(Sub()
+                   Dim main = UI.LogIn()
+                   SaveBooking(15, "Ward Party", "11:30")
+                   Dim young = SaveBooking(16, "Young Family", "10:00", Today.AddDays(3).ToString("dd/MM/yyyy"))
+                   SaveBooking(16, "Zane Party", returnDate:=Today.ToString("dd/MM/yyyy"), firstDate:=Today.AddDays(-2).ToString("dd/MM/yyyy"))
+                   WithKiosk(main, Sub(kiosk)
+                                       Assert.Equal({"Return Terminal Transfer", "Return Terminal Transfer", "Single Terminal Transfer"},
+                                                    {kiosk.cmdStartPB1.Text, kiosk.cmdStartPB2.Text, kiosk.cmdStartPB3.Text})
+                                       kiosk.cmdStartPB3.PerformClick()
+                                       Assert.Equal("Ward Party", kiosk.labTTPartyName.Text)
+                                       kiosk.Button25.PerformClick()
+                                       Assert.Contains("An OC ticket number for this booking has not been entered!", UI.Messages)
+                                       Keypad(kiosk, "cmdOCTT", "321")
+                                       kiosk.Button25.PerformClick()
+                                       ' The outward leg takes the return flight time; the return leg, with no time, comes first.
+                                       kiosk.cmdStartPB2.PerformClick()
+                                       Assert.Equal("Young Family", kiosk.labTTRPartyName.Text)
+                                       Keypad(kiosk, "cmdTT", "1915")
+                                       Keypad(kiosk, "cmdOCTTR", "654")
+                                       kiosk.Button36.PerformClick()
+                                       Assert.Equal("19:15", Ask("Prebook", "&SubAction=TTRConfirm&BookingNumber=" & young).Split(vbLf)(10))
+                                       kiosk.cmdStartPB1.PerformClick()
+                                       Assert.True(kiosk.panelTTReturn2.Visible)
+                                       Assert.Equal("Zane Party", kiosk.labTTR2PartyName.Text)
+                                       Keypad(kiosk, "cmdOCRTTR", "789")
+                                       kiosk.Button33.PerformClick()
+                                       Assert.False(kiosk.cmdStartPB1.Visible)
+                                   End Sub)
+               End Sub)
+    End Sub
 End Class
