@@ -67,7 +67,7 @@ Public Class BookingTests
                                                        f.txtBA1.Text = "1 Beach Rd"
                                                        f.txtBASuburb.Text = "Surfers Paradise"
                                                    End Sub)
-                   FaresTests.Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
+                   UI.Send("Reservations", "&ResAction=AddConference&Conference=Tourism Expo")
                    main.NewReservationToolStripMenuItem.PerformClick()
                    Dim booking = Opened()
                    Assert.Equal("1000001", booking.labNumber.Text)
@@ -142,7 +142,7 @@ Public Class BookingTests
                    FaresTests.NewZone(main, "1")
                    Dim agent = FaresTests.NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
                    FaresTests.NewContact(main, "Beach Club", Sub(f) f.chkAffiliateProgram.Checked = True)
-                   FaresTests.Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=" & agent & "&Commission=10")
+                   UI.Send("TravelAgentFares", "&TAAction=UpdateCommission&TravelAgent=" & agent & "&Commission=10")
 
                    Dim booking = NewBooking(main, Function(b) b.rbQRReturn, "Gus Hill")
                    Choose(booking.comStation, "Central")
@@ -181,7 +181,7 @@ Public Class BookingTests
                    Choose(booking.comTravelAgent, "Sunny Tours")
 
                    Dim stopped = Today.AddDays(20).ToString("dd/MM/yyyy")
-                   FaresTests.Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
+                   UI.Send("ReservationUtils", "&SubAction=AddStopSell&StopSellDate=" & stopped & "&Reason=Flood")
                    Type(booking.txtTravelDate1, stopped)
                    Assert.Equal({"The entered date falls on a stop-sell or trackwork date!" & vbCrLf & "Reason: Flood"}, UI.Messages.ToArray())
 

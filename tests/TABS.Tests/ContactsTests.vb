@@ -38,12 +38,7 @@ Public Class ContactsTests
 
     ' The server's reply to a Contacts call, as the screens make it.
     Private Shared Function Contacts(ByVal args As String) As String
-        Dim myWeb As New Web
-        myWeb.Action = "Contacts"
-        myWeb.ExtraArgs = "&ContactAction=" & args
-        myWeb.ConnectToWebServer()
-        Assert.True(myWeb.result, myWeb.serverMessage)
-        Return myWeb.serverMessage
+        Return UI.Send("Contacts", "&ContactAction=" & args)
     End Function
 
     <Fact>

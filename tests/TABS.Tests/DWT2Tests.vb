@@ -23,52 +23,11 @@ Public Class DWT2Tests
                End Sub)
     End Sub
 
-    ' A call the program's screens make, answered OK.
-    Private Shared Function Ask(ByVal action As String, ByVal args As String) As String
-        Dim web As New Web With {.Action = action, .ExtraArgs = args}
-        web.ConnectToWebServer()
-        Assert.True(web.result, web.serverMessage)
-        Return web.serverMessage
-    End Function
-
     ' A booking as the reservation window saves it; returns its number.
     Private Shared Function Book(ByVal args As String) As String
-        Dim number = Ask("Reservations", "&ResAction=NewBooking").Split(CChar(vbLf))(0)
-        Ask("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & args)
+        Dim number = UI.Send("Reservations", "&ResAction=NewBooking").Split(CChar(vbLf))(0)
+        UI.Send("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & args)
         Return number
-    End Function
-
-    ' The next file dialog is answered with a new file's name, whose path is returned.
-    Private Shared Function SaveAs(Optional ByVal extension As String = ".xls") As String
-        Dim file = Path.Combine(UI.DataFolder, Guid.NewGuid().ToString("N") & extension)
-        UI.AnswerFileDialog(file)
-        Return file
-    End Function
-
-    ' Clicks a screen's Save, names a new file, waits for the worker, and returns the spreadsheet's
-    ' rows (none where the screen refused).
-    Private Shared Function Save(ByVal ok As Button) As String()
-        Dim file = SaveAs()
-        ok.PerformClick()
-        UI.WaitFor(Function() ok.Enabled)
-        Return Sheet(file)
-    End Function
-
-    ' The cells of an Excel 2.1 file, a line a row, "|" between the cells.
-    Private Shared Function Sheet(ByVal file As String) As String()
-        If Not IO.File.Exists(file) Then Return {}
-        Dim rows As New SortedDictionary(Of Integer, SortedDictionary(Of Integer, String))
-        Using reader As New BinaryReader(IO.File.OpenRead(file))
-            While reader.BaseStream.Position < reader.BaseStream.Length
-                Dim kind = reader.ReadUInt16(), data = reader.ReadBytes(reader.ReadUInt16())
-                If kind <> 3 AndAlso kind <> 4 Then Continue While
-                Dim row As Integer = BitConverter.ToUInt16(data, 0)
-                If Not rows.ContainsKey(row) Then rows(row) = New SortedDictionary(Of Integer, String)
-                rows(row)(BitConverter.ToUInt16(data, 2)) = If(kind = 3, BitConverter.ToDouble(data, 7).ToString(CultureInfo.InvariantCulture),
-                                                               Text.Encoding.GetEncoding(1252).GetString(data, 8, data(7)))
-            End While
-        End Using
-        Return rows.Values.Select(Function(r) String.Join("|", Enumerable.Range(0, r.Keys.Max() + 1).Select(Function(c) If(r.ContainsKey(c), r(c), "")))).ToArray()
     End Function
 
     ' The month range dialog answered with a range of 2024.
@@ -104,7 +63,7 @@ Public Class DWT2Tests
                 Assert.Equal("TABS Reports: Travel By All Stations - May 2024", page.Text)
                 Assert.Equal({"Station|Passengers|Trips|Revenue (inc GST)", "Central|8|10|160.25", "Fortitude Valley|-1|-1|-20.00", "Nundah|1|1|0.00",
                               "Roma Street|3|3|47.50", "Total|11|13|187.75"}, Cells(page))
-                Dim saved = SaveAs(".html")
+                Dim saved = DWTTests.SaveAs(".html")
                 main.mnuSaveReport.PerformClick()
                 Assert.Equal(page.myHTML, File.ReadAllText(saved))
 
@@ -131,12 +90,12 @@ Public Class DWT2Tests
     <Fact>
     Public Sub ReportsOfBookingsAndTicketBooks()
         Run(Sub(main)
-                Ask("Contacts", "&ContactAction=Add&ContactName=Sunny Tours&TravelAgent=1")
-                Ask("Contacts", "&ContactAction=Add&ContactName=Acme Limos&TBCBD=1")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Sunny Tours&TravelAgent=1")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Acme Limos&TBCBD=1")
                 Book("&ServiceType=2&Method=0&TravelAgent=Sunny Tours&PartyName=Smith&Adults=2&Amount=110&Nett=99&TravelDate1=20/05/2024&TravelDate2=24/05/2024")
                 Book("&ServiceType=11&Method=4&PartyName=Lee&Adults=1&Amount=250&Nett=250&TravelDate1=20/05/2024&TravelDate2=24/05/2024")
                 Book("&ServiceType=0&Method=2&PartyName=Kim&Adults=1&Children=1&Amount=40&Nett=40&TravelDate1=20/05/2024")
-                Ask("TicketBooks", "&SubAction=SaveSale&TicketType=0&ContactID=2&Method=Phone&StartTicket=100001&EndTicket=100005&Amount=45.00&PaymentStatus=Paid")
+                UI.Send("TicketBooks", "&SubAction=SaveSale&TicketType=0&ContactID=2&Method=Phone&StartTicket=100001&EndTicket=100005&Amount=45.00&PaymentStatus=Paid")
 
                 Assert.Equal({"Market Category|Market Segment|Bookings|Passenger Trips|Revenue (inc GST)", "Phone|None|1|4|110.00", "Walk-Up|None|1|2|250.00",
                               "Total||2|6|360.00"}, Cells(Report(main, main.MarketSegmentTripsToolStripMenuItem)))
@@ -164,8 +123,8 @@ Public Class DWT2Tests
     <Fact>
     Public Sub ReportsOfTicketSales()
         Run(Sub(main)
-                Ask("QRStations", "&QRAction=ClassXRef&Class=" & Ask("QRStations", "&QRAction=NewClass&Class=CBD") & "&Stations=1|2|3")
-                Ask("QRStations", "&QRAction=ClassXRef&Class=" & Ask("QRStations", "&QRAction=NewClass&Class=Suburban") & "&Stations=6")
+                UI.Send("QRStations", "&QRAction=ClassXRef&Class=" & UI.Send("QRStations", "&QRAction=NewClass&Class=CBD") & "&Stations=1|2|3")
+                UI.Send("QRStations", "&QRAction=ClassXRef&Class=" & UI.Send("QRStations", "&QRAction=NewClass&Class=Suburban") & "&Stations=6")
                 Months(5, 5)
                 Assert.Equal({"Ticket Type|Passenger Type|Tickets|Passengers|QR Fare (no GST)|GST|QR Fare (inc GST)", "Return|Adult|1|2|16.36|1.64|18.00",
                               "Single|Adult|1|1|0.00|0.00|0.00", "Single|Child|1|1|3.18|0.32|3.50", "Single|Concession|1|1|2.27|0.23|2.50",
@@ -217,7 +176,7 @@ Public Class DWT2Tests
     <Fact>
     Public Sub ReservationsItemisedListsTheTickedColumnsOfTheBookingsInRange()
         Run(Sub(main)
-                Ask("Contacts", "&ContactAction=Add&ContactName=Sunny Tours&TravelAgent=1")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Sunny Tours&TravelAgent=1")
                 Book("&ServiceType=2&Method=0&TravelAgent=Sunny Tours&PartyName=Smith&Adults=2&Amount=110&Nett=99&PaymentStatus=0" &
                      "&TravelDate1=20/05/2024&TravelDate2=24/05/2024")
                 Book("&ServiceType=31&Method=2&PartyName=Jones&Adults=1&Amount=20&Nett=20&PaymentStatus=0&TravelDate1=21/05/2024")
@@ -232,12 +191,12 @@ Public Class DWT2Tests
                 Assert.Equal({"Reservation Number|Travel Agent / Affiliate|Product Type|Voucher Number|Party Name|Promo Code|Travel Date|" &
                               "Total Charge (inc GST)|Travel Agent Commission (inc GST)|Invoiced Amount (inc GST)",
                               "1000002|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20",
-                              "1000001|Sunny Tours|Return Jalnonia Connect - Airport||Smith|WINTER24|20/05/2024|110|11|99"}, Save(form.cmdOK))
+                              "1000001|Sunny Tours|Return Jalnonia Connect - Airport||Smith|WINTER24|20/05/2024|110|11|99"}, DWTTests.Save(form.cmdOK))
 
                 form.comTravelAgent.Text = "No Travel Agent"
-                Assert.Equal({"1000002|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20"}, Save(form.cmdOK).Skip(1))
+                Assert.Equal({"1000002|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20"}, DWTTests.Save(form.cmdOK).Skip(1))
                 form.txtTravelDate1.Text = "32/05/2024"
-                Assert.Empty(Save(form.cmdOK))
+                Assert.Empty(DWTTests.Save(form.cmdOK))
                 Assert.Equal("Invalid travel start date entered!", UI.Messages.Last())
             End Sub)
     End Sub
@@ -247,26 +206,26 @@ Public Class DWT2Tests
     <Fact>
     Public Sub ReservationTotalsByMonthAndDayAndSegment()
         Run(Sub(main)
-                Dim category = Ask("Contacts", "&ContactAction=AddCategory&Category=Agents")
-                Dim segment = Ask("Contacts", "&ContactAction=AddSegment&CategoryID=" & category & "&Segment=Online")
-                Ask("Contacts", "&ContactAction=Add&ContactName=Web Deals&TravelAgent=1&MarketCategory=" & category & "&MarketSegment=" & segment)
+                Dim category = UI.Send("Contacts", "&ContactAction=AddCategory&Category=Agents")
+                Dim segment = UI.Send("Contacts", "&ContactAction=AddSegment&CategoryID=" & category & "&Segment=Online")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Web Deals&TravelAgent=1&MarketCategory=" & category & "&MarketSegment=" & segment)
                 Book("&ServiceType=2&Method=2&TravelAgent=Web Deals&PartyName=Smith&Adults=2&Children=1&Amount=90&Nett=80&TravelDate1=20/05/2024&TravelDate2=24/05/2024")
                 Book("&ServiceType=8&Method=0&PartyName=Jones&Adults=1&Amount=15&Nett=15&TravelDate1=21/05/2024")
                 Dim month = Today.ToString("MMMM yyyy", CultureInfo.InvariantCulture)
 
                 main.ToolStripButton27.PerformClick()
                 Dim monthly = Global.TABS.My.MyProject.Forms.frmDWTReservationsMonthly
-                Assert.Equal({"Date|Market Segment|Trips|Revenue", month & "|None|1|15", month & "|Online|6|90"}, Save(monthly.cmdOK))
+                Assert.Equal({"Date|Market Segment|Trips|Revenue", month & "|None|1|15", month & "|Online|6|90"}, DWTTests.Save(monthly.cmdOK))
 
                 main.MonthlyWebsiteRevenueTripsToolStripMenuItem.PerformClick()
-                Assert.Equal({"Date|Market Segment|Trips|Revenue", month & "|Online|6|90"}, Save(Global.TABS.My.MyProject.Forms.frmDWTWebRTMonthly.cmdOK))
+                Assert.Equal({"Date|Market Segment|Trips|Revenue", month & "|Online|6|90"}, DWTTests.Save(Global.TABS.My.MyProject.Forms.frmDWTWebRTMonthly.cmdOK))
                 main.DailyWebsiteRevenueAndTripsToolStripMenuItem.PerformClick()
                 Dim daily = Global.TABS.My.MyProject.Forms.frmDWTWebRTDaily
                 daily.txtTravelDate1.Text = Today.AddDays(-1).ToString("dd/MM/yyyy")
                 daily.txtTravelDate2.Text = Today.ToString("dd/MM/yyyy")
-                Assert.Equal({"Date|Market Segment|Trips|Revenue", Today.ToString("dd/MM/yyyy") & "|Online|6|90"}, Save(daily.cmdOK))
+                Assert.Equal({"Date|Market Segment|Trips|Revenue", Today.ToString("dd/MM/yyyy") & "|Online|6|90"}, DWTTests.Save(daily.cmdOK))
                 daily.txtTravelDate1.Text = Today.AddDays(1).ToString("dd/MM/yyyy")
-                Assert.Empty(Save(daily.cmdOK))
+                Assert.Empty(DWTTests.Save(daily.cmdOK))
                 Assert.Equal("The start date is after the end date!", UI.Messages.Last())
             End Sub)
     End Sub
@@ -287,19 +246,19 @@ Public Class DWT2Tests
                 arrivals.txtTravelDate1.Text = "20/05/2024"
                 arrivals.txtTravelDate2.Text = "24/05/2024"
                 Assert.Equal({"Travel Date|Flight Number|Flight Time|Reservation Number|Party Name|Passengers|Station / Accommodation|Suburb",
-                              "20/05/2024|VA12|08:15|1000003|Brown|3|Roma Street", "20/05/2024|QF500|09:30|1000001|Smith|2|Central"}, Save(arrivals.cmdOK))
+                              "20/05/2024|VA12|08:15|1000003|Brown|3|Roma Street", "20/05/2024|QF500|09:30|1000001|Smith|2|Central"}, DWTTests.Save(arrivals.cmdOK))
 
                 main.WebMailingListToolStripMenuItem.PerformClick()
                 Dim today = Date.Today.ToString("dd/MM/yyyy")
                 Assert.Equal({"Email|Party Name|Last Booking Date|Bookings", "jones@mail.au|Jones|" & today & "|1", "smith@mail.au|Smith|" & today & "|1"},
-                             Save(Global.TABS.My.MyProject.Forms.frmDWTWebMailingList.cmdOK))
+                             DWTTests.Save(Global.TABS.My.MyProject.Forms.frmDWTWebMailingList.cmdOK))
 
                 main.DonationsToolStripMenuItem.PerformClick()
                 Dim donations = Global.TABS.My.MyProject.Forms.frmDWTReservationsDonations
                 Assert.Equal({"Booking Number|Booking Date|Payment Method|Donation Amount", "1000001|" & today & "|Visa|5", "1000002|" & today & "|Mastercard|2.5"},
-                             Save(donations.cmdOK))
+                             DWTTests.Save(donations.cmdOK))
                 donations.txtBookingDate1.Text = "1/13/2024"
-                Assert.Empty(Save(donations.cmdOK))
+                Assert.Empty(DWTTests.Save(donations.cmdOK))
                 Assert.Equal("Invalid booking start date entered!", UI.Messages.Last())
             End Sub)
     End Sub
@@ -318,9 +277,9 @@ Public Class DWT2Tests
                 scans.txtTravelDate2.Text = "31/05/2024"
                 Assert.Equal({"Booking ID|Ticket Number|Travel Date|Origin Scan Station|Origin Scan Time|Destination Scan Station|Destination Scan Time",
                               "1000001|7000001|20/05/2024|Domestic Airport|09:05|Central|09:29", "1000001|7000001|24/05/2024|Central|15:40|Domestic Airport|16:02"},
-                             Save(scans.cmdOK))
+                             DWTTests.Save(scans.cmdOK))
                 scans.txtTravelDate1.Text = ""
-                Assert.Empty(Save(scans.cmdOK))
+                Assert.Empty(DWTTests.Save(scans.cmdOK))
                 Assert.Equal("A scan start date has not been entered!", UI.Messages.Last())
 
                 main.UnscannedETicketsToolStripMenuItem.PerformClick()
@@ -329,20 +288,20 @@ Public Class DWT2Tests
                 unused.txtTravelDate2.Text = "31/05/2024"
                 Dim header = "Booking ID|Ticket Number|Travel Date|Origin Station|Destination Station|Passenger Type"
                 Assert.Equal({header, "1000001|7000002|20/05/2024|Domestic Airport|Central|Child", "1000002|7000003|22/05/2024|Roma Street|International Airport|Adult"},
-                             Save(unused.cmdOK))
-                Ask("ReservationUtils", "&SubAction=CancelETicket&TicketID=7000002")
-                Assert.Equal({header, "1000002|7000003|22/05/2024|Roma Street|International Airport|Adult"}, Save(unused.cmdOK))
+                             DWTTests.Save(unused.cmdOK))
+                UI.Send("ReservationUtils", "&SubAction=CancelETicket&TicketID=7000002")
+                Assert.Equal({header, "1000002|7000003|22/05/2024|Roma Street|International Airport|Adult"}, DWTTests.Save(unused.cmdOK))
             End Sub)
     End Sub
 
     ' A Gold Coast book sold to a company and a CBD book to a limousine company, whose ticket book
     ' fare gives the calculated amount.
     Private Shared Sub SellBooks()
-        Ask("Contacts", "&ContactAction=Add&ContactName=Acme Limos&LimousineCompany=1&TBCBD=1&BASuburb=Brisbane&Phone=3211 1111")
-        Ask("Contacts", "&ContactAction=Add&ContactName=Zed Corp&Corporate=1&BASuburb=Ascot&Phone=3222 2222")
-        Ask("TicketBooks", "&SubAction=AddFare&TicketType=CBD&StartDate=01/01/2020&Amount=10")
-        Ask("TicketBooks", "&SubAction=SaveSale&TicketType=0&ContactID=1&Method=Phone&StartTicket=100001&EndTicket=100005&Amount=45.00&PaymentStatus=Paid")
-        Ask("TicketBooks", "&SubAction=SaveSale&TicketType=1&ContactID=2&Method=Email&StartTicket=200001&EndTicket=200010&Amount=110.00&PaymentStatus=Invoiced")
+        UI.Send("Contacts", "&ContactAction=Add&ContactName=Acme Limos&LimousineCompany=1&TBCBD=1&BASuburb=Brisbane&Phone=3211 1111")
+        UI.Send("Contacts", "&ContactAction=Add&ContactName=Zed Corp&Corporate=1&BASuburb=Ascot&Phone=3222 2222")
+        UI.Send("TicketBooks", "&SubAction=AddFare&TicketType=CBD&StartDate=01/01/2020&Amount=10")
+        UI.Send("TicketBooks", "&SubAction=SaveSale&TicketType=0&ContactID=1&Method=Phone&StartTicket=100001&EndTicket=100005&Amount=45.00&PaymentStatus=Paid")
+        UI.Send("TicketBooks", "&SubAction=SaveSale&TicketType=1&ContactID=2&Method=Email&StartTicket=200001&EndTicket=200010&Amount=110.00&PaymentStatus=Invoiced")
     End Sub
 
     <Fact>
@@ -360,17 +319,17 @@ Public Class DWT2Tests
                 Assert.Equal({"Sale ID|Sale Date|Ticket Book Type|Number of Tickets|Start Ticket Number|End Ticket Number|Invoiced Amount (no GST)|" &
                               "GST on Invoiced Amount|Invoiced Amount (inc GST)|Calculated Amount (inc GST)|Name|Location - Suburb",
                               "1|" & today & "|CBD|5|100001|100005|40.91|4.09|45|50|Acme Limos|Brisbane",
-                              "2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Zed Corp|Ascot"}, Save(form.cmdOK))
+                              "2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Zed Corp|Ascot"}, DWTTests.Save(form.cmdOK))
                 form.txtTicketNumber.Text = "200004"
-                Assert.Equal({"2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Zed Corp|Ascot"}, Save(form.cmdOK).Skip(1))
+                Assert.Equal({"2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Zed Corp|Ascot"}, DWTTests.Save(form.cmdOK).Skip(1))
                 form.txtSaleDate1.Text = "31/02/2024"
-                Assert.Empty(Save(form.cmdOK))
+                Assert.Empty(DWTTests.Save(form.cmdOK))
                 Assert.Equal("Invalid sale start date entered!", UI.Messages.Last())
 
                 main.ToolStripButton29.PerformClick()
                 Dim month = Date.Today.ToString("MMMM yyyy", CultureInfo.InvariantCulture)
                 Assert.Equal({"Date|Ticket Book Type|Number of Sales|Number of Tickets|Invoiced Amount (inc GST)", month & "|CBD|1|5|45", month & "|Gold Coast|1|10|110"},
-                             Save(Global.TABS.My.MyProject.Forms.frmDWTTicketBooksMonthly.cmdOK))
+                             DWTTests.Save(Global.TABS.My.MyProject.Forms.frmDWTTicketBooksMonthly.cmdOK))
             End Sub)
     End Sub
 
@@ -384,24 +343,24 @@ Public Class DWT2Tests
                 scans.txtTravelDate1.Text = "20/05/2024"
                 scans.txtTravelDate2.Text = "31/05/2024"
                 Dim scanned = {"Acme Limos|1|100003|Roma Street|07:55|Domestic Airport|08:20", "Acme Limos|1|100004|Roma Street|07:55"}
-                Assert.Equal(scanned, Save(scans.cmdOK).Skip(1))
+                Assert.Equal(scanned, DWTTests.Save(scans.cmdOK).Skip(1))
                 scans.comCustomer.Text = "Zed Corp"
-                Assert.Empty(Save(scans.cmdOK))
+                Assert.Empty(DWTTests.Save(scans.cmdOK))
                 Assert.Equal("There are no matching rows in the database!", UI.Messages.Last())
 
                 main.UnusedTicketsToolStripMenuItem.PerformClick()
                 Dim unused = Global.TABS.My.MyProject.Forms.frmDWTTBTicketsUnused
                 unused.comCustomer.Text = "Acme Limos"
-                Assert.Equal({"Customer|Sale ID|Ticket ID", "Acme Limos|1|100001", "Acme Limos|1|100002", "Acme Limos|1|100005"}, Save(unused.cmdOK))
+                Assert.Equal({"Customer|Sale ID|Ticket ID", "Acme Limos|1|100001", "Acme Limos|1|100002", "Acme Limos|1|100005"}, DWTTests.Save(unused.cmdOK))
 
                 main.LimousineTicketsToolStripMenuItem.PerformClick()
                 Dim limousines = Global.TABS.My.MyProject.Forms.frmDWTLimousineTickets
                 Assert.Equal({"Acme Limos", "Select One"}, limousines.comCompany.Items.Cast(Of String)())
                 limousines.txtTravelDate1.Text = "20/05/2024"
                 limousines.txtTravelDate2.Text = "31/05/2024"
-                Assert.Equal(scanned, Save(limousines.cmdOK).Skip(1))
+                Assert.Equal(scanned, DWTTests.Save(limousines.cmdOK).Skip(1))
                 limousines.txtTravelDate2.Text = "19/05/2024"
-                Assert.Empty(Save(limousines.cmdOK))
+                Assert.Empty(DWTTests.Save(limousines.cmdOK))
                 Assert.Equal("The start date is after the end date!", UI.Messages.Last())
             End Sub)
     End Sub
@@ -409,28 +368,28 @@ Public Class DWT2Tests
     <Fact>
     Public Sub WorkersBooksGreenTicketsAndDailyTakings()
         Run(Sub(main)
-                Ask("Contacts", "&ContactAction=Add&ContactName=Zed Corp&WorkersWeekly=1")
-                Dim group = Ask("TicketBooks", "&SubAction=AddWorkersGroup&StartBook=10&EndBook=12")
-                Ask("TicketBooks", "&SubAction=SellWorkersBook&GroupID=" & group & "&BookNumber=11&ContactID=1")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Zed Corp&WorkersWeekly=1")
+                Dim group = UI.Send("TicketBooks", "&SubAction=AddWorkersGroup&StartBook=10&EndBook=12")
+                UI.Send("TicketBooks", "&SubAction=SellWorkersBook&GroupID=" & group & "&BookNumber=11&ContactID=1")
                 main.WorkersBookOf20ToolStripMenuItem.PerformClick()
                 Dim today = Date.Today.ToString("dd/MM/yyyy")
                 Assert.Equal({"Sale Date|Book Number|Customer|Seller Name", today & "|11|Zed Corp|Alice Admin"},
-                             Save(Global.TABS.My.MyProject.Forms.frmDWTWorkers20.cmdOK))
+                             DWTTests.Save(Global.TABS.My.MyProject.Forms.frmDWTWorkers20.cmdOK))
 
                 ' Sale point 2 (DM CSO), Gold Coast tickets 500 to 505: two processed.
-                group = Ask("GreenTickets", "&SubAction=AddGroup&SalePoint=2&TicketType=1&StartTicket=500&EndTicket=505")
-                Ask("GreenTickets", "&SubAction=ProcessTicket&GroupID=" & group & "&TicketNumber=501&NoTickets=2&OCNumber=OC9&Comments=Late&BrokenJourney=Y")
+                group = UI.Send("GreenTickets", "&SubAction=AddGroup&SalePoint=2&TicketType=1&StartTicket=500&EndTicket=505")
+                UI.Send("GreenTickets", "&SubAction=ProcessTicket&GroupID=" & group & "&TicketNumber=501&NoTickets=2&OCNumber=OC9&Comments=Late&BrokenJourney=Y")
                 main.GreenTicketsToolStripMenuItem2.PerformClick()
                 Dim green = Global.TABS.My.MyProject.Forms.frmDWTGreenTickets
-                Dim time = Ask("GreenTickets", "&SubAction=DWT&Active=N").Split("|"c)(6)
+                Dim time = UI.Send("GreenTickets", "&SubAction=DWT&Active=N").Split("|"c)(6)
                 Assert.Equal({"Sale Point|Ticket Type|Ticket Number|OC Number|Staff Member|Sale Date|Sale Time|Broken Journey|Book of 10|Missing|Comments",
                               "DM CSO|Gold Coast|501|OC9|Alice Admin|" & today & "|" & time & "|Yes|No|No|Late",
-                              "DM CSO|Gold Coast|502|OC9|Alice Admin|" & today & "|" & time & "|Yes|No|No|Late"}, Save(green.cmdOK))
+                              "DM CSO|Gold Coast|502|OC9|Alice Admin|" & today & "|" & time & "|Yes|No|No|Late"}, DWTTests.Save(green.cmdOK))
                 green.chkProcessed.Checked = False
                 green.txtStartTicket.Text = "504"
-                Assert.Equal({"DM CSO|Gold Coast|504|||||No|No|No", "DM CSO|Gold Coast|505|||||No|No|No"}, Save(green.cmdOK).Skip(1))
+                Assert.Equal({"DM CSO|Gold Coast|504|||||No|No|No", "DM CSO|Gold Coast|505|||||No|No|No"}, DWTTests.Save(green.cmdOK).Skip(1))
                 green.txtEndTicket.Text = "503"
-                Assert.Empty(Save(green.cmdOK))
+                Assert.Empty(DWTTests.Save(green.cmdOK))
                 Assert.Equal("The start ticket number is higher than the end ticket number!", UI.Messages.Last())
 
                 main.DailyTakingsToolStripMenuItem1.PerformClick()
@@ -440,9 +399,9 @@ Public Class DWT2Tests
                 Assert.Equal({"Date|Sale Point|Jalnonia Staff|Number of Sales|Takings (no GST)|GST on Takings|Takings (inc GST)",
                               "13/05/2024|Domestic Ticket Office|Jane Smith|0|0|0|0", "13/05/2024|International Ticket Office|Tom Brown|1|9.09|0.91|10",
                               "13/05/2024|Queensland Rail||1|61.82|6.18|68", "14/05/2024|Queensland Rail||1|3.18|0.32|3.5",
-                              "14/05/2024|Queensland Rail|Ann Lee|1|0|0|0"}, Save(takings.cmdOK))
+                              "14/05/2024|Queensland Rail|Ann Lee|1|0|0|0"}, DWTTests.Save(takings.cmdOK))
                 takings.comStaff.Text = "Tom Brown"
-                Assert.Equal({"13/05/2024|International Ticket Office|Tom Brown|1|9.09|0.91|10"}, Save(takings.cmdOK).Skip(1))
+                Assert.Equal({"13/05/2024|International Ticket Office|Tom Brown|1|9.09|0.91|10"}, DWTTests.Save(takings.cmdOK).Skip(1))
             End Sub)
     End Sub
 
@@ -454,40 +413,40 @@ Public Class DWT2Tests
                 main.SmartPassToolStripMenuItem2.PerformClick()
                 Dim today = Date.Today.ToString("dd/MM/yyyy")
                 Assert.Equal({"Booking Number|Booking Date|Product Type|Voucher Number|Party Name|Total Charge (inc GST)", "1000001|" & today & "|5 Day SmartPass|SP-123|Lee|250"},
-                             Save(Global.TABS.My.MyProject.Forms.frmDWTVouchersSmartPass.cmdOK))
+                             DWTTests.Save(Global.TABS.My.MyProject.Forms.frmDWTVouchersSmartPass.cmdOK))
 
-                Ask("Contacts", "&ContactAction=Add&ContactName=Dreamworld&ExternalProduct=1")
-                Ask("Finance", "&SubAction=RecordExternalSale&ExternalProduct=Dreamworld&SaleDate=14/05/2024&Amount=99.00&Commission=9.90")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Dreamworld&ExternalProduct=1")
+                UI.Send("Finance", "&SubAction=RecordExternalSale&ExternalProduct=Dreamworld&SaleDate=14/05/2024&Amount=99.00&Commission=9.90")
                 main.ExternalProductsToolStripMenuItem.PerformClick()
                 Dim external = Global.TABS.My.MyProject.Forms.frmDWTVouchersExternal
-                Assert.Equal({"Sale Date|External Product|Amount (inc GST)|Commission|Seller Name", "14/05/2024|Dreamworld|99|9.9|Alice Admin"}, Save(external.cmdOK))
+                Assert.Equal({"Sale Date|External Product|Amount (inc GST)|Commission|Seller Name", "14/05/2024|Dreamworld|99|9.9|Alice Admin"}, DWTTests.Save(external.cmdOK))
                 external.txtBookingDate1.Text = "15/05/2024"
-                Assert.Empty(Save(external.cmdOK))
+                Assert.Empty(DWTTests.Save(external.cmdOK))
                 Assert.Equal("There are no matching rows in the database!", UI.Messages.Last())
 
                 For Each capture In {"&Postcode=4000", "&Postcode=4000", "&Country=Japan"}
-                    Ask("ReservationUtils", "&SubAction=SavePostcode&Service=0" & capture)
+                    UI.Send("ReservationUtils", "&SubAction=SavePostcode&Service=0" & capture)
                 Next
                 main.ToolStripButton37.PerformClick()
                 Dim month = Date.Today.ToString("MMMM yyyy", CultureInfo.InvariantCulture)
-                Assert.Equal({"Date|Postcode / Country|Number of Captures", month & "|4000|2", month & "|Japan|1"}, Save(Global.TABS.My.MyProject.Forms.frmDWTPostcodes.cmdOK))
+                Assert.Equal({"Date|Postcode / Country|Number of Captures", month & "|4000|2", month & "|Japan|1"}, DWTTests.Save(Global.TABS.My.MyProject.Forms.frmDWTPostcodes.cmdOK))
 
                 main.TableExportToolStripMenuItem.PerformClick()
                 Dim export = Global.TABS.My.MyProject.Forms.frmDWTTableExport
-                Assert.Empty(Save(export.cmdOK))
+                Assert.Empty(DWTTests.Save(export.cmdOK))
                 Assert.Equal("A table has not been selected!", UI.Messages.Last())
                 export.comTable.Text = "dwt_web_bookings"
-                Assert.Equal({"bookingid|promocode|donation|paymentmethod", "1000001|WINTER24|5|Visa", "1000002||2.5|Mastercard"}, Save(export.cmdOK))
+                Assert.Equal({"bookingid|promocode|donation|paymentmethod", "1000001|WINTER24|5|Visa", "1000002||2.5|Mastercard"}, DWTTests.Save(export.cmdOK))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub ContactsExportInChosenColumnsAndOrder()
         Run(Sub(main)
-                Ask("Contacts", "&ContactAction=Add&ContactName=Acme Limos&LimousineCompany=1&BASuburb=Zillmere&Phone=3211 1111")
-                Ask("Contacts", "&ContactAction=Add&ContactName=Zed Corp&Corporate=1&BASuburb=Ascot&Phone=3222 2222")
-                Dim gone = Ask("Contacts", "&ContactAction=Add&ContactName=Old Co&Corporate=1&BASuburb=Bardon")
-                Ask("Contacts", "&ContactAction=Delete&ContactID=" & gone)
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Acme Limos&LimousineCompany=1&BASuburb=Zillmere&Phone=3211 1111")
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Zed Corp&Corporate=1&BASuburb=Ascot&Phone=3222 2222")
+                Dim gone = UI.Send("Contacts", "&ContactAction=Add&ContactName=Old Co&Corporate=1&BASuburb=Bardon")
+                UI.Send("Contacts", "&ContactAction=Delete&ContactID=" & gone)
 
                 main.ToolStripButton4.PerformClick()
                 Dim form = Global.TABS.My.MyProject.Forms.frmDWTContacts
@@ -497,14 +456,14 @@ Public Class DWT2Tests
                 form.lbClasses.SetItemChecked(2, True)
                 form.comSort1.Text = "Location - Suburb"
                 Assert.Equal({"Name|Location - Suburb|Phone Number|Limousine Company", "Zed Corp|Ascot|3222 2222|No", "Acme Limos|Zillmere|3211 1111|Yes"},
-                             Save(form.cmdOK))
+                             DWTTests.Save(form.cmdOK))
                 form.comActive.Text = "No"
-                Assert.Equal({"Old Co|Bardon||No"}, Save(form.cmdOK).Skip(1))
+                Assert.Equal({"Old Co|Bardon||No"}, DWTTests.Save(form.cmdOK).Skip(1))
                 form.comActive.Text = "Select One"
                 form.comClass.Text = "Limousine Company"
-                Assert.Equal({"Acme Limos|Zillmere|3211 1111|Yes"}, Save(form.cmdOK).Skip(1))
+                Assert.Equal({"Acme Limos|Zillmere|3211 1111|Yes"}, DWTTests.Save(form.cmdOK).Skip(1))
                 form.txtCreationDate1.Text = "31/02/2024"
-                Assert.Empty(Save(form.cmdOK))
+                Assert.Empty(DWTTests.Save(form.cmdOK))
                 Assert.Equal("Invalid creation start date entered!", UI.Messages.Last())
             End Sub)
     End Sub

@@ -13,16 +13,6 @@ Public Class FaresTests
         UI.Dialogs(GetType(T)) = Sub(f) fill(CType(f, T))
     End Sub
 
-    ' The server's reply to a call as the screens make it.
-    Friend Shared Function Send(ByVal action As String, ByVal args As String) As String
-        Dim myWeb As New Web
-        myWeb.Action = action
-        myWeb.ExtraArgs = args
-        myWeb.ConnectToWebServer()
-        Assert.True(myWeb.result, myWeb.serverMessage)
-        Return myWeb.serverMessage
-    End Function
-
     Private Shared Function Shown(ByVal day As Date) As String
         Return day.ToString("dd/MM/yyyy")
     End Function
@@ -37,7 +27,7 @@ Public Class FaresTests
         main.mnuQRStationList.PerformClick()
         Forms.frmFaresStations.cmdNewZone.PerformClick()
         Dim zone = Forms.frmFaresStations.tv.Nodes(0).LastNode
-        Send("QRStations", "&QRAction=ZoneXRef&Zone=" & zone.Tag & "&Stations=" & stationIDs)
+        UI.Send("QRStations", "&QRAction=ZoneXRef&Zone=" & zone.Tag & "&Stations=" & stationIDs)
         Return zone
     End Function
 
@@ -50,7 +40,7 @@ Public Class FaresTests
                                     f.cmdOK.PerformClick()
                                 End Sub)
         main.mnuNewContact.PerformClick()
-        Return Send("Contacts", "&ContactAction=SearchName&Contact=" & name).Split("|"c)(0)
+        Return UI.Send("Contacts", "&ContactAction=SearchName&Contact=" & name).Split("|"c)(0)
     End Function
 
     ' Runs a form's own handler of a mouse or key event, as the event would.
@@ -115,7 +105,7 @@ Public Class FaresTests
                                                      f.cmdOK.PerformClick()
                                                  End Sub)
                    fares.cmdEdit.PerformClick()
-                   Assert.Equal(Shown(Today.AddDays(-10)) & vbLf & Shown(Today.AddDays(30)) & vbLf & "5.00", String.Join(vbLf, Send("QRFares", "&QRAction=BaseFareDetails&Fare=" & fares.lv.Items(0).Tag).Split(CChar(vbLf)).Take(3)))
+                   Assert.Equal(Shown(Today.AddDays(-10)) & vbLf & Shown(Today.AddDays(30)) & vbLf & "5.00", String.Join(vbLf, UI.Send("QRFares", "&QRAction=BaseFareDetails&Fare=" & fares.lv.Items(0).Tag).Split(CChar(vbLf)).Take(3)))
 
                    ' A fare from the last day of the first one on is refused; the next day is not.
                    For Each start In {30, 31}
@@ -129,7 +119,7 @@ Public Class FaresTests
                        fares.cmdNew.PerformClick()
                    Next
                    Assert.Equal({"The date range entered for this fare overlaps with an existing fare!" & vbCr & "This fare will not be added!"}, UI.Messages.ToArray())
-                   Assert.Equal(2, Send("QRFares", "&QRAction=BaseListFares&Zone=" & fares.tv.SelectedNode.Tag).Split(CChar(vbLf)).Length)
+                   Assert.Equal(2, UI.Send("QRFares", "&QRAction=BaseListFares&Zone=" & fares.tv.SelectedNode.Tag).Split(CChar(vbLf)).Length)
 
                    Dim file = IO.Path.Combine(UI.DataFolder, "base.xls")
                    fares.saveListView(file)
@@ -138,14 +128,14 @@ Public Class FaresTests
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
                    Assert.Equal(1, fares.lv.Items.Count)
-                   Assert.Equal("1|1|Zone 1", Send("QRFares", "&QRAction=BaseListZones"))
+                   Assert.Equal("1|1|Zone 1", UI.Send("QRFares", "&QRAction=BaseListZones"))
 
                    ' A zone deleted here takes its fares with it and frees its stations.
                    Raise(fares, "tv_KeyDown", fares.tv, New KeyEventArgs(Keys.Delete))
                    Assert.Equal(0, fares.tv.Nodes(0).Nodes.Count)
-                   Assert.Equal("", Send("QRFares", "&QRAction=BaseListZones"))
+                   Assert.Equal("", UI.Send("QRFares", "&QRAction=BaseListZones"))
                    Assert.Equal(0, Forms.frmFaresStations.tv.Nodes(0).Nodes.Count)
-                   Assert.StartsWith("4|Bowen Hills|1|Central|", Send("QRStations", "&QRAction=ListZones"))
+                   Assert.StartsWith("4|Bowen Hills|1|Central|", UI.Send("QRStations", "&QRAction=ListZones"))
                End Sub)
     End Sub
 
@@ -196,7 +186,7 @@ Public Class FaresTests
                    Assert.True(IO.File.Exists(file))
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
-                   Assert.Equal("", Send("QRFares", "&QRAction=GroupCBDListFares"))
+                   Assert.Equal("", UI.Send("QRFares", "&QRAction=GroupCBDListFares"))
                End Sub)
     End Sub
 
@@ -232,7 +222,7 @@ Public Class FaresTests
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
                    Assert.Equal(0, fares.lv.Items.Count)
-                   Assert.Equal("", Send("QRFares", "&QRAction=FareGapListFares"))
+                   Assert.Equal("", UI.Send("QRFares", "&QRAction=FareGapListFares"))
                End Sub)
     End Sub
 
@@ -256,12 +246,12 @@ Public Class FaresTests
                    Next
                    Assert.Equal({"The end date entered occurs before the current day!", "A special name has not been entered!"}, UI.Messages.ToArray())
                    Assert.Equal({"Family Day|" & Shown(Today) & "|" & Shown(Today), "Show & Ride|" & Shown(Today.AddDays(1)) & "|"}, Rows(specials.lv))
-                   Assert.Equal(specials.lv.Items(0).Tag & "|Family Day", Send("QRSpecials", "&SubAction=Touch"))
+                   Assert.Equal(specials.lv.Items(0).Tag & "|Family Day", UI.Send("QRSpecials", "&SubAction=Touch"))
 
                    specials.lv.Items(0).Selected = True
                    specials.cmdDelete.PerformClick()
                    Assert.Equal({"Show & Ride"}, specials.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
-                   Assert.Equal("", Send("QRSpecials", "&SubAction=Touch"))
+                   Assert.Equal("", UI.Send("QRSpecials", "&SubAction=Touch"))
                End Sub)
     End Sub
 
@@ -295,7 +285,7 @@ Public Class FaresTests
                    Assert.Equal({"||$ 7.25"}, Rows(fares.lv))
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
-                   Assert.Equal("", Send("TicketBooks", "&SubAction=ListFares&TicketType=Gold Coast"))
+                   Assert.Equal("", UI.Send("TicketBooks", "&SubAction=ListFares&TicketType=Gold Coast"))
                End Sub)
     End Sub
 
@@ -336,7 +326,7 @@ Public Class FaresTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    Dim zone = NewZone(main, "1")
-                   Send("QRFares", "&QRAction=BaseAddFare&Zone=" & zone.Tag & "&AdultSingle=5&AdultReturn=9&SeniorSingle=2.5&SeniorReturn=4.5&ChildSingle=2.5&ChildReturn=4.5")
+                   UI.Send("QRFares", "&QRAction=BaseAddFare&Zone=" & zone.Tag & "&AdultSingle=5&AdultReturn=9&SeniorSingle=2.5&SeniorReturn=4.5&ChildSingle=2.5&ChildReturn=4.5")
                    NewContact(main, "Sunny Tours", Sub(f) f.chkTravelAgent.Checked = True)
                    NewContact(main, "Reef Cruises", Sub(f) f.chkExternalProduct.Checked = True)
                    main.NewReservationToolStripMenuItem.PerformClick()
@@ -361,7 +351,7 @@ Public Class FaresTests
                    specials.lv.Items(0).Selected = True
                    EditPercent(specials.cmdEdit, "20")
                    Assert.Equal({"Sunny Tours|20.00 %"}, Rows(specials.lv))
-                   Assert.Equal(Send("Contacts", "&ContactAction=SearchName&Contact=Sunny").Split("|"c)(0) & "|Sunny Tours|15.00", Send("TravelAgentFares", "&TAAction=ListCommissions"))
+                   Assert.Equal(UI.Send("Contacts", "&ContactAction=SearchName&Contact=Sunny").Split("|"c)(0) & "|Sunny Tours|15.00", UI.Send("TravelAgentFares", "&TAAction=ListCommissions"))
                End Sub)
     End Sub
 
@@ -398,8 +388,8 @@ Public Class FaresTests
                    Assert.Equal("$ 6000.00", incentives.lv.Items(1).SubItems(2).Text)
                    incentives.lv.Items(0).Selected = True
                    incentives.cmdDelete.PerformClick()
-                   Assert.Equal({"01/04/" & year & "|30/06/" & year & "|6000.00|2.50"}, Send("TravelAgentFares", "&TAAction=ListIncentives&TravelAgent=" & incentives.tv.SelectedNode.Tag).Split(CChar(vbLf)).Select(Function(l) String.Join("|", l.Split("|"c).Skip(1).Take(4))).ToArray())
-                   Assert.Equal("1", Send("TravelAgentFares", "&TAAction=AgentIncentives").Split(CChar(vbLf))(1).Split("|"c)(2))
+                   Assert.Equal({"01/04/" & year & "|30/06/" & year & "|6000.00|2.50"}, UI.Send("TravelAgentFares", "&TAAction=ListIncentives&TravelAgent=" & incentives.tv.SelectedNode.Tag).Split(CChar(vbLf)).Select(Function(l) String.Join("|", l.Split("|"c).Skip(1).Take(4))).ToArray())
+                   Assert.Equal("1", UI.Send("TravelAgentFares", "&TAAction=AgentIncentives").Split(CChar(vbLf))(1).Split("|"c)(2))
                End Sub)
     End Sub
 
@@ -417,7 +407,7 @@ Public Class FaresTests
                    Next
                    rebates.cmdOK.PerformClick()
                    Assert.True(rebates.IsDisposed)
-                   Assert.Equal("3|2025|200.00" & vbLf & "4|2025|300.00", Send("Finance", "&SubAction=ListRebate"))
+                   Assert.Equal("3|2025|200.00" & vbLf & "4|2025|300.00", UI.Send("Finance", "&SubAction=ListRebate"))
                    main.mnuAgentMonthlyRebates.PerformClick()
                    rebates = Forms.frmFinanceRebates
                    rebates.udYear.Value = 2025
@@ -476,7 +466,7 @@ Public Class FaresTests
                    fares.cmdNew.PerformClick()
                    Assert.Empty(UI.Messages)
                    Assert.Equal("Groups & Families", fares.lv.Items(0).Text.Trim)
-                   Assert.Equal("1|1|Zone 1", Send("QRFares", "&QRAction=SlidingListZones"))
+                   Assert.Equal("1|1|Zone 1", UI.Send("QRFares", "&QRAction=SlidingListZones"))
 
                    fares.lv.Items(0).Selected = True
                    Drop(fares, "lvTravelAgents_DragDrop", fares.lvTravelAgents, "ContactSearch|" & sunny & "|Sunny Tours|" & blue & "|Blue Sky Travel")
@@ -484,7 +474,7 @@ Public Class FaresTests
                    Assert.Equal({"Blue Sky Travel", "Sunny Tours"}, fares.lvTravelAgents.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    fares.lvTravelAgents.Items(0).Selected = True
                    Raise(fares, "lvTravelAgents_KeyDown", fares.lvTravelAgents, New KeyEventArgs(Keys.Delete))
-                   Assert.Equal(sunny & "|Sunny Tours", Send("QRFares", "&QRAction=ListContacts&Fare=" & fares.lv.Items(0).Tag))
+                   Assert.Equal(sunny & "|Sunny Tours", UI.Send("QRFares", "&QRAction=ListContacts&Fare=" & fares.lv.Items(0).Tag))
 
                    fares.lv.Items(0).Selected = True
                    OnDialog(Of frmFaresZonesSlidingAdd)(Sub(f)
@@ -496,7 +486,7 @@ Public Class FaresTests
                    Assert.Equal("$ 1.50", fares.lv.Items(0).SubItems(18).Text)
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
-                   Assert.Equal("0|1|Zone 1", Send("QRFares", "&QRAction=SlidingListZones"))
+                   Assert.Equal("0|1|Zone 1", UI.Send("QRFares", "&QRAction=SlidingListZones"))
                End Sub)
     End Sub
 
@@ -524,7 +514,7 @@ Public Class FaresTests
                    lines.lvLine.Items(1).Selected = True
                    Raise(lines, "lvZone_KeyDown", lines.lvLine, New KeyEventArgs(Keys.Delete))
                    Assert.Equal({"Central"}, lines.lvLine.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
-                   Assert.Equal(first.Tag & "|Northern|1|Central", Send("QRStations", "&QRAction=ListLines").Split(CChar(vbLf))(2))
+                   Assert.Equal(first.Tag & "|Northern|1|Central", UI.Send("QRStations", "&QRAction=ListLines").Split(CChar(vbLf))(2))
 
                    main.mnuQRStationClasses.PerformClick()
                    Dim classes = Forms.frmQRClasses
@@ -534,7 +524,7 @@ Public Class FaresTests
                    Drop(classes, "lvClass_DragDrop", classes.lvClass, "StationsAvailable|4|" & classes.lvAvailable.Items(0).Text)
                    Raise(classes, "tv_KeyDown", classes.tv, New KeyEventArgs(Keys.Delete))
                    Assert.Equal(8, classes.lvAvailable.Items.Count)
-                   Assert.Equal(8, Send("QRStations", "&QRAction=ListClasses").Split("|"c).Length \ 2)
+                   Assert.Equal(8, UI.Send("QRStations", "&QRAction=ListClasses").Split("|"c).Length \ 2)
                End Sub)
     End Sub
 
@@ -557,7 +547,7 @@ Public Class FaresTests
                    Next
                    Assert.Equal({"A terminal transfer fare has not been entered!", "The date range entered for this fare overlaps with an existing fare!" & vbCr & "This fare will not be added!"}, UI.Messages.ToArray())
                    Assert.Equal({Drawing.Color.BlanchedAlmond, Drawing.Color.Azure}, fares.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.BackColor).ToArray())
-                   Assert.Equal("16.00", Send("Reservations", "&ResAction=ListFares&Product=TerminalTransferSingle&TravelAgent=None&TravelDate=" & Shown(Today)).Split(CChar(vbLf))(3))
+                   Assert.Equal("16.00", UI.Send("Reservations", "&ResAction=ListFares&Product=TerminalTransferSingle&TravelAgent=None&TravelDate=" & Shown(Today)).Split(CChar(vbLf))(3))
                    fares.lv.Items(1).Selected = True
                    OnDialog(Of frmFaresTerminalTransfersAdd)(Sub(d)
                                                                  Assert.Equal("16.00", d.txtFareAmount.Text)
@@ -568,7 +558,7 @@ Public Class FaresTests
                    Assert.Equal("$ 18.00", fares.lv.Items(1).SubItems(2).Text)
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
-                   Assert.Equal(1, Send("Finance", "&SubAction=TTListFares").Split(CChar(vbLf)).Length)
+                   Assert.Equal(1, UI.Send("Finance", "&SubAction=TTListFares").Split(CChar(vbLf)).Length)
                End Sub)
     End Sub
 

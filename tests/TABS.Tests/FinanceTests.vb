@@ -97,22 +97,12 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
-    ' The server's reply to a call as the screens make it.
-    Private Shared Function Answer(ByVal action As String, ByVal args As String) As String
-        Dim web As New Web
-        web.Action = action
-        web.ExtraArgs = args
-        web.ConnectToWebServer()
-        Assert.True(web.result, web.serverMessage)
-        Return web.serverMessage
-    End Function
-
     ' A booking as the reservation window saves it (method 2 phone, or 4 walk up); returns its number.
     Private Shared Function Book(ByVal party As String, ByVal service As Integer, ByVal adults As Integer, ByVal amount As Double, Optional ByVal nett As Double = 0,
                                  Optional ByVal method As Integer = 2, Optional ByVal agent As String = "None") As String
-        Dim number = Answer("Reservations", "&ResAction=NewBooking").Split(ControlChars.Lf)(0)
+        Dim number = UI.Send("Reservations", "&ResAction=NewBooking").Split(ControlChars.Lf)(0)
         Dim travel = Today.ToString("dd/MM/yyyy")
-        Answer("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&Method=" & method &
+        UI.Send("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&Method=" & method &
                "&TravelAgent=" & agent & "&PartyName=" & party & "&Adults=" & adults & "&Amount=" & amount & "&Nett=" & nett &
                "&TravelDate1=" & travel & "&TravelDate2=" & travel)
         Return number
@@ -141,14 +131,14 @@ Public Class FinanceTests
                    Book("Reef", 0, 1, 55, 40, method:=4)
                    Book("Lee", 8, 1, 33, 30, agent:="Sunset Travel")
                    Dim month = Today.ToString("01/MM/yyyy")
-                   Answer("Finance", "&SubAction=SaveTargets&TargetMonths=" & month & "&Target0=20000&Target5=8000" &
+                   UI.Send("Finance", "&SubAction=SaveTargets&TargetMonths=" & month & "&Target0=20000&Target5=8000" &
                           String.Concat({1, 2, 3, 4, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19}.Select(Function(i) "&Target" & i & "=")))
-                   Answer("Finance", "&SubAction=SaveTourEast&TourEastMonths=" & month & "&TourEastCBD=1000&TourEastCBDTrips=50&TourEastGoldCoast=500&TourEastGoldCoastTrips=10")
-                   Answer("Finance", "&SubAction=SaveLimoSurcharge&LimoMonths=" & month & "&LimoCosts=10")
-                   Answer("Finance", "&SubAction=SaveActuals&ActualMonths=" & Today.AddYears(-1).ToString("01/MM/yyyy") & "&ActualCosts=2000")
+                   UI.Send("Finance", "&SubAction=SaveTourEast&TourEastMonths=" & month & "&TourEastCBD=1000&TourEastCBDTrips=50&TourEastGoldCoast=500&TourEastGoldCoastTrips=10")
+                   UI.Send("Finance", "&SubAction=SaveLimoSurcharge&LimoMonths=" & month & "&LimoCosts=10")
+                   UI.Send("Finance", "&SubAction=SaveActuals&ActualMonths=" & Today.AddYears(-1).ToString("01/MM/yyyy") & "&ActualCosts=2000")
                    ' Airline staff transfers at the airline transfer fare in force.
-                   Answer("Finance", "&SubAction=TTAddFare&StartDate=" & Today.AddMonths(-1).ToString("dd/MM/yyyy") & "&EndDate=&Amount=5")
-                   Answer("Finance", "&SubAction=SaveTransfers&TransferDates=" & Today.ToString("dd/MM/yyyy") & "&QantasTrips=10&VirginTrips=4")
+                   UI.Send("Finance", "&SubAction=TTAddFare&StartDate=" & Today.AddMonths(-1).ToString("dd/MM/yyyy") & "&EndDate=&Amount=5")
+                   UI.Send("Finance", "&SubAction=SaveTransfers&TransferDates=" & Today.ToString("dd/MM/yyyy") & "&QantasTrips=10&VirginTrips=4")
 
                    Dim screen = Summary(main)
                    Assert.Equal({"50", "50"}, {screen.labJalnoniaConnect.Text, screen.labWalkUpTotal.Text})
@@ -184,15 +174,15 @@ Public Class FinanceTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    UI.Server.Seed("dwt-seed.sql")
-                   Dim line = Answer("QRStations", "&QRAction=NewLine&Line=Gold Coast")
-                   Answer("QRStations", "&QRAction=LineXRef&Line=" & line & "&Stations=8")
+                   Dim line = UI.Send("QRStations", "&QRAction=NewLine&Line=Gold Coast")
+                   UI.Send("QRStations", "&QRAction=LineXRef&Line=" & line & "&Stations=8")
                    Dim sold = Today.ToString("dd/MM/yyyy")
                    Dim sales = {"Domestic Airport|Sandgate|TOT|D01|Domestic Airport|" & sold & "|09:00|T1|Single|Adult|1|22|22|5.5|16.5|1",
                                 "Central|Domestic Airport|TOT|D01|Central|" & sold & "|09:10|T2|Weekly|Adult|1|44|44|0|44|10",
                                 "Domestic Airport|International Airport|TOT|D01|Domestic Airport|" & sold & "|09:20|T3|Single|Adult|1|5.5|5.5|0|5.5|1",
                                 "International Airport|Roma Street|TOT|I01|International Airport|" & sold & "|09:30|T4|Single|Adult|2|33|33|0|33|2",
                                 "Nundah|Domestic Airport|TOT|D01|Nundah|" & sold & "|09:40|T5|Single|Child|1|0|0|0|0|1"}
-                   Answer("QRFile", "&TicketCache=" & String.Join(vbCr & "!", sales))
+                   UI.Send("QRFile", "&TicketCache=" & String.Join(vbCr & "!", sales))
 
                    Dim screen = Summary(main)
                    Assert.Equal({"15", "30", "0", "40", "5", "90"}, {screen.labInboundGoldCoast.Text, screen.labInboundCBD.Text, screen.labOutboundSuburban.Text,
@@ -211,9 +201,9 @@ Public Class FinanceTests
                    Dim jones = Book("Jones", 8, 1, 33)
                    Book("Brown", 8, 1, 33)
                    For Each refund In {smith & "&PaymentAmount=40", jones & "&PaymentAmount=33", smith & "&PaymentAmount=15.5"}
-                       Answer("ReservationUtils", "&SubAction=PayTransaction&PaymentType=2&BookingNumber=" & refund)
+                       UI.Send("ReservationUtils", "&SubAction=PayTransaction&PaymentType=2&BookingNumber=" & refund)
                    Next
-                   Answer("ReservationUtils", "&SubAction=PayTransaction&PaymentType=0&PaymentAmount=33&BookingNumber=" & jones)
+                   UI.Send("ReservationUtils", "&SubAction=PayTransaction&PaymentType=0&PaymentAmount=33&BookingNumber=" & jones)
 
                    main.mnuRefundsReservations.PerformClick()
                    Dim refunds = Forms.frmRefundMonthly
@@ -275,8 +265,8 @@ Public Class FinanceTests
                    NewExternalProduct(main, "Koala Park")
                    Assert.Equal({"Koala Park", "Reef Tours & Co"}, sale.comProduct.Items.Cast(Of String))
                    ' Reef's commission, as Fares > External Product Commissions keeps it.
-                   Dim reef = Answer("Finance", "&SubAction=ListExternalCommissions").Split(ControlChars.Lf).Single(Function(l) l.Contains("Reef")).Split("|"c)(0)
-                   Answer("Finance", "&SubAction=UpdateExternalCommission&ExternalProduct=" & reef & "&Commission=10")
+                   Dim reef = UI.Send("Finance", "&SubAction=ListExternalCommissions").Split(ControlChars.Lf).Single(Function(l) l.Contains("Reef")).Split("|"c)(0)
+                   UI.Send("Finance", "&SubAction=UpdateExternalCommission&ExternalProduct=" & reef & "&Commission=10")
 
                    sale.comProduct.SelectedIndex = 1
                    Assert.Equal("10 %", sale.labRate.Text)
@@ -458,14 +448,10 @@ Public Class FinanceTests
 
     ' The invoice the reservation window keeps when it could not put it into MYOB itself.
     Private Shared Sub KeepInvoice(ByVal name As String, ByVal number As String, ByVal nett As Double)
-        Dim web As New Web
-        web.Action = "MYOB"
-        web.ExtraArgs = "&SubAction=NewInvoice&Name=" & name.Replace("&", "|") & "&Address=1 Queen St&Suburb=Brisbane&State=QLD&Postcode=4000" &
+        UI.Send("MYOB", "&SubAction=NewInvoice&Name=" & name.Replace("&", "|") & "&Address=1 Queen St&Suburb=Brisbane&State=QLD&Postcode=4000" &
             "&Order=PO7&Description=Terminal transfers&Number=" & number & "&Date=" & Today.ToString("dd/MM/yyyy") &
             "&FullTotal=" & nett + 11 & "&FullTotalLessGST=" & nett & "&Commission=11&Subtotal=" & nett / 1.1 & "&GST=" & nett / 11 &
-            "&InvoiceTotal=" & nett & "&Uploaded=False"
-        web.ConnectToWebServer()
-        Assert.True(web.result, web.serverMessage)
+            "&InvoiceTotal=" & nett & "&Uploaded=False")
     End Sub
 
     <Fact>

@@ -10,16 +10,6 @@ Public Class Resv2Tests
         End Get
     End Property
 
-    ' A call as the program's screens send it (a new contact, a booking, a green ticket group).
-    Private Shared Function Send(ByVal action As String, ByVal args As String) As String
-        Dim w As New Web
-        w.Action = action
-        w.ExtraArgs = args
-        w.ConnectToWebServer()
-        Assert.True(w.result, w.serverMessage)
-        Return w.serverMessage
-    End Function
-
     Private Shared Function Rows(ByVal lv As ListView) As String()
         Return lv.Items.Cast(Of ListViewItem).Select(Function(l) String.Join("|", l.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
     End Function
@@ -87,7 +77,7 @@ Public Class Resv2Tests
                    ' MYOB can't be reached, so the invoice waits in an alert for a user with MYOB.
                    UI.WaitFor(Function() Not invoice.myob.IsBusy)
                    ' Alert 1 is the sale's OC ticket entry.
-                   Dim kept = Send("MYOB", "&SubAction=InvoiceDetails&AlertID=2").Split(CChar(vbLf))
+                   Dim kept = UI.Send("MYOB", "&SubAction=InvoiceDetails&AlertID=2").Split(CChar(vbLf))
                    Assert.Equal({"T1", "150"}, {kept(7), kept(11)})
 
                    ' A ticket is sold once of each type.
@@ -150,8 +140,8 @@ Public Class Resv2Tests
     Public Sub GreenTicketsAreProcessedInBooksOrRuns()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   Send("GreenTickets", "&SubAction=AddGroup&SalePoint=1&TicketType=0&StartTicket=1000&EndTicket=1011")
-                   Send("GreenTickets", "&SubAction=AddGroup&SalePoint=1&TicketType=2&StartTicket=5000&EndTicket=5001")
+                   UI.Send("GreenTickets", "&SubAction=AddGroup&SalePoint=1&TicketType=0&StartTicket=1000&EndTicket=1011")
+                   UI.Send("GreenTickets", "&SubAction=AddGroup&SalePoint=1&TicketType=2&StartTicket=5000&EndTicket=5001")
                    main.GreenTicketsToolStripMenuItem1.PerformClick()
                    Dim screen = Forms.frmGreenTickets
                    screen.comSalePoint.SelectedIndex = 1
@@ -179,7 +169,7 @@ Public Class Resv2Tests
                    Assert.Empty(screen.lv.Items)
                    Assert.Equal({"An OC ticket number has not been entered!", "An OC ticket number has not been entered!",
                                  "In order to process a book of 10 tickets, there must be 10 sequential tickets available!", "An OC ticket number has not been entered!"}, UI.Messages.ToArray())
-                   Assert.Equal("Y|N|5551|Group & guide", String.Join("|", Send("GreenTickets", "&SubAction=LoadTicket&TicketType=0&TicketNumber=1009").Split("|"c).Skip(4)))
+                   Assert.Equal("Y|N|5551|Group & guide", String.Join("|", UI.Send("GreenTickets", "&SubAction=LoadTicket&TicketType=0&TicketNumber=1009").Split("|"c).Skip(4)))
                    ' Another type lists its own tickets; the book of 10 is not offered for it.
                    screen.comTicketType.SelectedIndex = 2
                    Assert.Equal({"5000", "5001"}, screen.lv.Items.Cast(Of ListViewItem).Select(Function(l) l.Text))
@@ -258,11 +248,11 @@ Public Class Resv2Tests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    ' Zone 1 holds Central and Roma Street, with a fare in force and an older one.
-                   Dim zone = Send("QRStations", "&QRAction=NewZone&ZoneName=Zone 1")
-                   Send("QRStations", "&QRAction=ZoneXRef&Zone=" & zone & "&Stations=1|2")
+                   Dim zone = UI.Send("QRStations", "&QRAction=NewZone&ZoneName=Zone 1")
+                   UI.Send("QRStations", "&QRAction=ZoneXRef&Zone=" & zone & "&Stations=1|2")
                    Dim fare = "&QRAction=BaseAddFare&Zone=" & zone & "&AdultSingle=4.50&AdultReturn=8&SeniorSingle=2.25&SeniorReturn=4&ChildSingle=2&ChildReturn=3.60"
-                   Send("QRFares", fare & "&StartDate=" & Today.AddDays(-10).ToString("dd/MM/yyyy") & "&AdultGoCard=3.20&SeniorGoCard=1.60&ChildGoCard=1.50")
-                   Send("QRFares", fare.Replace("4.50", "9.90") & "&StartDate=01/01/2020&EndDate=" & Today.AddDays(-11).ToString("dd/MM/yyyy"))
+                   UI.Send("QRFares", fare & "&StartDate=" & Today.AddDays(-10).ToString("dd/MM/yyyy") & "&AdultGoCard=3.20&SeniorGoCard=1.60&ChildGoCard=1.50")
+                   UI.Send("QRFares", fare.Replace("4.50", "9.90") & "&StartDate=01/01/2020&EndDate=" & Today.AddDays(-11).ToString("dd/MM/yyyy"))
                    main.ToolStripButton26.PerformClick()
                    Dim calculator = Forms.frmFaresQRCalculator
                    Assert.Equal(8, calculator.comStation.Items.Count)
@@ -281,8 +271,8 @@ Public Class Resv2Tests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    UI.Server.Seed("etickets.sql")
-                   Dim number = Send("Reservations", "&ResAction=NewBooking").Split(CChar(vbLf))(0)
-                   Send("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=33&PartyName=Green Party&Adults=1&Children=1" &
+                   Dim number = UI.Send("Reservations", "&ResAction=NewBooking").Split(CChar(vbLf))(0)
+                   UI.Send("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=33&PartyName=Green Party&Adults=1&Children=1" &
                         "&TravelDate1=20/05/2024&TravelDate2=24/05/2024&Station=Central")
                    main.mnuQueryETickets.PerformClick()
                    Dim query = Forms.frmQueryETickets

@@ -8,15 +8,9 @@ Public Class ResvTests
     ' A booking made with the calls the reservation window sends: NewBooking issues its number and
     ' SaveBooking keeps it (service 4, from the airport to a station, two adults).
     Private Shared Function Book(ByVal party As String, ByVal travelDate As String, Optional ByVal more As String = "") As String
-        Dim web As New Web
-        web.Action = "Reservations"
-        web.ExtraArgs = "&ResAction=NewBooking"
-        web.ConnectToWebServer()
-        Dim number = web.serverMessage.Split(CChar(vbLf))(0)
-        web.ExtraArgs = "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=4&PartyName=" & party &
-            "&Adults=2&Children=0&Concession=0&Infants=0&TravelDate1=" & travelDate & more
-        web.ConnectToWebServer()
-        Assert.True(web.result, web.serverMessage)
+        Dim number = UI.Send("Reservations", "&ResAction=NewBooking").Split(CChar(vbLf))(0)
+        UI.Send("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=4&PartyName=" & party &
+            "&Adults=2&Children=0&Concession=0&Infants=0&TravelDate1=" & travelDate & more)
         Return number
     End Function
 
@@ -319,11 +313,7 @@ Public Class ResvTests
 
     ' A contact card of one class, with the call the new contact window sends.
     Private Shared Sub AddContact(ByVal name As String, ByVal contactClass As String)
-        Dim web As New Web
-        web.Action = "Contacts"
-        web.ExtraArgs = "&ContactAction=Add&ContactName=" & name & "&" & contactClass & "=1"
-        web.ConnectToWebServer()
-        Assert.True(web.result, web.serverMessage)
+        UI.Send("Contacts", "&ContactAction=Add&ContactName=" & name & "&" & contactClass & "=1")
     End Sub
 
     <Fact>

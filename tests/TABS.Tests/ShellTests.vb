@@ -231,11 +231,7 @@ Public Class ShellTests
 
     ' Subscribes the signed-in user to these alerts the way Tools > Options saves them.
     Private Shared Sub Subscribe(ByVal args As String)
-        Dim myWeb As New Web
-        myWeb.Action = "Alerts"
-        myWeb.ExtraArgs = "&SubAction=Save" & args
-        myWeb.ConnectToWebServer()
-        Assert.True(myWeb.result, myWeb.serverMessage)
+        UI.Send("Alerts", "&SubAction=Save" & args)
     End Sub
 
     Private Shared Function AlertCheck() As String

@@ -6,8 +6,8 @@ Public Class TouchTests
     ' its number.
     Private Shared Function SaveBooking(ByVal service As Integer, ByVal party As String, Optional ByVal flightTime As String = "",
                                         Optional ByVal returnDate As String = "", Optional ByVal firstDate As String = Nothing) As String
-        Dim number = Ask("Reservations", "&ResAction=NewBooking").Split(vbLf)(0)
-        Ask("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&PartyName=" & party &
+        Dim number = UI.Send("Reservations", "&ResAction=NewBooking").Split(vbLf)(0)
+        UI.Send("Reservations", "&ResAction=SaveBooking&BookingNumber=" & number & "&ServiceType=" & service & "&PartyName=" & party &
             "&Adults=2&Children=1&Infants=0&PaymentStatus=0&Amount=40.00&Fare=40.00&TravelDate1=" & If(firstDate, Today.ToString("dd/MM/yyyy")) &
             "&Terminal1=D&FlightNumber1=QF1&FlightTime1=" & flightTime & "&TravelDate2=" & returnDate & "&Terminal2=D&Station=Roma Street" &
             "&Accommodation1=Hotel One&Address1=1 Main Street&Suburb1=Surfers Paradise")
@@ -82,15 +82,6 @@ Public Class TouchTests
                End Sub)
     End Sub
 
-    Private Shared Function Ask(ByVal action As String, ByVal args As String) As String
-        Dim w As New Web
-        w.Action = action
-        w.ExtraArgs = args
-        w.ConnectToWebServer()
-        Assert.True(w.result, w.serverMessage)
-        Return w.serverMessage
-    End Function
-
     <Fact>
     Public Sub ReturnAirportTripGoesThroughEveryStepToProcess()
         UI.Run(Sub()
@@ -128,7 +119,7 @@ Public Class TouchTests
                        Assert.True(kiosk.panelStart.Visible)
                        Assert.False(kiosk.cmdStartPB1.Visible)
                        ' The return flight time entered at the kiosk is kept with the booking.
-                       Assert.Equal("14:30", Ask("Prebook", "&SubAction=DRADETOConfirm&BookingNumber=" & number).Split(vbLf)(20))
+                       Assert.Equal("14:30", UI.Send("Prebook", "&SubAction=DRADETOConfirm&BookingNumber=" & number).Split(vbLf)(20))
                    End Sub)
                End Sub)
     End Sub
@@ -169,7 +160,7 @@ Public Class TouchTests
                        kiosk.cmdSavePostcode.PerformClick()
                        kiosk.cmdPCJapan.PerformClick()
                        kiosk.cmdSavePostcode.PerformClick()
-                       Dim captures = Ask("ReservationUtils", "&SubAction=ListPostcodes&CaptureDate=" & Today.ToString("dd/MM/yyyy")).Split(vbLf)
+                       Dim captures = UI.Send("ReservationUtils", "&SubAction=ListPostcodes&CaptureDate=" & Today.ToString("dd/MM/yyyy")).Split(vbLf)
                        Assert.Equal({"4217|Australia|1", "|Japan|1"}, captures.Select(Function(c) c.Substring(c.IndexOf("|") + 1)).ToArray())
                    End Sub)
                End Sub)
@@ -179,7 +170,7 @@ Public Class TouchTests
     Public Sub QRSpecialIsSoldAtTheKiosk()
         UI.Run(Sub()
                    Dim main = UI.LogIn()
-                   Ask("QRSpecials", "&SubAction=Add&Name=Family Day Out&StartDate=&EndDate=")
+                   UI.Send("QRSpecials", "&SubAction=Add&Name=Family Day Out&StartDate=&EndDate=")
                    WithKiosk(main, Sub(kiosk)
                        Assert.Equal("Family Day Out", kiosk.cmdQRSpecial1.Text)
                        UI.Dialogs(GetType(frmTouchScreenSpecials)) = Sub(f)
@@ -190,7 +181,7 @@ Public Class TouchTests
                                                                       End Sub
                        kiosk.cmdQRSpecial1.PerformClick()
                        Assert.Contains("The number of passengers has not been selected!", UI.Messages)
-                       Dim sold = Ask("Manifest", "&SubAction=Load&ManifestDate=" & Today.ToString("dd/MM/yyyy") & "&ManifestMode=0").Split("|"c)
+                       Dim sold = UI.Send("Manifest", "&SubAction=Load&ManifestDate=" & Today.ToString("dd/MM/yyyy") & "&ManifestMode=0").Split("|"c)
                        Assert.Equal({"8", "Walk Up", "3", "Yes"}, {sold(3), sold(4), sold(7), sold(10)})
                    End Sub)
                End Sub)
@@ -282,7 +273,7 @@ Public Class TouchTests
         UI.Run(Sub()
                    Dim main = UI.LogIn()
                    For Each house In {"Bay Motel", "Beach Hotel", "Coral Inn"}
-                       Ask("Contacts", "&ContactAction=Add&ContactName=" & house & "&BA1=5 Bay Street&BASuburb=Southport&GoldCoast=1")
+                       UI.Send("Contacts", "&ContactAction=Add&ContactName=" & house & "&BA1=5 Bay Street&BASuburb=Southport&GoldCoast=1")
                    Next
                    SaveBooking(0, "Reed Party", "10:00")
                    WithKiosk(main, Sub(kiosk)
@@ -327,7 +318,7 @@ Public Class TouchTests
                                        Keypad(kiosk, "cmdTT", "1915")
                                        Keypad(kiosk, "cmdOCTTR", "654")
                                        kiosk.Button36.PerformClick()
-                                       Assert.Equal("19:15", Ask("Prebook", "&SubAction=TTRConfirm&BookingNumber=" & young).Split(vbLf)(10))
+                                       Assert.Equal("19:15", UI.Send("Prebook", "&SubAction=TTRConfirm&BookingNumber=" & young).Split(vbLf)(10))
                                        kiosk.cmdStartPB1.PerformClick()
                                        Assert.True(kiosk.panelTTReturn2.Visible)
                                        Assert.Equal("Zane Party", kiosk.labTTR2PartyName.Text)

@@ -107,6 +107,14 @@ Public Class UI
         End While
     End Sub
 
+    ' A call as the program's screens make it, answered OK; returns the server's reply.
+    Public Shared Function Send(ByVal action As String, ByVal args As String) As String
+        Dim web As New Web With {.Action = action, .ExtraArgs = args}
+        web.ConnectToWebServer()
+        Assert.True(web.result, web.serverMessage)
+        Return web.serverMessage
+    End Function
+
     ' What a user does in the next file dialog (Save to Spreadsheet, a Browse button): types the file
     ' name and presses Save or Open.
     Public Shared Sub AnswerFileDialog(ByVal fileName As String)
