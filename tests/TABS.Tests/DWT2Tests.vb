@@ -7,20 +7,9 @@ Imports System.IO
 ' web booking site rows are the stand-in server's seed files.
 Public Class DWT2Tests
 
-    ' Logs in with the seed rows loaded and the option to open each saved file off (nothing here
-    ' opens one).
+    ' Logs in with the e-ticket and web booking seed rows loaded too.
     Private Shared Sub Run(ByVal body As Action(Of frmMain))
-        UI.Run(Sub()
-                   For Each seed In {"dwt-seed.sql", "etickets.sql", "webbookings.sql"}
-                       UI.Server.Seed(seed)
-                   Next
-                   Global.TABS.My.MySettings.Default.openExcelFile = False
-                   Try
-                       body(UI.LogIn())
-                   Finally
-                       Global.TABS.My.MySettings.Default.openExcelFile = True
-                   End Try
-               End Sub)
+        DWTTests.Run(body, "etickets.sql", "webbookings.sql")
     End Sub
 
     ' A booking as the reservation window saves it; returns its number.
