@@ -12,16 +12,11 @@ Public Module DWTContacts
         columns.AddRange({"accommodation_goldcoast1", "accommodation_goldcoast2", "limousine_company", "limousine_driver", "travel_agent",
             "ticketbooks_brisbane", "ticketbooks_goldcoast", "ticketbooks_southbank", "external_product", "corporate", "workers_weekly",
             "afiliate_program"}.Select(Function(c) DWTExport.YesNo("a." & c & " = 1")))
-        Dim pairs(columns.Count - 1, 1) As String
-        For i = 0 To columns.Count - 1
-            pairs(i, 0) = flags(i)
-            pairs(i, 1) = columns(i)
-        Next
         Dim criteria As New Criteria
         DWTExport.ContactCriteria(req, criteria)
         ' The screen sends the day after each last date.
         criteria.Dates(req, "CreationDate1", "CreationDate2", "a.creation_timestamp", True)
         criteria.Dates(req, "InactiveDate1", "InactiveDate2", "a.inactive_timestamp", True)
-        Return DWTExport.Export(req, DWTExport.ContactSource, pairs, criteria, "a.contact_id")
+        Return DWTExport.Export(req, DWTExport.ContactSource, flags, columns, criteria, "a.contact_id")
     End Function
 End Module

@@ -3,14 +3,12 @@
 ' totals of each day or month of its range. A reply is a line a row, its fields separated by "|".
 Public Module DWTExport
 
-    ' The rows of a source (named "a") that meet the criteria, in the columns whose flags (T1, F2 ...)
-    ' the request carries, in the order given, which is the screen's heading order. Sort1 and Sort2
-    ' name a column of the source ("a.column" or "column"); key orders what they leave.
-    Public Function Export(ByVal req As Request, ByVal source As String, ByVal columns(,) As String, ByVal criteria As Criteria, ByVal key As String) As String
-        Dim chosen As New List(Of String)
-        For i = 0 To columns.GetUpperBound(0)
-            If req(columns(i, 0)) = "Y" Then chosen.Add(columns(i, 1))
-        Next
+    ' The rows of a source (named "a") that meet the criteria, in the columns whose flags (T1, F2 ...,
+    ' a flag a column) the request carries, in the order given, which is the screen's heading order.
+    ' Sort1 and Sort2 name a column of the source ("a.column" or "column"); key orders what they leave.
+    Public Function Export(ByVal req As Request, ByVal source As String, ByVal flags As List(Of String), ByVal columns As List(Of String),
+                           ByVal criteria As Criteria, ByVal key As String) As String
+        Dim chosen = columns.Where(Function(c, i) req(flags(i)) = "Y").ToList()
         If chosen.Count = 0 Then Return Request.Failed("No fields have been selected!")
         Dim names As New List(Of String)
         Using cmd = req.Db.CreateCommand()

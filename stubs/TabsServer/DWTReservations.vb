@@ -160,11 +160,6 @@ Public Module DWTReservations
             If amounts(i, 0) = "invoiced_amount" Then columns.AddRange({"a.payment_status", "a.payment_comments"})
         Next
         flags.AddRange(Enumerable.Range(23, 70).Select(Function(i) "T" & i))
-        Dim pairs(columns.Count - 1, 1) As String
-        For i = 0 To columns.Count - 1
-            pairs(i, 0) = flags(i)
-            pairs(i, 1) = columns(i)
-        Next
 
         Dim criteria As New Criteria
         Select Case req("TravelAgent")
@@ -195,7 +190,7 @@ Public Module DWTReservations
         Dim first = If(req("TravelDate1") = "", "0000-00-00", DWT.Stored(req("TravelDate1")))
         Dim last = If(req("TravelDate2") = "", "9999-99-99", DWT.Stored(req("TravelDate2")))
         criteria.Add("(a.trip1_travel_date_full BETWEEN ? AND ? OR a.trip2_travel_date_full BETWEEN ? AND ?)", first, last, first, last)
-        Return DWTExport.Export(req, BookingSource(), pairs, criteria, "a.booking_id")
+        Return DWTExport.Export(req, BookingSource(), flags, columns, criteria, "a.booking_id")
     End Function
 
     ' The legs that leave the airport in the TravelDate range, by flight time: the passengers to meet.

@@ -60,11 +60,6 @@ Public Module DWTTicketBooks
             "a.category_name", "a.segment_name"})
         columns.AddRange({"accommodation_goldcoast1", "accommodation_goldcoast2", "limousine_company", "limousine_driver", "travel_agent",
             "ticketbooks_brisbane", "ticketbooks_goldcoast", "ticketbooks_southbank"}.Select(Function(c) DWTExport.YesNo("a." & c & " = 1")))
-        Dim pairs(columns.Count - 1, 1) As String
-        For i = 0 To columns.Count - 1
-            pairs(i, 0) = flags(i)
-            pairs(i, 1) = columns(i)
-        Next
 
         Dim criteria As New Criteria
         criteria.Equal(req, "BookType", "a.book_type_name")
@@ -76,6 +71,6 @@ Public Module DWTTicketBooks
         criteria.Equal(req, "ContactName", "a.contact_name")
         DWTExport.ContactCriteria(req, criteria)
         criteria.Dates(req, "SaleDate1", "SaleDate2", "a.sale_date_full")
-        Return DWTExport.Export(req, source, pairs, criteria, "a.sale_id")
+        Return DWTExport.Export(req, source, flags, columns, criteria, "a.sale_id")
     End Function
 End Module
