@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmTravelAgentWebCBD
+Partial Class frmTravelAgentWeb
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -78,7 +78,7 @@ Partial Class frmTravelAgentWebCBD
         Me.cmdClose.Text = "Close"
         Me.cmdClose.UseVisualStyleBackColor = True
         '
-        'frmTravelAgentWebCBD
+        'frmTravelAgentWeb
         '
         Me.AcceptButton = Me.cmdClose
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -90,11 +90,11 @@ Partial Class frmTravelAgentWebCBD
         Me.Controls.Add(Me.lv)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MinimumSize = New System.Drawing.Size(496, 414)
-        Me.Name = "frmTravelAgentWebCBD"
+        Me.Name = "frmTravelAgentWeb"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Show
-        Me.Text = "Travel Agent Promo Codes - CBD"
+        Me.Text = "Travel Agent Promo Codes"
         Me.ResumeLayout(False)
 
     End Sub

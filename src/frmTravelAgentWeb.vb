@@ -1,13 +1,14 @@
 ''' <summary>
-''' The promo codes that travel agents' customers enter for CBD web fares, with the discount each
-''' gives. Each row's Tag holds the agent's contact ID.
+''' The promo codes that travel agents' customers enter for a web product's fares, with the discount
+''' each gives: the CBD, suburban and Jalnonia Connect screens differ only in their product. Each
+''' row's Tag holds the agent's contact ID.
 ''' </summary>
-Public Class frmTravelAgentWebCBD
+Public MustInherit Class frmTravelAgentWeb
 
     ''' <summary>
     ''' The web product these promo codes apply to, as the server names it.
     ''' </summary>
-    Private Const product As String = "CBD"
+    Protected MustOverride ReadOnly Property product As String
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
