@@ -256,6 +256,8 @@ Public Class ResvTests
                            Next
                            pictures.lbPictures.SelectedItem = "Welcome sign"
                            shown = pictures.labPath.Text
+                           ' The picture loads in the background; the user sees it before choosing the next.
+                           UI.WaitFor(Function() pictures.pbSample.Image IsNot Nothing AndAlso pictures.pbSample.Image IsNot pictures.pbSample.InitialImage)
                            pictures.lbPictures.SelectedItem = "Driver & car"
                            pictures.cmdDelete.PerformClick()
                            pictures.cmdCancel.PerformClick()
