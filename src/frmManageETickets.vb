@@ -37,7 +37,7 @@ Public Class frmManageETickets
             Exit Sub
         End If
 
-        ' Each line is one e-ticket:
+        ' Each line is one scan of an e-ticket, or the e-ticket once when unscanned:
         ' ticketNumber|travelDate|origStation|origTime|destStation|destTime|active (Y or N).
         If objWeb.serverMessage <> "" Then
             Dim lines() As String = objWeb.serverMessage.Split(Chr(10))
@@ -102,7 +102,9 @@ Public Class frmManageETickets
         End If
 
         objWeb = Nothing
-        showCancelled(li)
+        For Each row As ListViewItem In Me.lvETickets.Items
+            If CStr(row.Tag) = CStr(li.Tag) Then showCancelled(row)
+        Next
         Me.Cursor = Cursors.Default
 
     End Sub

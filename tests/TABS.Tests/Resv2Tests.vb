@@ -289,12 +289,14 @@ Public Class Resv2Tests
                    manage.cmdSearch.PerformClick()
                    Assert.Equal({"7000001|20/05/2024|Domestic Airport|09:05|Central|09:29|Yes", "7000001|24/05/2024|Central|15:40|Domestic Airport|16:02|Yes",
                                  "7000002||||||Yes"}, Rows(manage.lvETickets))
-                   manage.lvETickets.Items(2).Selected = True
+                   ' Cancelled on its second scan row, the ticket's first row shows it too.
+                   manage.lvETickets.Items(1).Selected = True
                    manage.cmdCancelTicket.PerformClick()
+                   manage.lvETickets.Items(0).Selected = True
                    manage.cmdCancelTicket.PerformClick()
                    Assert.Equal("This e-ticket has already been cancelled!", UI.Messages.Last())
                    manage.cmdSearch.PerformClick()
-                   Assert.Equal("No", manage.lvETickets.Items(2).SubItems(6).Text)
+                   Assert.Equal({"No", "No", "Yes"}, Rows(manage.lvETickets).Select(Function(r) r.Split("|"c)(6)))
                    manage.txtBookingID.Text = "9999999"
                    manage.cmdSearch.PerformClick()
                    Assert.Equal("There are no e-tickets for this booking!", UI.Messages.Last())
