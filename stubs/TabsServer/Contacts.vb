@@ -279,7 +279,7 @@ Partial Public Class Contacts
         End If
         If req.Query("SELECT 1 FROM sqlite_master WHERE name = 'ticket_book_sales'").Count = 0 Then Return Request.Ok("0|0")
         Dim row = req.Query("SELECT IFNULL(SUM(total_tickets), 0), IFNULL(SUM(invoiced_amount), 0) FROM ticket_book_sales " &
-            "WHERE contact_id = @p0 AND book_type = 0 AND substr(sale_date_full, 1, 10) BETWEEN @p1 AND @p2",
+            "WHERE contact_id = @p0 AND book_type = 0 AND tb_active = 'Y' AND substr(sale_date_full, 1, 10) BETWEEN @p1 AND @p2",
             req("ContactID"), first.ToString("yyyy-MM-dd"), last.ToString("yyyy-MM-dd"))(0)
         Return Request.Ok(row(0) & "|" & CDbl(row(1)).ToString(Globalization.CultureInfo.InvariantCulture))
     End Function

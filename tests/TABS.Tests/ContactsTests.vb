@@ -313,6 +313,12 @@ Public Class ContactsTests
                                                                           f.chkTBCBD.Checked = True
                                                                       End Sub)
                    Assert.Equal("Ticket Books (CBD)", card.labClasses.Text)
+                   ' Of two sales, the one deleted is left out.
+                   For Each t In {"1", "2"}
+                       UI.Send("TicketBooks", "&SubAction=SaveSale&TicketType=0&ContactID=1&StartTicket=" & t & "&EndTicket=" & t & "&Amount=9")
+                   Next
+                   UI.Send("TicketBooks", "&SubAction=DeleteSale&SaleID=2")
+                   Assert.Equal("1|9", Contacts("CO2&ContactID=1&StartDate=01/01/2000&EndDate=31/12/2099"))
                    Dim pdf = IO.Path.Combine(UI.DataFolder, "statement.pdf")
                    AnswerDateRange("01/07/2026", "31/07/2026")
                    UI.AnswerFileDialog(pdf)
