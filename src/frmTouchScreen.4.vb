@@ -57,44 +57,7 @@ Partial Public Class frmTouchScreen
                         tempAll(bookingCount).partyName = bookingDetails(4)
                         tempAll(bookingCount).flightNumber = bookingDetails(6)
                         tempAll(bookingCount).flightTime = bookingDetails(8)
-                        Select Case bookingDetails(3)
-                            Case "0"
-                                tempAll(bookingCount).serviceName = "Single Jalnonia Connect"
-                            Case "2"
-                                tempAll(bookingCount).serviceName = "Return Jalnonia Connect"
-                            Case "3"
-                                tempAll(bookingCount).serviceName = "Return Jalnonia Connect (Gold Coast)"
-                            Case "8"
-                                tempAll(bookingCount).serviceName = "Single QR Suburban"
-                            Case "9"
-                                tempAll(bookingCount).serviceName = "Return QR Suburban"
-                            Case "10"
-                                tempAll(bookingCount).serviceName = "3 Day SmartPass"
-                            Case "11"
-                                tempAll(bookingCount).serviceName = "5 Day SmartPass"
-                            Case "12"
-                                tempAll(bookingCount).serviceName = "7 Day SmartPass"
-                            Case "13"
-                                tempAll(bookingCount).serviceName = "10 Day SmartPass"
-                            Case "14"
-                                tempAll(bookingCount).serviceName = "14 Day Smartpass"
-                            Case "15"
-                                tempAll(bookingCount).serviceName = "Single Terminal Transfer"
-                            Case "16"
-                                tempAll(bookingCount).serviceName = "Return Terminal Transfer"
-                            Case "17"
-                                tempAll(bookingCount).serviceName = "3 Day FunPass"
-                            Case "18"
-                                tempAll(bookingCount).serviceName = "5 Day FunPass"
-                            Case "19"
-                                tempAll(bookingCount).serviceName = "7 Day FunPass"
-                            Case "20"
-                                tempAll(bookingCount).serviceName = "10 Day FunPass"
-                            Case "21"
-                                tempAll(bookingCount).serviceName = "14 Day FunPass"
-                            Case "22"
-                                tempAll(bookingCount).serviceName = "BrisbanePass"
-                        End Select
+                        tempAll(bookingCount).serviceName = serviceTypeName(bookingDetails(3))
 
                         bookingCount += 1
                     End If
@@ -228,6 +191,49 @@ Partial Public Class frmTouchScreen
 
         Me.Cursor = Cursors.Default
     End Sub
+
+    ' The name of a service type as the kiosk shows it; none for a type not listed here.
+    Private Function serviceTypeName(ByVal serviceType As String) As String
+        Select Case serviceType
+            Case "0"
+                Return "Single Jalnonia Connect"
+            Case "2"
+                Return "Return Jalnonia Connect"
+            Case "3"
+                Return "Return Jalnonia Connect (Gold Coast)"
+            Case "8"
+                Return "Single QR Suburban"
+            Case "9"
+                Return "Return QR Suburban"
+            Case "10"
+                Return "3 Day SmartPass"
+            Case "11"
+                Return "5 Day SmartPass"
+            Case "12"
+                Return "7 Day SmartPass"
+            Case "13"
+                Return "10 Day SmartPass"
+            Case "14"
+                Return "14 Day Smartpass"
+            Case "15"
+                Return "Single Terminal Transfer"
+            Case "16"
+                Return "Return Terminal Transfer"
+            Case "17"
+                Return "3 Day FunPass"
+            Case "18"
+                Return "5 Day FunPass"
+            Case "19"
+                Return "7 Day FunPass"
+            Case "20"
+                Return "10 Day FunPass"
+            Case "21"
+                Return "14 Day FunPass"
+            Case "22"
+                Return "BrisbanePass"
+        End Select
+        Return ""
+    End Function
 
     Private Sub drawBookings()
         Dim myCount As Integer
@@ -439,9 +445,10 @@ Partial Public Class frmTouchScreen
         ' Cancelling leaves the booking's service type unchanged and the start screen showing.
         If frmTouchUpgrade.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
-        ' The new type is stored in allBookings, so later redraws and Start presses use the
-        ' upgraded type.
+        ' The new type and its name are stored in allBookings, so later redraws, Start presses and
+        ' the confirmation use the upgraded service.
         allBookings(myIndex).serviceType = remoteName
+        allBookings(myIndex).serviceName = serviceTypeName(remoteName)
         bookingID = allBookings(myIndex).bookingID
         selectedServiceType = allBookings(myIndex).serviceType
         Select Case allBookings(myIndex).serviceType

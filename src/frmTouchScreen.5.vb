@@ -484,6 +484,8 @@ Partial Public Class frmTouchScreen
         cmdBrokenJourney.BackColor = Color.Maroon
         cmdDoNotDoubleUp.BackColor = Color.Maroon
         cmdPaxNoReturn.BackColor = Color.Maroon
+        doNotDoubleUp = False
+        paxNoReturn = False
 
         paymentAmount = 0
         upgradeCost = 0

@@ -594,6 +594,7 @@ Partial Public Class frmTouchScreen
             "&LuggageMedium=" & Math.Max(luggageMedium, 0) & "&LuggageSmall=" & Math.Max(luggageSmall, 0) &
             "&Surfboards=" & surfboards & "&GolfClubs=" & golfclubs & "&FishingRods=" & fishingrods & "&Pushbikes=" & pushbikes &
             "&Prams=" & prams & "&Wheelchairs=" & wheelchairs &
+            "&Infant06Seat=" & infant06Seat & "&Infant64Seat=" & infant64Seat & "&Children47Seat=" & children47Seat &
             "&TrainID=" & If(selectedTrain >= 0, trainIDs(Math.Max(selectedTrain, 0)).trainID, "") &
             "&DriverInstructions=" & (If(doNotDoubleUp, "Do not double-up. ", "") & If(brokenJourney = "Y", "Broken journey. ", "") & driverInstructions).Trim.Replace("&", "|")
         If myJourneyType = JourneyType.JalnoniaConnectReturnGoldCoast Then

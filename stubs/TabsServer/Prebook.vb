@@ -1,11 +1,12 @@
 ' Action=Prebook: the touch-screen kiosk takes up the day's pre-booked parties. It reads and updates
 ' Reservations.vb's bookings and trips (a trip taken up is taken = 'Y', an upgrade paid a type 1
-' transaction) and keeps what the kiosk adds to each trip (OC ticket, luggage, train, scans) in
-' prebook_trips, one row a booking and trip (1 out, 2 back).
+' transaction) and keeps what the kiosk adds to each trip (OC ticket, luggage, child seats, train,
+' scans) in prebook_trips, one row a booking and trip (1 out, 2 back).
 Public Class Prebook
     Public Const Tables As String =
         "CREATE TABLE IF NOT EXISTS prebook_trips (id INTEGER PRIMARY KEY, bookingnumber TEXT NOT NULL, trip INTEGER NOT NULL, " &
         "servicetype TEXT, traveldate TEXT, processed TEXT, octicket TEXT, upgradecost REAL DEFAULT 0, luggage TEXT DEFAULT '', " &
+        "infant06seat INTEGER DEFAULT 0, infant64seat INTEGER DEFAULT 0, children47seat INTEGER DEFAULT 0, " &
         "train TEXT DEFAULT '', comments TEXT DEFAULT '', driverinstructions TEXT DEFAULT '', scanned TEXT DEFAULT '', UNIQUE (bookingnumber, trip));"
 
     Public Shared Function Handle(ByVal req As Request) As String
@@ -98,9 +99,10 @@ Public Class Prebook
         If b("taken" & tripNumber) <> "N" Then Return Request.Failed("Trip " & tripNumber & " of booking " & b("bookingnumber") & " has been taken already!")
         req.Execute("INSERT OR IGNORE INTO prebook_trips (bookingnumber, trip) VALUES (@p0, @p1)", b("bookingnumber"), tripNumber)
         req.Execute("UPDATE prebook_trips SET servicetype = @p0, traveldate = @p1, processed = @p2, octicket = @p3, upgradecost = @p4, luggage = @p5, " &
+            "infant06seat = @p10, infant64seat = @p11, children47seat = @p12, " &
             "train = @p6, driverinstructions = @p7 WHERE bookingnumber = @p8 AND trip = @p9", If(req("ServiceType") = "", b("servicetype"), req("ServiceType")),
             DateTime.Today.ToString("yyyy-MM-dd"), DateTime.Now.ToString("dd/MM/yyyy HH:mm"), req("OC"), upgrade, luggage, req("TrainID"),
-            req("DriverInstructions").Replace("|", "&"), b("bookingnumber"), tripNumber)
+            req("DriverInstructions").Replace("|", "&"), b("bookingnumber"), tripNumber, Val(req("Infant06Seat")), Val(req("Infant64Seat")), Val(req("Children47Seat")))
         req.Execute("UPDATE trips SET taken = 'Y' WHERE bookingid = @p0 AND leg = @p1", b("bookingnumber"), tripNumber)
         ' What the kiosk collects is an upgrade transaction on the booking.
         If upgrade > 0 Then req.Execute("INSERT INTO transactions (bookingid, transdate, transtime, type, amount, userid) VALUES (@p0, @p1, @p2, 1, @p3, @p4)",

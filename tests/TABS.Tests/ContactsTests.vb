@@ -543,7 +543,7 @@ Public Class ContactsTests
     End Sub
 
     ' What the stand-in server keeps, one row a line: the mail it was asked to send is seen nowhere else.
-    Private Shared Function Kept(ByVal sql As String) As String
+    Friend Shared Function Kept(ByVal sql As String) As String
         Dim type = System.Type.GetType("Mono.Data.Sqlite.SqliteConnection, Mono.Data.Sqlite")
         Using db = CType(Activator.CreateInstance(type, "Data Source=" & IO.Path.Combine(UI.DataFolder, "tabs.db")), Data.IDbConnection)
             db.Open()
