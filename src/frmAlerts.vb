@@ -69,8 +69,7 @@ Public Class frmAlerts
                 ' These alerts point to a reservation, which is opened for the user to deal with.
                 linkedID = tabsAlerts.GetRemoteID(alertID)
                 If linkedID <> "" Then
-                    loadBooking(linkedID)
-                    dealtWith = True
+                    dealtWith = loadBooking(linkedID)
                 End If
             Case 8
                 General.remoteID = alertID.ToString
@@ -96,9 +95,10 @@ Public Class frmAlerts
     End Sub
 
     ''' <summary>
-    ''' A reservation already open is brought forward instead of opening a second copy.
+    ''' A reservation already open is brought forward instead of opening a second copy. True when
+    ''' the booking loaded: the form shows its number only then.
     ''' </summary>
-    Private Sub loadBooking(ByVal bookingID As String)
+    Private Function loadBooking(ByVal bookingID As String) As Boolean
         Dim frm As frmReservation
 
         For i As Integer = 0 To My.Application.OpenForms.Count - 1
@@ -106,7 +106,7 @@ Public Class frmAlerts
                 frm = My.Application.OpenForms.Item(i)
                 If frm.reservationID = bookingID Then
                     frm.BringToFront()
-                    Exit Sub
+                    Return frm.labNumber.Text = bookingID
                 End If
             End If
         Next i
@@ -123,6 +123,7 @@ Public Class frmAlerts
         frm.BringToFront()
         frmMain.Cursor = Cursors.Default
         Me.Cursor = Cursors.Default
-    End Sub
+        Return frm.labNumber.Text = bookingID
+    End Function
 
 End Class

@@ -8,4 +8,4 @@ INSERT OR IGNORE INTO alerts (id, class, alertdate, alerttime, remoteid) VALUES 
 INSERT OR IGNORE INTO alerts (id, class, alertdate, alerttime, remoteid) VALUES (2, 9, date('now', 'localtime'), '06:45', '2');
 INSERT OR IGNORE INTO alerts (id, class, alertdate, alerttime, remoteid) VALUES (3, 8, date('now', 'localtime'), '07:05', '3');
 INSERT OR IGNORE INTO alerts (id, class, alertdate, alerttime, remoteid) VALUES (4, 6, date('now', 'localtime'), '08:00', '');
-INSERT OR IGNORE INTO alerts (id, class, alertdate, alerttime, remoteid) VALUES (5, 3, date('now', 'localtime'), '09:10', '1');
+INSERT OR IGNORE INTO alerts (id, class, alertdate, alerttime, remoteid) VALUES (5, 3, date('now', 'localtime'), '09:10', '1000001');

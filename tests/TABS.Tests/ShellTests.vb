@@ -317,6 +317,31 @@ Public Class ShellTests
                End Sub)
     End Sub
 
+    ' A website reservation alert is acknowledged once its booking opens, not before it exists.
+    <Fact>
+    Public Sub WebsiteReservationAlertOpensItsBooking()
+        UI.Run(Sub()
+                   UI.Server.Seed("alerts.sql")
+                   tabsAlerts = New Alerts
+                   Dim main = UI.LogIn()
+                   Subscribe("&Alert3=true")
+                   CheckAlertsNow(main)
+                   main.mnuViewAlerts.PerformClick()
+                   Forms.frmAlerts.lv.Items(0).Selected = True
+                   Forms.frmAlerts.cmdView.PerformClick()
+                   Assert.Equal({"Reservation 1000001 does not exist!"}, UI.Messages.ToArray())
+                   Assert.Equal(1, Forms.frmAlerts.lv.Items.Count)
+                   Assert.True(tabsAlerts.LockAlert(5))
+                   tabsAlerts.UnlockAlert(5)
+                   Application.OpenForms.OfType(Of frmReservation)().Single().Close()
+                   UI.Send("Reservations", "&ResAction=NewBooking")
+                   UI.Send("Reservations", "&ResAction=SaveBooking&BookingNumber=1000001&ServiceType=4&PartyName=Web&Adults=1&TravelDate1=" & Today.ToString("dd/MM/yyyy"))
+                   Forms.frmAlerts.cmdView.PerformClick()
+                   Assert.Equal("1000001", Application.OpenForms.OfType(Of frmReservation)().Single().labNumber.Text)
+                   Assert.Equal("", AlertCheck())
+               End Sub)
+    End Sub
+
     ' A ticket book sale asks for its tickets to be rung up on the OC machine; the job sheet prints.
     <Fact>
     Public Sub TicketBookSaleRaisesAnOCTicketEntryJobSheet()
