@@ -7,7 +7,7 @@ Public Module Alerts
     Public Const Tables As String =
         "CREATE TABLE IF NOT EXISTS alerts (id INTEGER PRIMARY KEY, class INTEGER NOT NULL, alertdate TEXT NOT NULL, " &
         "alerttime TEXT NOT NULL, remoteid TEXT NOT NULL DEFAULT '', locked INTEGER NOT NULL DEFAULT 0, " &
-        "acknowledged INTEGER NOT NULL DEFAULT 0);" &
+        "acknowledged INTEGER NOT NULL DEFAULT 0, ackuserid INTEGER, ackdate TEXT);" &
         "CREATE TABLE IF NOT EXISTS alertsubscriptions (userid INTEGER NOT NULL, class INTEGER NOT NULL, " &
         "interval TEXT NOT NULL DEFAULT '', PRIMARY KEY (userid, class));"
 
@@ -43,7 +43,7 @@ Public Module Alerts
                 req.Execute("UPDATE alerts SET locked = 0 WHERE id = @p0", req("AlertID"))
                 Return Request.Ok("")
             Case "Acknowledge"
-                req.Execute("UPDATE alerts SET acknowledged = 1, locked = 0 WHERE id = @p0", req("AlertID"))
+                req.Execute("UPDATE alerts SET acknowledged = 1, locked = 0, ackuserid = @p1, ackdate = date('now', 'localtime') WHERE id = @p0", req("AlertID"), userID)
                 Return Request.Ok("")
             Case "RemoteID"
                 Dim rows = req.Query("SELECT remoteid FROM alerts WHERE id = @p0", req("AlertID"))

@@ -4,8 +4,9 @@
 Public Module DWTTicketBooks
     Public Const TypeName As String = "CASE s.book_type WHEN 0 THEN 'CBD' WHEN 1 THEN 'Gold Coast' WHEN 2 THEN 'Zone 1' ELSE '' END"
 
-    ' A sale with its seller and customer, under the names the listing sorts by. Its calculated amount
-    ' is its tickets at the ticket book fare in force on the day of the sale.
+    ' A sale with its seller, customer and who acknowledged its OC ticket entry alert, under the names
+    ' the listing sorts by. Its calculated amount is its tickets at the ticket book fare in force on the
+    ' day of the sale.
     Private ReadOnly source As String =
         "SELECT *, round(invoiced_amount / 1.1, 2) AS invoiced_amount_nogst, invoiced_amount - round(invoiced_amount / 1.1, 2) AS invoiced_amount_gst, " &
         "round(calculated_amount / 1.1, 2) AS calculated_amount_nogst, calculated_amount - round(calculated_amount / 1.1, 2) AS calculated_amount_gst FROM (" &
@@ -13,8 +14,9 @@ Public Module DWTTicketBooks
         "s.end_ticket, s.invoiced_amount, s.total_tickets * IFNULL((SELECT f.Amount FROM ticket_book_fares f WHERE f.TicketType = " & TypeName &
         " AND IFNULL(f.StartDate, '') <= substr(s.sale_date_full, 1, 10) AND IFNULL(f.EndDate, '9999') >= substr(s.sale_date_full, 1, 10) " &
         "ORDER BY f.StartDate DESC LIMIT 1), 0) AS calculated_amount, s.payment_status, s.comments, '' AS payment_comments, " &
-        "IFNULL(u.fullname, '') AS seller_name, CASE s.tb_active WHEN 'Y' THEN 'Yes' ELSE 'No' END AS tb_active, '' AS confirmer_name, " &
-        "'' AS confirmer_date, k.* FROM ticket_book_sales s LEFT JOIN users u ON u.id = s.user_id " &
+        "IFNULL(u.fullname, '') AS seller_name, CASE s.tb_active WHEN 'Y' THEN 'Yes' ELSE 'No' END AS tb_active, IFNULL(au.fullname, '') AS confirmer_name, " &
+        "al.ackdate AS confirmer_date, k.* FROM ticket_book_sales s LEFT JOIN users u ON u.id = s.user_id " &
+        "LEFT JOIN alerts al ON al.class = 2 AND al.remoteid = s.sale_id LEFT JOIN users au ON au.id = al.ackuserid " &
         "LEFT JOIN (" & DWTExport.ContactSource & ") k ON k.contact_id = s.contact_id)"
 
     Public Function Handle(ByVal req As Request) As String
@@ -53,7 +55,7 @@ Public Module DWTTicketBooks
             "a.start_ticket", "a.end_ticket"}
         columns.AddRange(DWTExport.Gst("a.invoiced_amount"))
         columns.AddRange(DWTExport.Gst("a.calculated_amount"))
-        columns.AddRange({"a.payment_status", "a.comments", "a.payment_comments", "a.seller_name", "a.tb_active", "a.confirmer_name", "a.confirmer_date"})
+        columns.AddRange({"a.payment_status", "a.comments", "a.payment_comments", "a.seller_name", "a.tb_active", "a.confirmer_name", DWTExport.ShownDate("a.confirmer_date")})
         flags.AddRange(Enumerable.Range(1, 28).Concat({30, 31, 32, 33, 34, 35, 36, 38}).Select(Function(i) "F" & i))
         columns.AddRange(DWTExport.ContactColumns)
         columns.AddRange({DWTExport.ShownDate("a.creation_timestamp"), DWTExport.ShownDate("a.inactive_timestamp"), DWTExport.YesNo("a.active = 1"),

@@ -309,8 +309,10 @@ Public Class DWT2Tests
                               "GST on Invoiced Amount|Invoiced Amount (inc GST)|Calculated Amount (inc GST)|Name|Location - Suburb",
                               "1|" & today & "|CBD|5|100001|100005|40.91|4.09|45|50|Acme Limos|Brisbane",
                               "2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Zed Corp|Ascot"}, DWTTests.Save(form.cmdOK))
+                UI.Send("Alerts", "&SubAction=Acknowledge&AlertID=2")
+                form.lbOther.SetItemChecked(0, True) : form.lbOther.SetItemChecked(1, True)
                 form.txtTicketNumber.Text = "200004"
-                Assert.Equal({"2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Zed Corp|Ascot"}, DWTTests.Save(form.cmdOK).Skip(1))
+                Assert.Equal({"2|" & today & "|Gold Coast|10|200001|200010|100|10|110|0|Alice Admin|" & today & "|Zed Corp|Ascot"}, DWTTests.Save(form.cmdOK).Skip(1))
                 form.txtSaleDate1.Text = "31/02/2024"
                 Assert.Empty(DWTTests.Save(form.cmdOK))
                 Assert.Equal("Invalid sale start date entered!", UI.Messages.Last())
