@@ -72,7 +72,7 @@ Module General
 
         ' The first character is written after the opening span and tags, so each later character
         ' only needs comparing against the previous one's font.
-        strHTML = strHTML & Box.Text.Substring(0, 1)
+        strHTML = strHTML & Box.Text.Substring(0, 1).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
 
         ' intLoopCount is 1-based for Mid, while Select and Substring are 0-based, hence the -1 on
         ' those calls.
@@ -109,7 +109,7 @@ Module General
                     strHTML = strHTML & "<b>"
                 End If
             End If
-            strHTML = strHTML & Mid(Box.Text, intLoopCount, 1)
+            strHTML = strHTML & Mid(Box.Text, intLoopCount, 1).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
             ' These hold this character's font for comparison with the next one.
             blnB = Box.SelectionFont.Bold
             blnI = Box.SelectionFont.Italic
@@ -118,6 +118,7 @@ Module General
             dblFontSize = Box.SelectionFont.Size
         Next intLoopCount
 
+        If blnU Then strHTML = strHTML & "</u>"
         If blnB Then strHTML = strHTML & "</b>"
         If blnI Then strHTML = strHTML & "</i>"
         strHTML = strHTML & "</span>"
@@ -193,8 +194,8 @@ Module General
 
                 ElseIf strDate.Substring(1, 1) = "/" Then 'Length=6 - 1/2/3/
                     If strDate.Substring(3, 1) = "/" Then
-                        If strDate.Substring(0, 1) <> "/" And strDate.Substring(0, 1) <> 0 Then
-                            If strDate.Substring(2, 1) <> "/" And strDate.Substring(2, 1) <> 0 Then
+                        If strDate.Substring(0, 1) <> "/" And strDate.Substring(0, 1) <> "0" Then
+                            If strDate.Substring(2, 1) <> "/" And strDate.Substring(2, 1) <> "0" Then
                                 If strDate.Substring(4, 1) <> "/" And strDate.Substring(5, 1) <> "/" Then
                                     strDate = "0" + strDate.Substring(0, 1) + "/0" + strDate.Substring(2, 1) + "/" + "20" + strDate.Substring(4, 2)
                                 End If
@@ -210,7 +211,7 @@ Module General
                         If strDate.Substring(0, 1) <> "/" And strDate.Substring(0, 1) <> "0" Then
                             If strDate.Substring(2, 1) <> "/" And strDate.Substring(3, 1) <> "/" Then
                                 If strDate.Substring(5, 1) <> "/" And strDate.Substring(6, 1) <> "/" Then
-                                    strDate = "0" + strDate.Substring(1, 4) + "/" + "20" & strDate.Substring(5, 2)
+                                    strDate = "0" + strDate.Substring(0, 5) + "20" & strDate.Substring(5, 2)
                                 End If
                             End If
                         End If
@@ -617,6 +618,7 @@ Module General
         ' The upload is split into 20 batches. Batches 1 to 19 each take ticketRecords \ 20 lines,
         ' and batch 20 takes whatever is left. So 105 lines give 19 batches of 5 and a last batch
         ' of 10. With fewer than 20 lines, entryCount is 0 and every line goes in batch 20.
+        Try
         For myLoopCount = 1 To 20
 
             myCache = ""
@@ -775,6 +777,15 @@ Module General
             frmMain.Refresh()
 
         Next myLoopCount
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            frmMain.stopProgressBar()
+
+            myStream.Close()
+            myStream.Dispose()
+            myReader.Dispose()
+            Exit Sub
+        End Try
 
         frmMain.stopProgressBar()
 
