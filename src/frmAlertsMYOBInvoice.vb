@@ -91,6 +91,7 @@ Public Class frmAlertsMYOBInvoice
         Dim result As Boolean = False
         Dim myob As New MYOB
 
+        Try
         If myob.ConnectionStatus Then
 
             myob.CustomerName = args(0)
@@ -125,8 +126,9 @@ Public Class frmAlertsMYOBInvoice
                 result = myob.saveInvoice("41117")
             End If
         End If
-
-        myob.CloseConnection()
+        Finally
+            If myob IsNot Nothing Then myob.CloseConnection()
+        End Try
 
         myob = Nothing
 
@@ -138,7 +140,7 @@ Public Class frmAlertsMYOBInvoice
     ''' </summary>
     Private Sub thread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles thread.RunWorkerCompleted
 
-        Dim result As Boolean = e.Result
+        Dim result As Boolean = e.Error Is Nothing AndAlso CBool(e.Result)
 
         If result Then
             Dim web As New Web
