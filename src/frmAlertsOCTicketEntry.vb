@@ -112,6 +112,7 @@ Public Class frmAlertsOCTicketEntry
 
         e.Graphics.DrawString("Jalnonia Job Sheet", prfont, Brushes.Black, 70 * currentX, 21 * currentY)
 
+        prfont.Dispose()
         prfont = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
         e.Graphics.DrawString("Due to the sale of Jalnonia ticket books, the following tickets need to be", prfont, Brushes.Black, 27 * currentX, 45 * currentY)
@@ -131,6 +132,7 @@ Public Class frmAlertsOCTicketEntry
 
         e.Graphics.DrawString("Signature:________________________________     Date:___________", prfont, Brushes.Black, 27 * currentX, 182 * currentY)
 
+        prfont.Dispose()
         prfont = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
 
         e.Graphics.DrawString(totalTickets, prfont, Brushes.Black, 85 * currentX, 70 * currentY)
@@ -141,10 +143,12 @@ Public Class frmAlertsOCTicketEntry
 
         e.Graphics.DrawString(ticketerName, prfont, Brushes.Black, 55 * currentX, 190 * currentY)
 
+        prfont.Dispose()
         prfont = New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
 
         e.Graphics.DrawString(Now.ToString("dd/MM/yyyy"), prfont, Brushes.Black, 162 * currentX, 276 * currentY)
 
+        prfont.Dispose()
         prfont = Nothing
 
         ' The job sheet is always a single page.
