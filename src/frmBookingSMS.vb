@@ -138,7 +138,7 @@ Public Class frmBookingSMS
         w.Action = "SMS"
         w.ExtraArgs = "&SubAction=IndividualSMS" & _
                       "&Mobile=" & lvBookings.Items.Item(0).SubItems(3).Text & _
-                      "&SMSText=" & txtSMS.Text.Trim & _
+                      "&SMSText=" & Uri.EscapeDataString(txtSMS.Text.Trim) & _
                       "&BookingID=" & bookingID
 
         w.ConnectToWebServer()
