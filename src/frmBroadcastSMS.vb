@@ -341,7 +341,7 @@ Public Class frmBroadcastSMS
                 .Action = "SMS"
                 ' The mobile number comes from the fourth column (SubItems(3)), and the booking ID
                 ' comes from the same row index in bookingIDs.
-                .ExtraArgs = "&SubAction=BroadcastSMS" & "&Mobile=" & lvBookings.Items(loopCounter).SubItems(3).Text & "&SMSText=" & txtSMS.Text.Trim & "&BookingID=" & bookingIDs(loopCounter)
+                .ExtraArgs = "&SubAction=BroadcastSMS" & "&Mobile=" & lvBookings.Items(loopCounter).SubItems(3).Text & "&SMSText=" & System.Uri.EscapeDataString(txtSMS.Text.Trim) & "&BookingID=" & bookingIDs(loopCounter)
                 .ConnectToWebServer()
                 If .result = False Then
                     amountFailed += 1
@@ -373,6 +373,7 @@ Public Class frmBroadcastSMS
         For loopCounter = 0 To theCount - 1
             lbStations.SetItemChecked(loopCounter, True)
         Next
+        loadReservations()
     End Sub
 
     Private Sub cmdClearSelection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearSelection.Click
@@ -381,6 +382,7 @@ Public Class frmBroadcastSMS
         For loopCounter = 0 To theCount - 1
             lbStations.SetItemChecked(loopCounter, False)
         Next
+        loadReservations()
     End Sub
 
     Private Sub lbStations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbStations.SelectedIndexChanged
