@@ -20,7 +20,7 @@ Public Class frmDRADETOJobs
         aDate = aDate.AddDays(daysMoved)
         ' The web server expects the fixed day/month/year form whatever the PC's culture, so the
         ' pattern is spelled out rather than taken from the culture.
-        stringDate = aDate.ToString("dd/MM/yyyy") ' Always pass to web server require style
+        stringDate = aDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) ' Always pass to web server require style
 
         Me.Cursor = Cursors.WaitCursor
         Dim oWeb As New Web
@@ -251,6 +251,7 @@ Public Class frmDRADETOJobs
             MsgBox(oWeb.serverMessage, MsgBoxStyle.Exclamation)
             oWeb = Nothing
             Me.Cursor = Cursors.Default
+            Exit Sub
         End If
         ' The row is removed locally; the list is not reloaded from the server.
         lv.SelectedItems(0).Remove()
