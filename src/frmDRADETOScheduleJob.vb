@@ -230,10 +230,10 @@ Public Class frmDRADETOScheduleJob
         allJobs(arraySize).paxMobile = paxMobile
 
         'Set the zone if required
-        If aZone = 2 Then
+        If aZone = 2 AndAlso comZone.SelectedIndex < 1 Then
             comZone.SelectedIndex = 1
         End If
-        If aZone = 3 Then
+        If aZone = 3 AndAlso comZone.SelectedIndex < 2 Then
             comZone.SelectedIndex = 2
         End If
         If aZone = 4 Then
@@ -335,14 +335,14 @@ Public Class frmDRADETOScheduleJob
 
             'Rejig the optimum zone
             comZone.SelectedIndex = 0
-            ' Resets the zone to 1, then each party in zone 2 to 4 overrides it. A zone 4 party
+            ' Resets the zone to 1, then each party in zone 2 to 4 raises it. A zone 4 party
             ' ends the scan, so it always wins. Each change of SelectedIndex raises a separate
             ' fare request.
             For i = 0 To allJobs.GetUpperBound(0)
-                If allJobs(i).dradetoZone = 2 Then
+                If allJobs(i).dradetoZone = 2 AndAlso comZone.SelectedIndex < 1 Then
                     comZone.SelectedIndex = 1
                 End If
-                If allJobs(i).dradetoZone = 3 Then
+                If allJobs(i).dradetoZone = 3 AndAlso comZone.SelectedIndex < 2 Then
                     comZone.SelectedIndex = 2
                 End If
                 If allJobs(i).dradetoZone = 4 Then
@@ -374,6 +374,7 @@ Public Class frmDRADETOScheduleJob
             End If
         ElseIf Not myItem Is _lastItem Then
             'new item
+            If Not myToolTip Is Nothing Then myToolTip.Dispose()
             myToolTip = New ToolTip
             myToolTip.Active = True
             myToolTip.AutoPopDelay = 32000
@@ -654,8 +655,8 @@ Public Class frmDRADETOScheduleJob
         Dim i As Integer = 0
         Dim lvItem As ListViewItem
         ' Party fields: 0 booking, 1 trip, 2 name, 3-5 adults/children/infants, 6-8 accommodation,
-        ' 9-12 luggage, 13 luggage comments, 14-19 equipment, 21 voucher, 22 tickets, 23 driver
-        ' instructions, 24 mobile. Blank numeric fields stay 0.
+        ' 9-12 luggage, 13 luggage comments, 14-19 equipment, 20 broken journey, 21 voucher, 22 tickets,
+        ' 23 driver instructions, 24 mobile. Blank numeric fields stay 0.
         For i = 17 To allText.GetUpperBound(0)
             Dim partyDetails As String() = allText(i).Split("|")
 
@@ -807,7 +808,7 @@ Public Class frmDRADETOScheduleJob
                 ttText = ttText & vbCrLf
             End If
             ttText = ttText & "Adults: " & allJobs(i - 17).adults.ToString & "  Children: " & allJobs(i - 17).children.ToString & "  Infants: " & allJobs(i - 17).infants.ToString & vbCrLf & vbCrLf
-            If partyDetails(19) = "Y" Then
+            If partyDetails(20) = "Y" Then
                 ttText = ttText & "** This is a broken journey!" & vbCrLf & vbCrLf
             End If
             If originPoint = "A" Then
@@ -951,9 +952,9 @@ Public Class frmDRADETOScheduleJob
                         ' The ticket count is adults plus children, so 2 adults, 1 child and 1
                         ' infant give "Issue 3 Tickets".
                         ttText = "** Issue " & (allJobs(l).adults + allJobs(l).children).ToString & " Tickets **"
+                    Else
+                        ttText = ttText & " - ** Issue " & (allJobs(l).adults + allJobs(l).children).ToString & " Tickets **"
                     End If
-                Else
-                    ttText = ttText & " - ** Collect Tickets **"
                 End If
                 e.Graphics.DrawString(ttText, printFont, Brushes.Black, 22 * xMM, topMargin * yMM)
                 topMargin = topMargin + 6
