@@ -344,7 +344,7 @@ Public Class frmDRADETOSwapBookings
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         'Does not need to check for stuff on the screen. Just allow the swap to happen.
 
-        If booking1_dradeto1ID = "" And lv1Single.Items.Count = 1 Then
+        If booking1_dradeto1ID = "" And lv1Single.Items.Count = 1 And lv1Single.Enabled = True Then
             Dim myWeb As New Web
             myWeb.Action = "DRADETOJobs"
             myWeb.ExtraArgs = "&SubAction=SwapBooking&OldBookingID=" & booking2ID & "&OldServiceID=" & service2ID & "&OldTripID=" & booking2_trip1ID & "&NewBookingID=" & booking1ID & "&NewServiceID=" & service1ID & "&NewTripID=" & booking1_trip1ID
@@ -360,7 +360,7 @@ Public Class frmDRADETOSwapBookings
 
         ' This mirrors the check above: a trip dropped on booking 2's first leg is moved from
         ' booking 1 to booking 2.
-        If booking2_dradeto1ID = "" And lv2Single.Items.Count = 1 Then
+        If booking2_dradeto1ID = "" And lv2Single.Items.Count = 1 And lv2Single.Enabled = True Then
             Dim myWeb As New Web
             myWeb.Action = "DRADETOJobs"
             myWeb.ExtraArgs = "&SubAction=SwapBooking&OldBookingID=" & booking1ID & "&OldServiceID=" & service1ID & "&OldTripID=" & booking1_trip1ID & "&NewBookingID=" & booking2ID & "&NewServiceID=" & service2ID & "&NewTripID=" & booking2_trip1ID
