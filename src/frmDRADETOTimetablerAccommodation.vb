@@ -68,6 +68,7 @@ Public Class frmDRADETOTimetablerAccommodation
         Dim found As Boolean
 
         'Validate entry
+        comAccommodation_Enter(comAccommodation, EventArgs.Empty)
         found = False
         For i = 0 To comAccommodation.AutoCompleteCustomSource.Count - 1
             ' This comparison is case-sensitive; the Enter handler restores the list's own casing
