@@ -89,13 +89,12 @@ Partial Public Class frmDRADETOWalkUp
         Dim allChildren As Integer = 0
 
         If txtAdults.Text <> "" Then
-            ' This relies on implicit String-to-Integer conversion, so non-numeric text throws
-            ' InvalidCastException. Empty boxes count as zero.
-            allAdults = txtAdults.Text
+            ' Text that does not parse as a whole number counts as zero, as do empty boxes.
+            Integer.TryParse(txtAdults.Text, allAdults)
         End If
 
         If txtChildren.Text <> "" Then
-            allChildren = txtChildren.Text
+            Integer.TryParse(txtChildren.Text, allChildren)
         End If
 
         Dim i As Integer = 0
