@@ -24,8 +24,9 @@ Public Class frmDRADETOWalkupSeats
         comInfants04.SelectedIndex = 0
         comInfants64.SelectedIndex = 0
         comChildren47.SelectedIndex = 0
-        ' The calling frmDRADETOWalkUp must be the active form when Load runs.
-        myForm = ActiveForm
+        ' The calling frmDRADETOWalkUp is the owner when one is given, else the open frmDRADETOWalkUp.
+        myForm = TryCast(Owner, frmDRADETOWalkUp)
+        If myForm Is Nothing Then myForm = Application.OpenForms.OfType(Of frmDRADETOWalkUp)().FirstOrDefault()
 
         infantCount = myForm.infantSeatCount
         childrenCount = myForm.childrenSeatCount
