@@ -356,7 +356,7 @@ Partial Class frmDWTATCJobs
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'frmDWTATCJobs
         '
