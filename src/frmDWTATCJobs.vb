@@ -104,6 +104,8 @@ Public Class frmDWTATCJobs
         If A.result = False Then
             MsgBox(A.serverMessage, MsgBoxStyle.Exclamation)
             A = Nothing
+            comCompany.SelectedIndex = 0
+            comDriver.SelectedIndex = 0
         Else
             Dim lines() As String = A.serverMessage.Split(vbLf)
             Dim column() As String    '//Single row array.
@@ -577,6 +579,9 @@ Public Class frmDWTATCJobs
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
     End Sub
 #End Region
 
