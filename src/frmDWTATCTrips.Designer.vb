@@ -732,7 +732,7 @@ Partial Class frmDWTATCTrips
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'frmDWTATCTrips
         '
