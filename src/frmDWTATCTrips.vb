@@ -903,6 +903,7 @@ Public Class frmDWTATCTrips
 
         ' Open the spreadsheet
         If oOffice.OpenSpreadsheet(bFile) = False Then Exit Sub
+        Try
 
         ' Set the margins, turn off print gridlines and set the width of the columns
         oOffice.PrintGridLines(False)
@@ -942,8 +943,10 @@ Public Class frmDWTATCTrips
             Next col
         Next row
 
-        ' Close the spreadsheet
-        oOffice.CloseSpreadsheet()
+        Finally
+            ' Close the spreadsheet
+            oOffice.CloseSpreadsheet()
+        End Try
         oOffice = Nothing
 
         ' Open the file if option set
@@ -962,6 +965,7 @@ Public Class frmDWTATCTrips
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, vbExclamation + vbOKOnly)
 
     End Sub
 
