@@ -509,7 +509,7 @@ Partial Class frmDWTContacts
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'thread
         '
