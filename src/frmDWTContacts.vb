@@ -807,8 +807,9 @@ Public Class frmDWTContacts
             ' which leaves row 2 blank under the header.
             headings = bits(row).Split("|")
             For column = 0 To headings.GetUpperBound(0)
-                ' Cells that IsNumeric accepts are written as numbers, and all others as text.
-                If IsNumeric(headings(column)) Then
+                ' Cells that IsNumeric accepts are written as numbers, except those with a leading
+                ' zero, which are written as text like all others.
+                If IsNumeric(headings(column)) AndAlso Not (headings(column).Length > 1 AndAlso headings(column).StartsWith("0") AndAlso Not headings(column).StartsWith("0.")) Then
                     xl.WriteValue(Excel.ValueTypes.xlsNumber, _
                                 Excel.CellFont.xlsFont0, _
                                 Excel.CellAlignment.xlsLeftAlign, _
