@@ -314,22 +314,22 @@ Public Class frmDWTEMVHourly
 		End If
 		' "Select One" is the no-filter value. Any "&" is sent as "|" because "&" separates the
 		' web arguments; for example, "A & B" is sent as "A | B".
-		If comSuburbanLine.Text <> "Select One" Then
+		If comSuburbanLine.Enabled = True AndAlso comSuburbanLine.Text <> "Select One" Then
 			webArgs &= "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
 		End If
-		If comTicketClass.Text <> "Select One" Then
+		If comTicketClass.Enabled = True AndAlso comTicketClass.Text <> "Select One" Then
 			webArgs &= "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
 		End If
-		If comPassengerType.Text <> "Select One" Then
+		If comPassengerType.Enabled = True AndAlso comPassengerType.Text <> "Select One" Then
 			webArgs &= "&PassengerType=" & comPassengerType.Text
 		End If
-		If comOriginStation.Text <> "Select One" Then
+		If comOriginStation.Enabled = True AndAlso comOriginStation.Text <> "Select One" Then
 			webArgs &= "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
 		End If
-		If comDestinationStation.Text <> "Select One" Then
+		If comDestinationStation.Enabled = True AndAlso comDestinationStation.Text <> "Select One" Then
 			webArgs &= "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
 		End If
-		If comTravelDirection.Text <> "Select One" Then
+		If comTravelDirection.Enabled = True AndAlso comTravelDirection.Text <> "Select One" Then
 			' Only the first letter is sent: "Airport to Station" gives "A" and "Station to
 			' Airport" gives "S".
 			webArgs &= "&TravelDirection=" & comTravelDirection.Text.Substring(0, 1)
@@ -423,6 +423,9 @@ Public Class frmDWTEMVHourly
 		cmdCancel.Enabled = True
 		Call frmMain.stopProgressBar()
 		Me.Cursor = Cursors.Default
+		If e.Error IsNot Nothing Then
+			Call MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+		End If
 
 	End Sub
 
