@@ -314,6 +314,7 @@ Public Class frmDWTEMVListing
         Dim oExcel As New Excel
 
         If oExcel.OpenSpreadsheet(data(2)) = False Then Exit Sub
+        Try
         oExcel.PrintGridLines(False)
 
         oExcel.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)
@@ -363,7 +364,9 @@ Public Class frmDWTEMVListing
 
         Next
 
-        oExcel.CloseSpreadsheet()
+        Finally
+            oExcel.CloseSpreadsheet()
+        End Try
         oExcel = Nothing
 
         ' This opens the saved file with whatever program Windows associates with .xls.
@@ -381,6 +384,8 @@ Public Class frmDWTEMVListing
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
 
     End Sub
 
