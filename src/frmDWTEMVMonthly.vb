@@ -136,7 +136,7 @@ Public Class frmDWTEMVMonthly
 
     Private Sub linkLastMonth_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLastMonth.LinkClicked
         If Today.Month = 1 Then
-            comStartMonth.SelectedIndex = 0
+            comStartMonth.SelectedIndex = 11
             udStartYear.Value = Today.Year - 1
         Else
             comStartMonth.SelectedIndex = Today.Month - 2
@@ -493,6 +493,7 @@ Public Class frmDWTEMVMonthly
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
 
     End Sub
 
