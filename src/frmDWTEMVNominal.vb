@@ -243,6 +243,9 @@ Public Class frmDWTEMVNominal
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
