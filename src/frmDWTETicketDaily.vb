@@ -74,6 +74,10 @@ Public Class frmDWTETicketDaily
         If web.result = False Then
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
             Exit Sub
         End If
 
@@ -357,16 +361,16 @@ Public Class frmDWTETicketDaily
         End If
 
         'Criteria
-        If comSuburbanLine.Text <> "Select One" Then extraArgs = extraArgs & "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
-        If comTicketClass.Text <> "Select One" Then extraArgs = extraArgs & "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
-        If comTicketType.Text <> "Select One" Then extraArgs = extraArgs & "&TicketType=" & comTicketType.Text
-        If comPassengerType.Text <> "Select One" Then extraArgs = extraArgs & "&PassengerType=" & comPassengerType.Text
-        If comOriginStation.Text <> "Select One" Then extraArgs = extraArgs & "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
-        If comDestinationStation.Text <> "Select One" Then extraArgs = extraArgs & "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
+        If comSuburbanLine.Enabled AndAlso comSuburbanLine.Text <> "Select One" Then extraArgs = extraArgs & "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
+        If comTicketClass.Enabled AndAlso comTicketClass.Text <> "Select One" Then extraArgs = extraArgs & "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
+        If comTicketType.Enabled AndAlso comTicketType.Text <> "Select One" Then extraArgs = extraArgs & "&TicketType=" & comTicketType.Text
+        If comPassengerType.Enabled AndAlso comPassengerType.Text <> "Select One" Then extraArgs = extraArgs & "&PassengerType=" & comPassengerType.Text
+        If comOriginStation.Enabled AndAlso comOriginStation.Text <> "Select One" Then extraArgs = extraArgs & "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
+        If comDestinationStation.Enabled AndAlso comDestinationStation.Text <> "Select One" Then extraArgs = extraArgs & "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
 
         ' The code follows the item order of comTravelDirection: 1 is "Airport to Station" (A) and
         ' 2 is "Station to Airport" (C). Index 0 sends no filter.
-        Select Case comTravelDirection.SelectedIndex
+        Select Case If(comTravelDirection.Enabled, comTravelDirection.SelectedIndex, 0)
             Case 1
                 extraArgs = extraArgs & "&TravelDirection=A"
             Case 2
@@ -480,6 +484,7 @@ Public Class frmDWTETicketDaily
     ''' </summary>
     Private Sub thread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles thread.RunWorkerCompleted
         'Reset the form
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
         cmdOK.Enabled = True
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
@@ -506,8 +511,8 @@ Public Class frmDWTETicketDaily
 
     ''' <summary>
     ''' Grouping by a field disables the filter on that field and on some related ones. These
-    ''' enabled states are not reflected in cmdOK_Click, which still reads the text of disabled
-    ''' combos.
+    ''' enabled states are reflected in cmdOK_Click, which skips the filter of any disabled
+    ''' combo.
     ''' </summary>
     Private Sub rbSuburbanLine_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSuburbanLine.CheckedChanged
         'Set the controls
