@@ -593,6 +593,10 @@ Public Class frmDWTETicketMonthly
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
 
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, vbExclamation)
+        End If
+
     End Sub
 
     ''' <summary>
