@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports System.Threading
+Imports System.Text.RegularExpressions
 
 Public Class frmDWTGoListing
 
@@ -364,9 +365,9 @@ Public Class frmDWTGoListing
             For y = 0 To headers.GetUpperBound(0) Step 1
 
                 'if the col is numeric than add it to the spreadsheet in a numeric format
-                If IsNumeric(headers(y)) = True Then
-                    ' Any field IsNumeric accepts is written as a number, including digit-only
-                    ' identifiers.
+                If IsNumeric(headers(y)) = True AndAlso Not Regex.IsMatch(headers(y), "^\d{16,}$") Then
+                    ' Fields IsNumeric accepts are written as numbers, except digit-only
+                    ' identifiers of 16 or more digits, which are kept as text.
                     excel.WriteValue(Excel.ValueTypes.xlsNumber, Excel.CellFont.xlsFont0, Excel.CellAlignment.xlsLeftAlign, Excel.CellHiddenLocked.xlsNormal, x + 3, y + 1, headers(y))
                 Else
                     'just add the text
