@@ -376,7 +376,7 @@ Partial Class frmDWTGreenTickets
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'frmDWTGreenTickets
         '
