@@ -35,6 +35,7 @@ Public Class frmDWTGreenTickets
         If web.result = False Then
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            comStaff.SelectedIndex = 0
 
             Exit Sub
         End If
@@ -178,9 +179,8 @@ Public Class frmDWTGreenTickets
 
         If txtStartTicket.Text <> "" And txtEndTicket.Text <> "" Then
             ' Tickets are only compared when both are given. Either one alone is sent as an
-            ' open-ended bound. CInt throws OverflowException above 2147483647, which ten digits
-            ' can exceed.
-            If CInt(txtStartTicket.Text) > CInt(txtEndTicket.Text) Then
+            ' open-ended bound. CDec is used because ten digits can exceed the Integer range.
+            If CDec(txtStartTicket.Text) > CDec(txtEndTicket.Text) Then
                 MsgBox("The start ticket number is higher than the end ticket number!", MsgBoxStyle.Exclamation)
                 txtStartTicket.Focus()
                 Exit Sub
