@@ -101,11 +101,17 @@ Public Class frmDWTQRDaily
         server.ExtraArgs = "&SubAction=LoadDWT"
         server.ConnectToWebServer()
         ' On failure, this returns before the SelectedIndex lines at the end, so the six
-        ' server-filled boxes keep no selection.
+        ' server-filled boxes are given their "Select One" selection here first.
         If server.result = False Then
             ' A problem occurred (server or connection problem)
             MsgBox(server.serverMessage, MsgBoxStyle.Exclamation)
             server = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
+            comSellingStation.SelectedIndex = 0
+            comStaff.SelectedIndex = 0
             Exit Sub
         End If
         ' The response must hold at least four lines. output(1) to output(3) are read without a
@@ -467,38 +473,38 @@ Public Class frmDWTQRDaily
             columns &= "|GST on Jalnonia Fare Component"
         End If
 
-        ' Add the selected criteria to the URL
-        If Not comSuburbanLine.Text = "Select One" Then
+        ' Add the selected criteria to the URL. A box that the grouping has disabled sends no filter.
+        If comSuburbanLine.Enabled AndAlso Not comSuburbanLine.Text = "Select One" Then
             ' An & inside a name would start a new query argument, so it is sent as |. The same
             ' applies to the other free-text station, line, class and staff values.
             url &= "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
         End If
-        If Not comTicketClass.Text = "Select One" Then
+        If comTicketClass.Enabled AndAlso Not comTicketClass.Text = "Select One" Then
             url &= "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
         End If
-        If Not comTicketType.Text = "Select One" Then
+        If comTicketType.Enabled AndAlso Not comTicketType.Text = "Select One" Then
             url &= "&TicketType=" & comTicketType.Text
         End If
-        If Not comPassengerType.Text = "Select One" Then
+        If comPassengerType.Enabled AndAlso Not comPassengerType.Text = "Select One" Then
             url &= "&PassengerType=" & comPassengerType.Text
         End If
-        If Not comOriginStation.Text = "Select One" Then
+        If comOriginStation.Enabled AndAlso Not comOriginStation.Text = "Select One" Then
             url &= "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
         End If
-        If Not comDestinationStation.Text = "Select One" Then
+        If comDestinationStation.Enabled AndAlso Not comDestinationStation.Text = "Select One" Then
             url &= "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
         End If
-        If Not comSellingStation.Text = "Select One" Then
+        If comSellingStation.Enabled AndAlso Not comSellingStation.Text = "Select One" Then
             url &= "&SellingStation=" & comSellingStation.Text.Replace("&", "|")
         End If
-        If Not comTravelDirection.Text = "Select One" Then
+        If comTravelDirection.Enabled AndAlso Not comTravelDirection.Text = "Select One" Then
             ' Only the first letter of the direction is sent, "A" or "S" for the two fixed items.
             url &= "&TravelDirection=" & comTravelDirection.Text.Substring(0, 1)
         End If
-        If Not comMachineType.Text = "Select One" Then
+        If comMachineType.Enabled AndAlso Not comMachineType.Text = "Select One" Then
             url &= "&MachineType=" & comMachineType.Text
         End If
-        If Not comSalePoint.Text = "Select One" Then
+        If comSalePoint.Enabled AndAlso Not comSalePoint.Text = "Select One" Then
             url &= "&SalePoint=" & comSalePoint.Text
         End If
         If Not comStaff.Text = "Select One" Then
@@ -690,6 +696,9 @@ Public Class frmDWTQRDaily
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
     End Sub
 
     Private Sub rbNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNone.CheckedChanged
@@ -877,9 +886,9 @@ Public Class frmDWTQRDaily
             comMachineType.Enabled = True
             comSalePoint.Enabled = True
             comPassengerType.Enabled = True
-            ' The box is reset to "Select One" before it is disabled. cmdOK reads Text even from
-            ' disabled boxes, so this keeps a staff filter from being sent while grouping by
-            ' staff.
+            ' The box is reset to "Select One" before it is disabled. cmdOK reads the staff box's
+            ' Text even when it is disabled, so this keeps a staff filter from being sent while
+            ' grouping by staff.
             comStaff.SelectedIndex = 0
             comStaff.Enabled = False
         End If
