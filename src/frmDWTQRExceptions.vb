@@ -461,6 +461,11 @@ Public Class frmDWTQRExceptions
 
         ' Enable form controls
         Cursor = Cursors.Default
+
+        ' Report any error raised while saving
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
