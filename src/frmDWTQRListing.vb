@@ -50,6 +50,13 @@ Public Class frmDWTQRListing
 
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            Me.comSuburbanLine.SelectedIndex = 0
+            Me.comTicketClass.SelectedIndex = 0
+            Me.comOriginStation.SelectedIndex = 0
+            Me.comDestinationStation.SelectedIndex = 0
+            Me.comSellingStation.SelectedIndex = 0
+            Me.comTicketPrice.SelectedIndex = 0
+            Me.comStaff.SelectedIndex = 0
 
         Else
 
@@ -412,6 +419,7 @@ Public Class frmDWTQRListing
         Me.cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
 
     End Sub
 
