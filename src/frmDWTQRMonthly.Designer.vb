@@ -95,7 +95,7 @@ Partial Class frmDWTQRMonthly
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'cmdCancel
         '
