@@ -628,6 +628,9 @@ Public Class frmDWTQRMonthly
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
     End Sub
     Private Sub rbNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNone.CheckedChanged
         ' Each grouping handler acts only when its own button becomes checked. The event from the
