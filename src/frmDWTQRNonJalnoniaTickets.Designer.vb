@@ -62,7 +62,7 @@ Partial Class frmDWTQRNonJalnoniaTickets
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'GroupBox6
         '
