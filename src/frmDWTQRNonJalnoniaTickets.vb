@@ -363,10 +363,10 @@ Public Class frmDWTQRNonJalnoniaTickets
         Dim i As Integer, k As Integer
         Dim heading() As String = settings(1).Split("|")
         Dim myExcel As New Excel
-        ' If the file cannot be opened, the worker ends without a message. The completed handler
-        ' still resets the form.
+        ' If the file cannot be opened, the worker ends with this error, which the completed
+        ' handler shows after it resets the form.
         If Not myExcel.OpenSpreadsheet(settings(2)) Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         End If
 
         myExcel.PrintGridLines(False)
@@ -419,6 +419,10 @@ Public Class frmDWTQRNonJalnoniaTickets
 
         ' Show default cursor
         Cursor = Cursors.Default
+
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
