@@ -139,7 +139,7 @@ Partial Class frmDWTReservationsDonations
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'frmDWTReservationsDonations
         '
