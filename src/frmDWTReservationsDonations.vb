@@ -218,6 +218,10 @@ Public Class frmDWTReservationsDonations
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
 
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
+
     End Sub
 
 End Class
