@@ -151,8 +151,8 @@ Public Class frmDWTReservationsItemised
         comSort2.Items.Add("Select One")
         comSort1.Items.Add("Reservation Number")
         comSort2.Items.Add("Reservation Number")
-        comSort1.Items.Add("Travel Agent")
-        comSort2.Items.Add("Travel Agent")
+        comSort1.Items.Add("Travel Agent / Affiliate")
+        comSort2.Items.Add("Travel Agent / Affiliate")
         comSort1.Items.Add("Product Type")
         comSort2.Items.Add("Product Type")
         comSort1.Items.Add("Voucher Number")
@@ -1435,6 +1435,7 @@ Public Class frmDWTReservationsItemised
         ' Pairs with startProgressBar in cmdOK_Click.
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
 
     End Sub
 
