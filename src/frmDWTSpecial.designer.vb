@@ -39,7 +39,7 @@ Partial Class frmDWTSpecial
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'cmdCancel
         '
