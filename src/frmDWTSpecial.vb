@@ -268,6 +268,7 @@ Public Class frmDWTSpecial
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
 
     End Sub
 End Class
