@@ -309,6 +309,9 @@ Public Class frmDWTTBTickets
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
 
+        'report any error raised while the report was being built
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, vbExclamation)
+
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
