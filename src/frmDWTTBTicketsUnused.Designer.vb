@@ -31,7 +31,7 @@ Partial Class frmDWTTBTicketsUnused
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'cmdCancel
         '
