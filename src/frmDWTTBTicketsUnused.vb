@@ -63,7 +63,7 @@ Public Class frmDWTTBTicketsUnused
         Dim filterText As String = "&SubAction=UnusedTickets"
         ' The reply's customer names may contain "&", which would split the query string, so it is
         ' sent as "|" instead. Leaving "Select One" sends no customer and exports every customer.
-        If comCustomer.Text <> "Select One" Then filterText &= "&Customer=" & comCustomer.Text.Replace("&", "|")
+        If comCustomer.Text <> "Select One" Then filterText &= "&Customer=" & Uri.EscapeDataString(comCustomer.Text.Replace("&", "|"))
 
         Dim titles As String = "Customer|Sale ID|Ticket ID"
 
@@ -154,6 +154,7 @@ thread_DoWorkEnd:
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
 
     End Sub
 
