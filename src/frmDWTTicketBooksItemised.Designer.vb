@@ -675,7 +675,7 @@ Partial Class frmDWTTicketBooksItemised
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'frmDWTTicketBooksItemised
         '
