@@ -179,6 +179,12 @@ Public Class frmDWTTicketBooksItemised
         If webConnection.result = False Then
             MsgBox(webConnection.serverMessage, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             webConnection = Nothing
+            Me.comSellerName.SelectedIndex = Me.comSellerName.Items.IndexOf("Select One")
+            Me.comContactName.SelectedIndex = Me.comContactName.Items.IndexOf("Select One")
+            Me.comSuburb.SelectedIndex = Me.comSuburb.Items.IndexOf("Select One")
+            Me.comState.SelectedIndex = Me.comState.Items.IndexOf("Select One")
+            Me.comCountry.SelectedIndex = Me.comCountry.Items.IndexOf("Select One")
+            Me.comCategory.SelectedIndex = Me.comCategory.Items.IndexOf("Select One")
             Return
         End If
 
@@ -970,6 +976,9 @@ Public Class frmDWTTicketBooksItemised
         Me.cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+        End If
     End Sub
 
     ''' <summary>
