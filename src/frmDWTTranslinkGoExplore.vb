@@ -309,6 +309,9 @@ Public Class frmDWTTranslinkGoExplore
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+        End If
 
     End Sub
 
