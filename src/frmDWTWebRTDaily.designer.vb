@@ -44,7 +44,7 @@ Partial Class frmDWTWebRTDaily
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'cmdCancel
         '
