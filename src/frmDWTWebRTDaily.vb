@@ -313,6 +313,9 @@ Public Class frmDWTWebRTDaily
 
         'reset the cursor
         Me.Cursor = Cursors.Default
+
+        'show any error raised whilst the report ran
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
     End Sub
 
 End Class
