@@ -352,6 +352,8 @@ Public Class frmDWTWebRTMonthly
 
         Cursor = Cursors.Default
 
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+
     End Sub
 
 End Class
