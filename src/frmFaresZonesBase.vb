@@ -64,7 +64,7 @@ Public Class frmFaresZonesBase
         Dim zoneID As String = tv.SelectedNode.Tag
         Dim hWeb As New Web
         hWeb.Action = "QRStations"
-        hWeb.ExtraArgs = "&QRAction=RenameZone&Zone=" & zoneID & "&ZoneName=" & e.Label
+        hWeb.ExtraArgs = "&QRAction=RenameZone&Zone=" & zoneID & "&ZoneName=" & Uri.EscapeDataString(e.Label)
         hWeb.ConnectToWebServer()
         If hWeb.result = False Then
             MsgBox(hWeb.serverMessage, MsgBoxStyle.Exclamation)
@@ -221,10 +221,11 @@ Public Class frmFaresZonesBase
     ''' Called by other forms after they delete a zone, so this tree stays in step.
     ''' </summary>
     Public Sub remoteDeleteZone(ByVal zoneID As String, ByVal zoneName As String)
-        Dim f As Integer
+        Dim f As Integer = -1
         For a As Integer = 0 To tv.Nodes(0).Nodes.Count - 1
             If tv.Nodes(0).Nodes(a).Tag = zoneID Then f = a : Exit For
         Next a
+        If f < 0 Then Exit Sub
         ' The fare list is cleared only if it was showing the deleted zone.
         If Not tv.SelectedNode Is Nothing AndAlso tv.SelectedNode.Tag = zoneID Then lv.Items.Clear()
         tv.Nodes(0).Nodes(f).Remove()
