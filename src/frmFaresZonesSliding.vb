@@ -68,7 +68,7 @@ Public Class frmFaresZonesSliding
         Dim zoneID As String = tv.SelectedNode.Tag
         Dim wb As Web = New Web()
         wb.Action = "QRStations"
-        wb.ExtraArgs = "&QRAction=RenameZone&Zone=" & zoneID & "&ZoneName=" & e.Label
+        wb.ExtraArgs = "&QRAction=RenameZone&Zone=" & zoneID & "&ZoneName=" & Uri.EscapeDataString(e.Label)
         wb.ConnectToWebServer()
         If wb.result = False Then
             MsgBox(wb.serverMessage, vbExclamation)
@@ -205,7 +205,6 @@ Public Class frmFaresZonesSliding
                 If TypeOf (My.Application.OpenForms.Item(i)) Is frmFaresStations Then
                     Dim fs As frmFaresStations = My.Application.OpenForms.Item(i)
                     fs.remoteDeleteZone(zoneID, zoneName)
-                    Exit For
                 End If
                 If TypeOf (My.Application.OpenForms.Item(i)) Is frmFaresZonesBase Then
                     Dim fz As frmFaresZonesBase = My.Application.OpenForms.Item(i)
@@ -550,7 +549,12 @@ Public Class frmFaresZonesSliding
         End If
 
         ' This expects text data. The first field names the source form.
-        cont = CType(e.Data.GetData(DataFormats.Text), String).Split(Chr(124))
+        Dim dropText As String = CType(e.Data.GetData(DataFormats.Text), String)
+        If dropText Is Nothing Then
+            e.Effect = DragDropEffects.None
+            Exit Sub
+        End If
+        cont = dropText.Split(Chr(124))
         'Make sure the information came from frmContactSearch (header = ContactSearch)
 
         If cont(0) <> "ContactSearch" And cont(0) <> "Buckets" Then
