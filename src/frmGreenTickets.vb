@@ -77,13 +77,14 @@ Public Class frmGreenTickets
     Private Sub processTicket()
 
         ' Holds off the one-minute refresh while the dialog is open, so the list and its selection
-        ' stay put under it. At one tick a second, -500 gives 560 seconds before a reload. Cancel
-        ' restores the count to 0.
+        ' stay put under it. At one tick a second, -500 gives 560 seconds before a reload. The
+        ' count is back to 0 once the dialog closes.
         secondCount = -500
         If frmGreenTicketsAdd.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             secondCount = 0
             Exit Sub
         End If
+        secondCount = 0
 
         Dim ticketNumber As String = Me.lv.SelectedItems(0).Text
         Dim groupID As String = Me.lv.SelectedItems(0).Tag
@@ -169,8 +170,8 @@ Public Class frmGreenTickets
                               "&TicketNumber=" & ticketNumber & _
                               "&GroupID=" & groupID & _
                               "&TicketType=" & ticketType & _
-                              "&OCNumber=" & OCNumber & _
-                              "&Comments=" & comments & _
+                              "&OCNumber=" & Uri.EscapeDataString(OCNumber) & _
+                              "&Comments=" & Uri.EscapeDataString(comments) & _
                               "&NoTickets=" & noTickets & _
                               "&BrokenJourney=" & brokenJourney & _
                               "&BookOf10=" & bookOf10
