@@ -28,6 +28,8 @@ Public Class frmGreenTicketsAdd
         If frmGreenTickets.comTicketType.SelectedIndex = 0 Or frmGreenTickets.comTicketType.SelectedIndex = 1 Then
             rbBookof10.Enabled = True
         Else
+            rbBookof10.Checked = False
+            rbNormal.Checked = True
             rbBookof10.Enabled = False
         End If
 
