@@ -82,6 +82,7 @@ Public Class frmLogin
     txtUserName.Enabled = state
     txtPassword.Enabled = state
     txtWebServer.Enabled = state
+    chkTestDatabase.Enabled = state
 
 
     Label2.Visible = Not state
@@ -129,7 +130,7 @@ Public Class frmLogin
     args = e.Argument
     returnArgs = New String(1) {}
 
-    URL = args(2) & "/tabs9.0/start.php?Action=Login&UserName=" & args(0) & "&Password=" & args(1)
+    URL = args(2) & "/tabs9.0/start.php?Action=Login&UserName=" & Uri.EscapeDataString(args(0)) & "&Password=" & Uri.EscapeDataString(args(1))
     If Not args(3) = "" Then
       URL &= "&Training=Yes"
     End If
@@ -151,11 +152,14 @@ Public Class frmLogin
       Exit Sub
     End Try
 
-    strResponse = response.GetResponseStream()
-    sr = New StreamReader(strResponse, System.Text.Encoding.ASCII)
-    status = sr.ReadLine
-    serverMessage = sr.ReadToEnd
-    response.Close()
+    Try
+      strResponse = response.GetResponseStream()
+      sr = New StreamReader(strResponse, System.Text.Encoding.ASCII)
+      status = sr.ReadLine
+      serverMessage = sr.ReadToEnd
+    Finally
+      response.Close()
+    End Try
     sr = Nothing
     returnArgs(0) = status
     returnArgs(1) = serverMessage
@@ -167,6 +171,13 @@ Public Class frmLogin
     Dim returnArgs() As String
     Dim validData As Boolean
     Dim webAccess As Web
+
+    If e.Error IsNot Nothing Then
+      ghostButtons(True)
+      MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+      Me.Cursor = Cursors.Default
+      Exit Sub
+    End If
 
     returnArgs = e.Result
     ' Test to see if we could connect to the TABS Web server
