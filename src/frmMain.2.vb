@@ -107,6 +107,7 @@ Partial Public Class frmMain
             ' tbFinance.Visible, so a basic-level session also stores the finance toolbar as
             ' hidden for the next start.
             mnuTBFinance.Checked = False
+            tbMenuFinance.Checked = False
             mnuTBFinance.Visible = False
             tbFinance.Visible = False
             mnuQRStations.Visible = False
