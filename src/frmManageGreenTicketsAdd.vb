@@ -50,15 +50,24 @@ Public Class frmManageGreenTicketsAdd
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
-        ' Both blank checks must run before the CInt comparison below, which cannot convert an
-        ' empty string.
+        Dim startTicket As Long
+        Dim endTicket As Long
+
+        ' Both blank checks run before the number checks below, so an empty box gets its own
+        ' message.
         If txtStartTicket.Text = "" Then
             MsgBox("A start ticket number has not been entered!", MsgBoxStyle.Exclamation)
             txtStartTicket.Focus()
         ElseIf txtEndTicket.Text = "" Then
             MsgBox("An end ticket number has not been entered!", MsgBoxStyle.Exclamation)
             txtEndTicket.Focus()
-        ElseIf CInt(txtStartTicket.Text) >= CInt(txtEndTicket.Text) Then
+        ElseIf Not Long.TryParse(txtStartTicket.Text, startTicket) Then
+            MsgBox("The start ticket number is not valid!", MsgBoxStyle.Exclamation)
+            txtStartTicket.Focus()
+        ElseIf Not Long.TryParse(txtEndTicket.Text, endTicket) Then
+            MsgBox("The end ticket number is not valid!", MsgBoxStyle.Exclamation)
+            txtEndTicket.Focus()
+        ElseIf startTicket >= endTicket Then
             ' Equal numbers also land here, so an accepted range always spans at least two
             ' tickets.
             MsgBox("The start ticket number is higher than the end ticket number!", MsgBoxStyle.Exclamation)
