@@ -46,7 +46,7 @@ Public Class frmManageSuburbsAdd
         Dim web As New Web
         web.Action = "Suburbs"
         ' Example: name "Foo" in zone "3" gives "&SuburbAction=Add&Suburb=Foo&Zone=3".
-        web.ExtraArgs = "&SuburbAction=Add&Suburb=" & args(0) & "&Zone=" & args(1)
+        web.ExtraArgs = "&SuburbAction=Add&Suburb=" & Uri.EscapeDataString(args(0)) & "&Zone=" & args(1)
         web.ConnectToWebServer()
 
         e.Result = web
