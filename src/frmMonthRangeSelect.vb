@@ -21,9 +21,9 @@ Public Class frmMonthRangeSelect
             Exit Sub
          End If
       End If
-      ' The year boxes allow up to 2100, so this check alone caps the end year at 2025.
-      If udStartYear.Value < 2001 Or udEndYear.Value > 2025 Then
-         MsgBox("Year values must be in the range 2001-2025!", MsgBoxStyle.Exclamation)
+      ' The year boxes allow up to 2100, and this check matches that range.
+      If udStartYear.Value < 2001 Or udEndYear.Value > 2100 Then
+         MsgBox("Year values must be in the range 2001-2100!", MsgBoxStyle.Exclamation)
          Exit Sub
       End If
 
