@@ -185,6 +185,8 @@ Partial Public Class frmMonthlySummary
 
         Dim perDayVirginFare As Double = virginTransferFare / daysInMonth
 
+        Dim anyPredicted As Boolean = False
+
         ' Gather data about last month and walkup activity
 
         currentDate = startDate
@@ -299,6 +301,7 @@ Partial Public Class frmMonthlySummary
 
                 ' When last month's maximum does not exceed its minimum, an estimated row gets
                 ' only its day and date and adds nothing to any total.
+                anyPredicted = True
                 dateLine.ForeColor = Color.DarkGray
                 dateLine.Font = tripsTextFont
 
@@ -311,7 +314,7 @@ Partial Public Class frmMonthlySummary
                     ' Places the day within last month's range as 0 to 100 percent. A figure below
                     ' the minimum gives a negative percentage, so the day gets fewer trips than
                     ' the baseline.
-                    Dim differencePercentage As Double = (lastMonthFigures(x) - lastMonthMinimum) / unitDifference * 100
+                    Dim differencePercentage As Double = (If(lastMonthFigures(x) = 0, avgLastMonth, lastMonthFigures(x)) - lastMonthMinimum) / unitDifference * 100
                     Dim differenceCorrection As Double = 0
 
                     ' The estimate runs linearly from the baseline up to the baseline plus the
@@ -387,9 +390,9 @@ Partial Public Class frmMonthlySummary
 
         dateLine = lvTransfers.Items.Add("Total")
         ' Make all text in the total line bold italic if any day was predicted
-        If totalrentTrips = daysInMonth Then
-            ' Plain bold only when every day had a nonzero walkupInBoundCBDAFare, which is the
-            ' first-pass test, not the trips test that decides which rows are estimated.
+        If Not anyPredicted Then
+            ' Plain bold only when no row was estimated by the trips test that decides which
+            ' rows are estimated.
             dateLine.Font = dayTextFont
         Else
             dateLine.Font = bothTextFont
@@ -459,6 +462,8 @@ Partial Public Class frmMonthlySummary
         Dim unitDifference As Double = 0
 
         Dim perDayVirginFare As Double = virginTransferFare / daysInMonth
+
+        Dim anyPredicted As Boolean = False
 
         ' Gather data about last year and walkup activity
 
@@ -560,6 +565,7 @@ Partial Public Class frmMonthlySummary
 
             Else    ' Must be a walkup so calculate the predicted value
 
+                anyPredicted = True
                 dateLine.ForeColor = Color.DarkGray
                 dateLine.Font = tripsTextFont
 
@@ -571,7 +577,7 @@ Partial Public Class frmMonthlySummary
 
                     ' lastYearFigures is read by day offset from startDate, so it must be aligned
                     ' to this month's days.
-                    Dim differencePercentage As Double = (lastYearFigures(x) - lastYearMinimum) / unitDifference * 100
+                    Dim differencePercentage As Double = (If(lastYearFigures(x) = 0, avgLastMonth, lastYearFigures(x)) - lastYearMinimum) / unitDifference * 100
                     Dim differenceCorrection As Double = 0
 
                     qantasPredictedTripDayShiftCorrection = qantasPredictedFareTotal + (((differencePercentage * qantasPredictedTripDayShift) / 100))
@@ -638,7 +644,7 @@ Partial Public Class frmMonthlySummary
 
         dateLine = lvTransfers.Items.Add("Total")
         ' Make all text in the total line bold italic if any day was predicted
-        If totalrentTrips = daysInMonth Then
+        If Not anyPredicted Then
             dateLine.Font = dayTextFont
         Else
             dateLine.Font = bothTextFont
