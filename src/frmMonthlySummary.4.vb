@@ -32,10 +32,10 @@ Partial Public Class frmMonthlySummary
 
         'get each date for this month
         Dim dateCheck As Date = startDate
-        ' In a custom format string "/" is replaced by the current culture's date separator, so
-        ' "dd/MM/yyyy" gives "01/03/2024" only where that separator is "/". The server has to
+        ' The invariant culture keeps "/" as the separator whatever the regional settings, so
+        ' "dd/MM/yyyy" always gives "01/03/2024". The server has to
         ' parse the same text.
-        Dim parameterDateThisMonth As String = dateCheck.ToString("dd/MM/yyyy")
+        Dim parameterDateThisMonth As String = dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         Dim delimiter As String = "|"
         Dim dateCounter As Integer = 0
 
@@ -43,7 +43,7 @@ Partial Public Class frmMonthlySummary
         ' every day. For example, February 2024 sends 29 dates, 01/02/2024 to 29/02/2024.
         For dateCounter = 1 To daysInMonth - 1
             dateCheck = dateCheck.AddDays(1)
-            parameterDateThisMonth = parameterDateThisMonth & delimiter & dateCheck.ToString("dd/MM/yyyy")
+            parameterDateThisMonth = parameterDateThisMonth & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         Next
 
         Dim webAction As String = "MonthlySummaryQR"
@@ -67,13 +67,13 @@ Partial Public Class frmMonthlySummary
         ' Going back 35 days (five whole weeks) keeps the weekday of the 1st, so day n of this
         ' month lines up with the same weekday last month. For example, Friday 1 March 2024 gives
         ' Friday 26 January 2024. The list length is this month's daysInMonth, not last month's.
-        Dim parameterDateLastMonth As String = dateCheck.ToString("dd/MM/yyyy")
+        Dim parameterDateLastMonth As String = dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         'add each subsequent date
         For dateCounter = 1 To daysInMonth - 1
             dateCheck = dateCheck.AddDays(1)
             'add to parameter
-            parameterDateLastMonth = parameterDateLastMonth & delimiter & dateCheck.ToString("dd/MM/yyyy")
+            parameterDateLastMonth = parameterDateLastMonth & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         Next
 
         'get each LAST YEAR date
@@ -81,13 +81,13 @@ Partial Public Class frmMonthlySummary
         ' Going back 364 days (52 whole weeks) keeps the weekday too, so the start date drifts a
         ' day or two from the calendar date. For example, 1 June 2025 gives 2 June 2024, and 1
         ' March 2024 gives 3 March 2023.
-        Dim parameterDateLastYear As String = dateCheck.ToString("dd/MM/yyyy")
+        Dim parameterDateLastYear As String = dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         'add each subsequent date
         For dateCounter = 1 To daysInMonth - 1
             dateCheck = dateCheck.AddDays(1)
             'add to parameter
-            parameterDateLastYear = parameterDateLastYear & delimiter & dateCheck.ToString("dd/MM/yyyy")
+            parameterDateLastYear = parameterDateLastYear & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         Next
 
         'get each YEAR ON YEAR date
@@ -97,24 +97,24 @@ Partial Public Class frmMonthlySummary
         ' previous five years. For example, March 2024 sends
         ' 01/03/2023|01/03/2022|01/03/2021|01/03/2020|01/03/2019. These line up with the five
         ' previousActuals values read from field 3.
-        Dim parameterDateYearOnYear As String = dateCheck.ToString("dd/MM/yyyy")
+        Dim parameterDateYearOnYear As String = dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         dateCheck = dateCheck.AddYears(-1)
         'add to parameter
-        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy")
+        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         dateCheck = dateCheck.AddYears(-1)
         'add to parameter
-        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy")
+        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         dateCheck = dateCheck.AddYears(-1)
         'add to parameter
-        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy")
+        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
 
         dateCheck = dateCheck.AddYears(-1)
         'add to parameter
-        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy")
+        parameterDateYearOnYear = parameterDateYearOnYear & delimiter & dateCheck.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
 
         Dim myWebserver As Web
