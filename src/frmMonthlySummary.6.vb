@@ -172,7 +172,11 @@ Partial Public Class frmMonthlySummary
         labTotalSales.Text = grandTotal.ToString("#,###,##0")
         labFlyerSales.Text = grandFlyerTotal.ToString("#,###,##0")
         labGrandTarget.Text = targetTotal.ToString("#,###,##0")
-        labGrandPercentage.Text = ((grandFlyerTotal - targetTotal) / targetTotal * 100).ToString("0.00") & " %"
+        If targetTotal <> 0 Then
+            labGrandPercentage.Text = ((grandFlyerTotal - targetTotal) / targetTotal * 100).ToString("0.00") & " %"
+        Else
+            labGrandPercentage.Text = "0.00 %"
+        End If
         labGrandDifference.Text = (grandFlyerTotal - targetTotal).ToString("#,###,##0")
 
         ' A zero prior-year figure shows "0 %" instead of dividing by zero.
@@ -243,17 +247,23 @@ Partial Public Class frmMonthlySummary
         ' Gold Coast pass sales are split by trip share. tourMinus takes the walkup share of GC
         ' and AC trips and tourMinusGC the offline remainder, e.g. gcpSales 1000 with 300 walkup
         ' and 100 offline trips gives 750 and 250.
-        tourMinus = gcpSales * (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips) / (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips + totalOfflineGCTrips + totalOfflineACTrips)
+        If (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips + totalOfflineGCTrips + totalOfflineACTrips) <> 0 Then
+            tourMinus = gcpSales * (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips) / (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips + totalOfflineGCTrips + totalOfflineACTrips)
+        End If
         tourMinusGC = gcpSales - tourMinus
 
         ' The walkup share is split again by route. tourMinusACGC takes the GC portion and
         ' tourMinusCBD the AC portion, e.g. 750 with 200 GC and 100 AC trips gives 500 and 250.
-        tourMinusACGC = tourMinus * (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips) / (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips)
+        If (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips) <> 0 Then
+            tourMinusACGC = tourMinus * (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips) / (totalWalkupInBoundGCTrips + totalWalkupOutBoundGCTrips + totalWalkupACTrips)
+        End If
         tourMinusCBD = tourMinus - tourMinusACGC
 
         ' The offline share is split the same way. tourMinusAC takes the offline GC portion and
         ' tourMinusACCBD the offline AC portion, so the four pieces always add back to gcpSales.
-        tourMinusAC = tourMinusGC * totalOfflineGCTrips / (totalOfflineGCTrips + totalOfflineACTrips)
+        If (totalOfflineGCTrips + totalOfflineACTrips) <> 0 Then
+            tourMinusAC = tourMinusGC * totalOfflineGCTrips / (totalOfflineGCTrips + totalOfflineACTrips)
+        End If
         tourMinusACCBD = tourMinusGC - tourMinusAC
 
 
