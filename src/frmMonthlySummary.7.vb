@@ -241,7 +241,9 @@ Partial Public Class frmMonthlySummary
 		gh.DrawString(thisMonthCount, fontText, Brushes.Black, 372, y - 8)
 
 		' draw into picture box
+		Dim oldImage As Image = pbGraph.Image
 		pbGraph.Image = img
+		If oldImage IsNot Nothing Then oldImage.Dispose()
 
 		' The bitmap is not disposed here because the picture box now displays it.
 		gh.Dispose()
@@ -287,10 +289,10 @@ Partial Public Class frmMonthlySummary
 		End Select
 
 		' add totals from transfers - to include Tour East CBD and Tour East GC
-		If tourEastCBD <> 0 Then
+		If tourEastCBD <> 0 Or tourEastGoldCoast <> 0 Then
 			' The last two rows of lvTransfers are treated as total rows, so the list needs at
-			' least two rows with six sub-items each. Only a non-zero CBD fare triggers this
-			' block; a Gold Coast amount on its own is not added.
+			' least two rows with six sub-items each. A non-zero CBD or Gold Coast fare triggers
+			' this block.
 			Dim rowCount As Integer = lvTransfers.Items.Count
 			' Columns 4 and 5 are replaced by the Tour East trips and fare. Columns 2 and 3 are
 			' increased by the same amounts below.
