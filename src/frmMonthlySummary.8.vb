@@ -402,7 +402,7 @@ Partial Public Class frmMonthlySummary
             itmx3 = lvOfflineTrips.Items.Add(dayOfWeek)
             itmx3.SubItems.Add(dateNumber)
 
-            If walkupInBoundCBDAFare(day) > 0 Then
+            If walkupInBoundCBDAFare(day) <> 0 Then
 
                 ' The daily sales total covers all eleven fare columns, including the AC fare,
                 ' nominal fare and tourist fare. The sub-items after it follow the same order as
