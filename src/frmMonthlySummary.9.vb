@@ -186,11 +186,13 @@ Partial Public Class frmMonthlySummary
         Dim averageVirginTemp As Double = 0
         Dim averageInternationalTemp As Double = 0
         Dim averageCounterTemp As Double = 0
+        Dim averageJetStarTemp As Double = 0
         Dim averageDomesticAdjusted As Double = 0
         Dim averageQantasAdjusted As Double = 0
         Dim averageVirginAdjusted As Double = 0
         Dim averageInternationalAdjusted As Double = 0
         Dim averageCounterAdjusted As Double = 0
+        Dim averageJetStarAdjusted As Double = 0
         Dim averageKidsTravelFree As Double = 0
         Dim averageKidsTravelFreeTemp As Double = 0
         Dim averageKidsTravelFreeAdjusted As Double = 0
@@ -389,11 +391,13 @@ Partial Public Class frmMonthlySummary
                 averageVirginTemp = lastYearMaxMin / averageOfData * averageVirgin
                 averageInternationalTemp = lastYearMaxMin / averageOfData * averageInternational
                 averageCounterTemp = lastYearMaxMin / averageOfData * averageCounter
+                averageJetStarTemp = lastYearMaxMin / averageOfData * averageJetStar
                 averageDomesticAdjusted = averageDomestic - (averageDomesticTemp / 2)
                 averageQantasAdjusted = averageQantas - (averageQantasTemp / 2)
                 averageVirginAdjusted = averageVirgin - (averageVirginTemp / 2)
                 averageInternationalAdjusted = averageInternational - (averageInternationalTemp / 2)
                 averageCounterAdjusted = averageCounter - (averageCounterTemp / 2)
+                averageJetStarAdjusted = averageJetStar - (averageJetStarTemp / 2)
 
                 averageKidsTravelFreeTemp = lastYearMaxMin / averageOfData * averageKidsTravelFree
                 averageKidsTravelFreeAdjusted = averageKidsTravelFree - (averageKidsTravelFreeTemp / 2)
@@ -777,6 +781,7 @@ Partial Public Class frmMonthlySummary
                     averageVirginDaily = averageVirginAdjusted + lastYearMaxMinRatio * averageVirginTemp / 100
                     averageInternationalDaily = averageInternationalAdjusted + lastYearMaxMinRatio * averageInternationalTemp / 100
                     averageCounterDaily = averageCounterAdjusted + lastYearMaxMinRatio * averageCounterTemp / 100
+                    averageJetStarDaily = averageJetStarAdjusted + lastYearMaxMinRatio * averageJetStarTemp / 100
 
                     totalDomestic += averageDomesticDaily
                     totalQantas += averageQantasDaily
