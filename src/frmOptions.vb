@@ -278,7 +278,11 @@ Public Class frmOptions
         Catch ex As OdbcException
             ' GetADONETError runs its lookup through myODBC, so this call has to stay ahead of the
             ' lines that dispose it and set it to Nothing.
-            message = GetADONETError(ex)
+            Try
+                message = GetADONETError(ex)
+            Catch lookupEx As Exception
+                message = ex.Message
+            End Try
         Catch ex As Exception
             message = ex.Message
         Finally
