@@ -129,8 +129,9 @@ Public Class frmPreGCTravel
         Dim th As Date = Today
 
         ' daysMoved is counted from the current day, so a refresh after midnight loads the next
-        ' date while labDate keeps its old text.
+        ' date; labDate is set here so it always shows the date that was loaded.
         th = th.AddDays(daysMoved)
+        labDate.Text = th.ToLongDateString
         ' The "/" in a custom format is the current culture's date separator, so the server
         ' receives day, month, year in that order with whatever separator the machine uses.
         d = th.ToString("dd/MM/yyyy")
@@ -192,7 +193,7 @@ Public Class frmPreGCTravel
         Next
         ' Any load, manual or timed, restarts the five-minute countdown.
         secondCount = 0
-        strikeout = Nothing
+        strikeout.Dispose()
 
         lv.ListViewItemSorter = lvwColumnSorter
         ' Every load resets the sort to Flight Time ascending, replacing any column the user
@@ -355,10 +356,12 @@ Public Class frmPreGCTravel
 
         ' Timer1 ticks every 1000 ms, so 300 ticks is about five minutes.
         If secondCount >= 300 Then  'every 5 minutes
+            Timer1.Stop()
             Cursor = Cursors.WaitCursor
             loadManifest()
             Cursor = Cursors.Default
             secondCount = 0
+            Timer1.Start()
 
         End If
 
