@@ -122,7 +122,7 @@ Public Class frmPrebookedReturnQR
             Dim Web As New Web
             Web.Action = "Prebook"
             ' Reuses the IDs captured in Load, so Accept relies on that fetch having succeeded.
-            Web.ExtraArgs = "&SubAction=QRRProcess&BookingNumber=" + remoteID + "&ServiceID=" + serviceID + "&Trip1ID=" + trip1ID + "&Trip2ID=" + trip2ID + "&StationID=" + stationID + " &UpgradeCost=" + upgradeCost.ToString("0.00") + "&OC=" + txtOC.Text
+            Web.ExtraArgs = "&SubAction=QRRProcess&BookingNumber=" + remoteID + "&ServiceID=" + serviceID + "&Trip1ID=" + trip1ID + "&Trip2ID=" + trip2ID + "&StationID=" + stationID + "&UpgradeCost=" + upgradeCost.ToString("0.00") + "&OC=" + txtOC.Text
             Web.ConnectToWebServer()
 
             ' On failure the dialog stays open so staff can retry.
