@@ -286,10 +286,10 @@ Public Class frmPrebookedReturnTransfer
         'Calculate cost of booking.
         Dim adults As Integer = 0
         Dim children As Integer = 0
-        ' The KeyPress filter lets only digits in, and MaxLength is 3, so each count is at most
-        ' 999.
-        If txtAdults.Text <> "" Then adults = CInt(txtAdults.Text)
-        If txtChildren.Text <> "" Then children = CInt(txtChildren.Text)
+        ' The KeyPress filter lets only typed digits in, and MaxLength is 3. Pasted text that is
+        ' not a number counts as zero.
+        If txtAdults.Text <> "" Then Integer.TryParse(txtAdults.Text, adults)
+        If txtChildren.Text <> "" Then Integer.TryParse(txtChildren.Text, children)
         Dim totalTickets As Integer = adults + children
         ' Each ticket is charged twice, once per leg. For example, 2 adults and 1 child at 4.00
         ' cost 3 * 4 * 2 = 24.00. If 16.00 was paid, the upgrade cost is 8.00.
@@ -305,7 +305,7 @@ Public Class frmPrebookedReturnTransfer
         Dim Bold As Font
         ' For unpaid bookings the full cost goes into the payment label instead. upgradeCost is
         ' still worked out above and is sent on Accept.
-        If labPayment.Text.Substring(0, 4) = "Paid" Then
+        If labPayment.Text.StartsWith("Paid", StringComparison.Ordinal) Then
             If bookingCost > paymentAmount Then
                 'Upgrade payment is required so the upgrade cost label should be changed to bold indicating money needs to be collected.
                 Bold = New Font(labUpgradeCost.Font, FontStyle.Bold)
