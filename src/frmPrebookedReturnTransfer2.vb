@@ -5,12 +5,15 @@ Public Class frmPrebookedReturnTransfer2
     Private Sub frmPrebookedTerminalTransfer_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         labBookingNumber.Text = General.remoteID
         tripID = ""
+        ' The dialog is shown again for the next booking, so Accept is enabled afresh each load.
+        cmdOK.Enabled = True
         Dim net As New Web
         net.Action = "Prebook"
         net.ExtraArgs = "&SubAction=TTR2Confirm&BookingNumber=" & General.remoteID
         net.ConnectToWebServer()
         If Not net.result Then
             MsgBox(net.serverMessage, MsgBoxStyle.Exclamation)
+            cmdOK.Enabled = False
             Exit Sub
         End If
         ' Reply is line-feed separated and fields 1 to 5 are read, so a reply with fewer than six
