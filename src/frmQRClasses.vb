@@ -86,7 +86,11 @@ Public Class frmQRClasses
         Me.Cursor = Cursors.WaitCursor
         ' The name from Add has "Zone" replaced by "Class" before it is sent and shown. On failure
         ' the store entry is removed again.
-        Dim name As String = qrClasses.Add.Replace("Zone", "Class")
+        Dim name As String = qrClasses.Add
+        If name.Contains("Zone") Then
+            qrClasses.RenameZone(name, name.Replace("Zone", "Class"))
+            name = name.Replace("Zone", "Class")
+        End If
         Dim objWeb As New Web
         objWeb.Action = "QRStations"
         objWeb.ExtraArgs = "&QRAction=NewClass&Class=" + name
@@ -214,7 +218,7 @@ Public Class frmQRClasses
         Dim classID As String = tv.SelectedNode.Tag
         Dim objWeb As New Web
         objWeb.Action = "QRStations"
-        objWeb.ExtraArgs = "&QRAction=RenameClass&Class=" + classID + "&ClassName=" + e.Label
+        objWeb.ExtraArgs = "&QRAction=RenameClass&Class=" + classID + "&ClassName=" + Uri.EscapeDataString(e.Label)
         objWeb.ConnectToWebServer()
         If Not objWeb.result Then
             MsgBox(objWeb.serverMessage, MsgBoxStyle.Exclamation)
