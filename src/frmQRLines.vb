@@ -219,7 +219,7 @@ Public Class frmQRLines
         Dim lineID As String = tv.SelectedNode.Tag
         Dim web As New Web
         web.Action = "QRStations"
-        web.ExtraArgs = "&QRAction=RenameLine&Line=" & lineID & "&LineName=" & e.Label
+        web.ExtraArgs = "&QRAction=RenameLine&Line=" & lineID & "&LineName=" & Uri.EscapeDataString(e.Label)
         web.ConnectToWebServer()
         If web.result = False Then
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
