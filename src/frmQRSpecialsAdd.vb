@@ -111,7 +111,7 @@ Public Class frmQRSpecialsAdd
 
             ' Any "&" in the name becomes "|" so it cannot split the query string. Dates go as
             ' typed, or empty when left blank.
-            .ExtraArgs = "&SubAction=Add&Name=" & Me.txtName.Text.Trim.Replace("&", "|") & "&StartDate=" & Me.txtStartDate.Text & "&EndDate=" & Me.txtEndDate.Text
+            .ExtraArgs = "&SubAction=Add&Name=" & Uri.EscapeDataString(Me.txtName.Text.Trim.Replace("&", "|")) & "&StartDate=" & Me.txtStartDate.Text & "&EndDate=" & Me.txtEndDate.Text
             .ConnectToWebServer()
 
             ' On failure the dialog stays open with its values, so the user can retry.
