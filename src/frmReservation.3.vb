@@ -608,15 +608,16 @@ Partial Public Class frmReservation
         ' database.
         '***************************************************************************************************
 
-        invName = frmReservationInvoice.txtName.Text.Trim.Replace("&", "|")
-        invAdd = frmReservationInvoice.txtAddress.Text.Trim.Replace("&", "|")
-        invSub = frmReservationInvoice.txtSuburb.Text.Trim.Replace("&", "|")
-        invSta = frmReservationInvoice.txtState.Text.Trim
-        invPost = frmReservationInvoice.txtPostcode.Text.Trim
-        invOrder = frmReservationInvoice.txtOrderNumber.Text.Trim
+        ' "&" goes as "|", as the server expects; the text is then percent-encoded, so "+" or "%" arrive as typed.
+        invName = Uri.EscapeDataString(frmReservationInvoice.txtName.Text.Trim.Replace("&", "|"))
+        invAdd = Uri.EscapeDataString(frmReservationInvoice.txtAddress.Text.Trim.Replace("&", "|"))
+        invSub = Uri.EscapeDataString(frmReservationInvoice.txtSuburb.Text.Trim.Replace("&", "|"))
+        invSta = Uri.EscapeDataString(frmReservationInvoice.txtState.Text.Trim.Replace("&", "|"))
+        invPost = Uri.EscapeDataString(frmReservationInvoice.txtPostcode.Text.Trim.Replace("&", "|"))
+        invOrder = Uri.EscapeDataString(frmReservationInvoice.txtOrderNumber.Text.Trim.Replace("&", "|"))
         ' Line breaks become spaces so the description travels as one value. Trimming comes after
         ' the swap, so a trailing line break leaves no trailing space.
-        invDesc = frmReservationInvoice.txtDescription.Text.Replace("&", "|").Replace(vbNewLine, " ").Trim
+        invDesc = Uri.EscapeDataString(frmReservationInvoice.txtDescription.Text.Replace("&", "|").Replace(vbNewLine, " ").Trim)
         ' Reservation invoices carry an "R" prefix, so reservation 1234 becomes R1234.
         invNumber = "R" & labNumber.Text
         ' dd/MM/yyyy is always exactly 10 characters. That fits the 10-character InvoiceDate limit
@@ -684,6 +685,7 @@ Partial Public Class frmReservation
         '*****
         ' Check - is MYOB system running?
         '*****
+        Try
         If dataUpload.ConnectionStatus = True Then
 
             ' If MYOB is connected then proceed to extract the following invoice information
@@ -756,6 +758,11 @@ Partial Public Class frmReservation
             End With
 
         End If
+        Catch
+            ' Close MYOB before passing the error on to the completion handler.
+            dataUpload.CloseConnection()
+            Throw
+        End Try
 
         ' Close MYOB.
         dataUpload.CloseConnection()
@@ -772,12 +779,14 @@ Partial Public Class frmReservation
     ''' </summary>
     Private Sub myob_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles myob.RunWorkerCompleted
 
-        ' Save to online database.
-        saveInvoiceToDatabase(CType(e.Result, Boolean))
-
-        ' Get rid of progress bar.
-        frmMain.stopProgressBar()
-        Me.Cursor = Cursors.Default
+        Try
+            ' Save to online database.
+            saveInvoiceToDatabase(e.Error Is Nothing AndAlso CType(e.Result, Boolean))
+        Finally
+            ' Get rid of progress bar.
+            frmMain.stopProgressBar()
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
