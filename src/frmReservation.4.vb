@@ -333,6 +333,8 @@ Partial Public Class frmReservation
 
         e.Graphics.DrawString("Tax Invoice", f16, Brushes.Black, 78 * myPenWidth, 95 * myPenHeight)
 
+        f16.Dispose()
+        f10.Dispose()
         f10 = New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
 
         e.Graphics.DrawString("Invoice#:", f10, Brushes.Black, 78 * myPenWidth, 102 * myPenHeight)
@@ -360,6 +362,7 @@ Partial Public Class frmReservation
         Dim intCount As Integer = 0
         Dim intLineCount As Integer = 0
 
+        f8.Dispose()
         f8 = New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         ' Split always returns at least one element, so this is safe even when the description is
         ' empty.
@@ -445,21 +448,26 @@ Partial Public Class frmReservation
 
         ' strValue still holds the total, so Balance Due repeats the total in a larger bold font.
         ' Nothing is deducted from it.
+        f8.Dispose()
         f8 = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
         intRightMargin = e.Graphics.MeasureString(strValue, f8).Width
         e.Graphics.DrawString(strValue, f8, Brushes.Black, (168 * myPenWidth) - intRightMargin, 174 * myPenHeight)
 
+        f8.Dispose()
         f8 = New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
         intRightMargin = e.Graphics.MeasureString("Net 14", f8).Width
         e.Graphics.DrawString("Net 14", f8, Brushes.Black, (168 * myPenWidth) - intRightMargin, 182 * myPenHeight)
 
+        f8.Dispose()
         f8 = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
         e.Graphics.DrawString("Payment Options:", f8, Brushes.Black, 30 * myPenWidth, 207 * myPenHeight)
         e.Graphics.DrawString("Payment Terms: 14 Days", f8, Brushes.Black, 30 * myPenWidth, 253 * myPenHeight)
 
+        f8.Dispose()
         f8 = New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
         e.Graphics.DrawString("(Please quote the Tax Invoice Number with all payments)", f8, Brushes.Black, 30 * myPenWidth, 212 * myPenHeight)
 
+        f8.Dispose()
         f8 = New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         e.Graphics.DrawString("# Pay by Cheque:", f8, Brushes.Black, 30 * myPenWidth, 216 * myPenHeight)
         e.Graphics.DrawString("# Direct Deposit:", f8, Brushes.Black, 30 * myPenWidth, 224 * myPenHeight)
@@ -473,6 +481,8 @@ Partial Public Class frmReservation
         e.Graphics.DrawString("Account: 0000 00000", f8, Brushes.Black, 70 * myPenWidth, 232 * myPenHeight)
         e.Graphics.DrawString("Please Fax back on (07) 5550 0199", f8, Brushes.Black, 70 * myPenWidth, 240 * myPenHeight)
 
+        f8.Dispose()
+        f10.Dispose()
         f8 = Nothing
         ' The invoice is always one page. A long description is not continued onto another page.
         e.HasMorePages = False
