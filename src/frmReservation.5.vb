@@ -24,20 +24,21 @@ Partial Public Class frmReservation
         ' to match the bytes the writer sends.
         vpcReq.ContentLength = PostUrl.Length
         vpcReq.ContentType = "application/x-www-form-urlencoded"
-        Dim create As StreamWriter = New StreamWriter(vpcReq.GetRequestStream)
-        create.Write(PostUrl)
-        ' Closing the writer sends the body, so it must happen before GetResponse.
-        create.Close()
-        create.Dispose()
-        create = Nothing
-
         Dim myAnswer(1) As String 'Status, Message
 
         ' Only WebException is caught. Any other exception reaches RunWorkerCompleted, where
         ' reading e.Result rethrows it.
         Try
+            Dim create As StreamWriter = New StreamWriter(vpcReq.GetRequestStream)
+            create.Write(PostUrl)
+            ' Closing the writer sends the body, so it must happen before GetResponse.
+            create.Close()
+            create.Dispose()
+            create = Nothing
+
             vpcRsp = vpcReq.GetResponse()
         Catch ex As WebException
+            If ex.Response IsNot Nothing Then ex.Response.Close()
             ' "FAIL" here and "Fail" below differ in case. The completed handler only tests for
             ' "OK", so both are failures.
             myAnswer(0) = "FAIL"
