@@ -2930,7 +2930,7 @@ Partial Class frmReservation
         'cmdNext
         '
         Me.cmdNext.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmdNext.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdNext.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdNext.Image = CType(resources.GetObject("cmdNext.Image"), System.Drawing.Image)
         Me.cmdNext.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdNext.Location = New System.Drawing.Point(385, 395)
