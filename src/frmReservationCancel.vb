@@ -31,7 +31,7 @@ Public Class frmReservationCancel
             .Action = "Reservations"
             ' "&" separates the query arguments, so ampersands in the comments are sent as "|" to
             ' keep CancelComments whole.
-            .ExtraArgs = "&ResAction=Cancel&BookingNumber=" & reservationID & "&PaymentStatus=" & status & "&CancelComments=" & txtComments.Text.Trim.Replace("&", "|")
+            .ExtraArgs = "&ResAction=Cancel&BookingNumber=" & reservationID & "&PaymentStatus=" & status & "&CancelComments=" & Uri.EscapeDataString(txtComments.Text.Trim.Replace("&", "|"))
             .ConnectToWebServer()
 
             If Not .result Then
