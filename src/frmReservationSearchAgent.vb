@@ -19,8 +19,8 @@ Public Class frmReservationSearchAgent
         formatDate(txtEndDate)
 
         ' Check if a travel agent name has been selected
-        If comTravelAgent.Items.Count = 0 Then
-            ' This only fires when the agent list is empty. Any text typed in the box is searched,
+        If comTravelAgent.Items.Count = 0 OrElse comTravelAgent.Text = "" Then
+            ' This fires when the agent list or the agent box is empty. Any text typed in the box is searched,
             ' whether or not it is in the list.
             MsgBox("A travel agent has not been selected!", vbExclamation + vbOKOnly)
             Exit Sub
