@@ -30,8 +30,8 @@ Public Class frmReservationSearchConference
         Me.Cursor = Cursors.WaitCursor
         myWeb = New Web
         myWeb.Action = "Reservations"
-        ' The selected item text is sent exactly as it appears in the list.
-        myWeb.ExtraArgs = "&ResAction=SearchConference" & "&Conference=" & comConference.Text
+        ' The selected item text is sent as it appears in the list, escaped for the request.
+        myWeb.ExtraArgs = "&ResAction=SearchConference" & "&Conference=" & Uri.EscapeDataString(comConference.Text)
         myWeb.ConnectToWebServer()
         If myWeb.result = False Then
             Me.Cursor = Cursors.Default
