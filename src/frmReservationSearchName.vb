@@ -40,7 +40,7 @@ Public Class frmReservationSearchName
         With server
             .Action = "Reservations"
             .ExtraArgs = "&ResAction=SearchName" _
-                & "&Name=" & txtName.Text _
+                & "&Name=" & Uri.EscapeDataString(txtName.Text) _
                 & "&StartDate=" & txtStartDate.Text _
                 & "&EndDate=" & txtEndDate.Text
             .ConnectToWebServer()
