@@ -13,7 +13,7 @@ Public Class frmReservationSearchVoucher
         Me.Cursor = Cursors.WaitCursor
         Dim web As New Web
         web.Action = "Reservations"
-        web.ExtraArgs = "&ResAction=SearchVoucher&Voucher=" & txtVoucher.Text
+        web.ExtraArgs = "&ResAction=SearchVoucher&Voucher=" & Uri.EscapeDataString(txtVoucher.Text)
         web.ConnectToWebServer()
 
         If web.result = False Then
