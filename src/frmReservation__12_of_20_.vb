@@ -61,34 +61,37 @@ Partial Public Class frmReservation
 
                 'Set up web query arguments
                 myArgs = "&SubAction=ResConfirmation"
-                myArgs &= "&BookingNumber=" & labNumber.Text
-                myArgs &= "&Fare=" & txtAmount.Text
-                myArgs &= "&Email=" & txtEmail.Text.Trim
+                myArgs &= "&BookingNumber=" & System.Uri.EscapeDataString(labNumber.Text)
+                myArgs &= "&Fare=" & System.Uri.EscapeDataString(txtAmount.Text)
+                myArgs &= "&Email=" & System.Uri.EscapeDataString(txtEmail.Text.Trim)
                 ' "&" separates query arguments, so it is replaced with "|" in free text. For
                 ' example "Smith & Jones" is sent as "Smith | Jones" and does not start a new
                 ' argument.
-                myArgs &= "&PartyName=" & txtMeetAndGreet.Text.Trim.Replace("&", "|")
+                myArgs &= "&PartyName=" & System.Uri.EscapeDataString(txtMeetAndGreet.Text.Trim.Replace("&", "|"))
                 myArgs &= "&JourneyType=" & myJourneyType.ToString
-                myArgs &= "&Adults=" & txtAdults.Text
-                myArgs &= "&Children=" & txtChildren.Text
-                myArgs &= "&Concession=" & txtSeniors.Text
-                myArgs &= "&Infants=" & txtInfants.Text
-                myArgs &= "&TravelDate1=" & txtTravelDate1.Text & "&TravelDate2=" & txtTravelDate2.Text
-                myArgs &= "&Terminal1=" & comTerminal1.Text & "&Terminal2=" & comTerminal2.Text
-                myArgs &= "&Accommodation1=" & comAccommodation1.Text.Replace("&", "|")
-                myArgs &= "&Address1=" & txtAddress1.Text.Trim.Replace("&", "|")
-                myArgs &= "&Address2=" & txtAddress2.Text.Trim.Replace("&", "|")
-                myArgs &= "&Suburb1=" & comSuburb1.Text
-                myArgs &= "&Accommodation2=" & comAccommodation2.Text.Replace("&", "|")
-                myArgs &= "&Address3=" & txtAddress3.Text.Trim.Replace("&", "|")
-                myArgs &= "&Address4=" & txtAddress4.Text.Trim.Replace("&", "|")
-                myArgs &= "&Suburb2=" & comSuburb2.Text
-                myArgs &= "&FlightNumber1=" & txtFlightNumber1.Text & "&FlightNumber2=" & txtFlightNumber2.Text
-                myArgs &= "&FlightTime1=" & txtFlightTime1.Text & "&FlightTime2=" & txtFlightTime2.Text
-                myArgs &= "&Station=" & comStation.Text
+                myArgs &= "&Adults=" & System.Uri.EscapeDataString(txtAdults.Text)
+                myArgs &= "&Children=" & System.Uri.EscapeDataString(txtChildren.Text)
+                myArgs &= "&Concession=" & System.Uri.EscapeDataString(txtSeniors.Text)
+                myArgs &= "&Infants=" & System.Uri.EscapeDataString(txtInfants.Text)
+                myArgs &= "&TravelDate1=" & System.Uri.EscapeDataString(txtTravelDate1.Text) & "&TravelDate2=" & System.Uri.EscapeDataString(txtTravelDate2.Text)
+                myArgs &= "&Terminal1=" & System.Uri.EscapeDataString(comTerminal1.Text) & "&Terminal2=" & System.Uri.EscapeDataString(comTerminal2.Text)
+                myArgs &= "&Accommodation1=" & System.Uri.EscapeDataString(comAccommodation1.Text.Replace("&", "|"))
+                myArgs &= "&Address1=" & System.Uri.EscapeDataString(txtAddress1.Text.Trim.Replace("&", "|"))
+                myArgs &= "&Address2=" & System.Uri.EscapeDataString(txtAddress2.Text.Trim.Replace("&", "|"))
+                myArgs &= "&Suburb1=" & System.Uri.EscapeDataString(comSuburb1.Text)
+                myArgs &= "&Accommodation2=" & System.Uri.EscapeDataString(comAccommodation2.Text.Replace("&", "|"))
+                myArgs &= "&Address3=" & System.Uri.EscapeDataString(txtAddress3.Text.Trim.Replace("&", "|"))
+                myArgs &= "&Address4=" & System.Uri.EscapeDataString(txtAddress4.Text.Trim.Replace("&", "|"))
+                myArgs &= "&Suburb2=" & System.Uri.EscapeDataString(comSuburb2.Text)
+                myArgs &= "&FlightNumber1=" & System.Uri.EscapeDataString(txtFlightNumber1.Text) & "&FlightNumber2=" & System.Uri.EscapeDataString(txtFlightNumber2.Text)
+                myArgs &= "&FlightTime1=" & System.Uri.EscapeDataString(txtFlightTime1.Text) & "&FlightTime2=" & System.Uri.EscapeDataString(txtFlightTime2.Text)
+                myArgs &= "&Station=" & System.Uri.EscapeDataString(comStation.Text)
 
                 ' The worker must be idle here. RunWorkerAsync throws InvalidOperationException
-                ' while an earlier confirmation request is still running.
+                ' while an earlier confirmation request is still running, so such a click does nothing.
+                If thread.IsBusy Then
+                    Exit Sub
+                End If
                 thread.RunWorkerAsync(myArgs)
 
                 Cursor = Cursors.WaitCursor
