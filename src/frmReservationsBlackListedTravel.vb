@@ -336,9 +336,9 @@ Public Class frmReservationsBlackListedTravel
         Me.Cursor = Cursors.WaitCursor
 
         manifestDate = frmReservationsBlackListedTravelAdd.txtTravelDate.Text
-        ' An "&" would start a new argument in ExtraArgs, so it is sent as "|". The list row below
-        ' keeps the text as typed.
-        reason = frmReservationsBlackListedTravelAdd.txtReason.Text.Trim.Replace("&", "|")
+        ' An "&" would start a new argument in ExtraArgs, so it is sent as "|" (the server turns it back),
+        ' and the rest is percent-encoded. The list row below keeps the text as typed.
+        reason = Uri.EscapeDataString(frmReservationsBlackListedTravelAdd.txtReason.Text.Trim.Replace("&", "|"))
 
         w.Action = "ReservationUtils"
         w.ExtraArgs = "&SubAction=AddStopSell&StopSellDate=" & manifestDate & "&Reason=" & reason
