@@ -146,9 +146,9 @@ Public Class frmSMSSettings
         Dim WebAccess As New Web    'This is my class to handle web access
         WebAccess.Action = "Files"
         WebAccess.ExtraArgs = "&SubAction=SaveSMSWelcome" +
-                                "&CBD=" + cbd +
-                                "&Airport=" + airport +
-                                "&JalnoniaConnect=" + jalnoniaconnect +
+                                "&CBD=" + Uri.EscapeDataString(cbd) +
+                                "&Airport=" + Uri.EscapeDataString(airport) +
+                                "&JalnoniaConnect=" + Uri.EscapeDataString(jalnoniaconnect) +
                                 "&MessageStatus=" + noMessages
         WebAccess.ConnectToWebServer()
         ' Restore the cursor and keep the form open so the edits are not lost.
