@@ -10,9 +10,9 @@ Partial Public Class frmTouchScreen
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' The "/" in this custom format is replaced by the current culture's date separator. The
-        ' date sent to the server therefore depends on the machine's regional settings.
-        todayDate = DateAndTime.Today.ToString("dd/MM/yyyy")
+        ' The date is formatted with the invariant culture, so the "/" separator is sent as written
+        ' whatever the machine's regional settings.
+        todayDate = DateAndTime.Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
 
         'Get Manifest
         myWeb = New Web
@@ -360,7 +360,7 @@ Partial Public Class frmTouchScreen
 
                 Dim myWeb As New Web
                 myWeb.Action = "Prebook"
-                myWeb.ExtraArgs = "&SubAction=TTSegment&BookingNumber=" & bookingID & "&TravelDate=" & DateAndTime.Today.ToString("dd/MM/yyyy")
+                myWeb.ExtraArgs = "&SubAction=TTSegment&BookingNumber=" & bookingID & "&TravelDate=" & DateAndTime.Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
                 myWeb.ConnectToWebServer()
 
                 If myWeb.result = False Then
@@ -475,7 +475,7 @@ Partial Public Class frmTouchScreen
 
                 Dim myWeb As New Web
                 myWeb.Action = "Prebook"
-                myWeb.ExtraArgs = "&SubAction=TTSegment&BookingNumber=" & bookingID & "&TravelDate=" & DateAndTime.Today.ToString("dd/MM/yyyy")
+                myWeb.ExtraArgs = "&SubAction=TTSegment&BookingNumber=" & bookingID & "&TravelDate=" & DateAndTime.Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
                 myWeb.ConnectToWebServer()
 
                 If myWeb.result = False Then
