@@ -656,7 +656,7 @@ Partial Public Class frmTouchScreen
             If myMobile.Substring(0, 4) = "0011" Then
                 myMobile = myMobile.Substring(4)
             End If
-            If myMobile.Substring(0, 1) = "0" Then
+            If myMobile.StartsWith("0") Then
                 myMobile = "61" + myMobile.Substring(1)
             End If
             txtMobile.Text = myMobile
