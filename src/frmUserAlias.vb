@@ -54,7 +54,7 @@ Public Class frmUserAlias
         End If
         webConn = New Web
         webConn.Action = "Contacts"
-        webConn.ExtraArgs = "&ContactAction=AddAlias&ContactID=" & contactID & "&Alias=" & theAlias
+        webConn.ExtraArgs = "&ContactAction=AddAlias&ContactID=" & contactID & "&Alias=" & System.Uri.EscapeDataString(theAlias)
         webConn.ConnectToWebServer()
         If webConn.result = False Then
             MsgBox(webConn.serverMessage, MsgBoxStyle.Exclamation)
@@ -78,7 +78,7 @@ Public Class frmUserAlias
 
         webConn = New Web
         webConn.Action = "Contacts"
-        webConn.ExtraArgs = "&ContactAction=DeleteAlias&ContactID=" & contactID & "&Alias=" & lbAlias.SelectedItem.ToString
+        webConn.ExtraArgs = "&ContactAction=DeleteAlias&ContactID=" & contactID & "&Alias=" & System.Uri.EscapeDataString(lbAlias.SelectedItem.ToString)
         webConn.ConnectToWebServer()
         If webConn.result = False Then
             MsgBox(webConn.serverMessage, MsgBoxStyle.Exclamation)
