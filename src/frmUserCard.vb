@@ -490,8 +490,8 @@ Public Class frmUserCard
 
         Dim m As New SendFileTo.MAPI
         m.AddAttachment(filePath & "CO2_Emissions_Statement.pdf")
-        ' labEmail.Text is the display text, with any & doubled.
-        m.AddRecipientTo(labEmail.Text)
+        ' The raw stored address is used, not the label text with any & doubled.
+        m.AddRecipientTo(myContact.email)
         ' The mail client's compose window opens with the PDF attached, so the user can edit
         ' before sending.
         m.SendMailPopup("Jalnonia CO2 Emissions Statement", "")
@@ -562,17 +562,17 @@ Public Class frmUserCard
         gfx.DrawImage(pdfImage(My.Resources.Resource1.CO2Header), h.X, h.Y, h.Width, h.Height)
 
         If labIndividual.Text <> "" Then
-            gfx.DrawString(labIndividual.Text, pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
+            gfx.DrawString(labIndividual.Text.Replace("&&", "&"), pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
             t += 5
         End If
-        gfx.DrawString(labContact.Text, pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
+        gfx.DrawString(labContact.Text.Replace("&&", "&"), pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
         t += 5
         If labPA1.Text <> "" Then
-            gfx.DrawString(labPA1.Text, pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
+            gfx.DrawString(labPA1.Text.Replace("&&", "&"), pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
             t += 5
         End If
         If labPA2.Text <> "" Then
-            gfx.DrawString(labPA2.Text, pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
+            gfx.DrawString(labPA2.Text.Replace("&&", "&"), pdfFont, XBrushes.Black, 21 * InchesConvert, t * millimeter)
             t += 5
         End If
         t += 5
@@ -674,17 +674,17 @@ Public Class frmUserCard
         mm = 60
         df = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
         If labIndividual.Text <> "" Then
-            e.Graphics.DrawString(labIndividual.Text, df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
+            e.Graphics.DrawString(labIndividual.Text.Replace("&&", "&"), df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
             mm += 5
         End If
-        e.Graphics.DrawString(labContact.Text, df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
+        e.Graphics.DrawString(labContact.Text.Replace("&&", "&"), df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
         mm += 5
         If labPA1.Text <> "" Then
-            e.Graphics.DrawString(labPA1.Text, df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
+            e.Graphics.DrawString(labPA1.Text.Replace("&&", "&"), df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
             mm += 5
         End If
         If labPA2.Text <> "" Then
-            e.Graphics.DrawString(labPA2.Text, df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
+            e.Graphics.DrawString(labPA2.Text.Replace("&&", "&"), df, Brushes.Black, 21 * mmHeight, mm * mmWidth)
             mm += 5
         End If
         mm += 5
