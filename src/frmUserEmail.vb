@@ -36,6 +36,7 @@ Public Class frmUserEmail
             For Each ff In ifc.Families
                 comFont.Items.Add(ff.Name)
             Next
+            ifc.Dispose()
 
         End If
         '---------------------------------------------------------------------
@@ -84,6 +85,7 @@ Public Class frmUserEmail
         'Drag-drop one or more items into this list box containing
         'item1 type|item1 id|item2 type|...
         '---------------------------------------------------------------------
+        If obj Is Nothing Then GoTo reject
         o = obj.Split("|")
         ' Only the first element is checked for the source type; ids are read from every odd
         ' index. For example, "ContactSearch|12|ContactSearch|40" yields ids 12 and 40. A rejected
@@ -334,6 +336,7 @@ reject:
         x(2) = contacts
         ' RunWorkerAsync raises InvalidOperationException while the worker is still busy, so only
         ' one send can run at a time.
+        If thread.IsBusy Then Exit Sub
         thread.RunWorkerAsync(x)
         Me.Cursor = Cursors.WaitCursor
         frmMain.startProgressBar("Sending emails to contacts. Please wait...")
@@ -356,7 +359,7 @@ reject:
         x = CType(e.Argument, String())
         w = New Web
         w.Action = "Contacts"
-        w.ExtraArgs = "&ContactAction=SendEmail" & "&ContactList=" & x(2) & "&MailTitle=" & x(0) & "&MailMessage=" & x(1)
+        w.ExtraArgs = "&ContactAction=SendEmail" & "&ContactList=" & x(2) & "&MailTitle=" & Uri.EscapeDataString(x(0)) & "&MailMessage=" & System.Net.WebUtility.UrlEncode(x(1))
         w.ConnectToWebServer()
         ' Boolean.ToString gives "True" or "False"; thread_RunWorkerCompleted compares against
         ' "False".
