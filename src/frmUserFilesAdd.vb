@@ -49,8 +49,8 @@ Public Class frmUserFilesAdd
 
         w.Action = "Contacts"
         w.ExtraArgs = "&ContactAction=AddAttachment&ContactID=" & remoteID &
-            "&Description=" & d &
-            "&FileName=" & f
+            "&Description=" & Uri.EscapeDataString(d) &
+            "&FileName=" & Uri.EscapeDataString(f)
         w.ConnectToWebServer
 
         ' serverMessage holds the error text on failure and the new attachment's identifier on
