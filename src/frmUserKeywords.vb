@@ -55,7 +55,7 @@ Public Class frmUserKeywords
 
         Dim webCall As New Web
         webCall.Action = "Contacts"
-        webCall.ExtraArgs = "&ContactAction=AddKeyword&ContactID=" + contactID + "&Keyword=" + kw
+        webCall.ExtraArgs = "&ContactAction=AddKeyword&ContactID=" + contactID + "&Keyword=" + Uri.EscapeDataString(kw)
         webCall.ConnectToWebServer()
         If webCall.result = False Then
             MsgBox(webCall.serverMessage, MsgBoxStyle.Exclamation)
