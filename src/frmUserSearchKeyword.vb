@@ -21,7 +21,7 @@ Public Class frmUserSearchKeyword
         ' Query web server for contacts
         Dim web As New Web
         web.Action = "Contacts"
-        web.ExtraArgs = "&ContactAction=SearchKeyword&Contact=" & keyword
+        web.ExtraArgs = "&ContactAction=SearchKeyword&Contact=" & Uri.EscapeDataString(keyword)
         web.ConnectToWebServer()
         ' If any errors then display them
         If web.result = False Then
@@ -49,8 +49,10 @@ Public Class frmUserSearchKeyword
                 For i = 0 To lines.GetUpperBound(0)
                     Dim fields() As String
                     fields = lines(i).Split("|"c)
-                    newItem = lv.Items.Add(fields(1), 0)
-                    newItem.Tag = fields(0)
+                    If fields.Length > 1 Then
+                        newItem = lv.Items.Add(fields(1), 0)
+                        newItem.Tag = fields(0)
+                    End If
                 Next
                 lv.EndUpdate()
                 Me.Cursor = Cursors.Default
