@@ -45,7 +45,7 @@ Partial Class frmDWTTranslinkFareGap
         '
         'sd
         '
-        Me.sd.InitialDirectory = "My.Computer.FileSystem.SpecialDirectories.MyDocuments"
+        Me.sd.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         '
         'GroupBox6
         '
