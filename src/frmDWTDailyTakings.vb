@@ -247,6 +247,7 @@ Public Class frmDWTDailyTakings
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
     End Sub
 
 End Class

@@ -410,6 +410,7 @@ Public Class frmDWTEMVDaily
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
 
     End Sub
 

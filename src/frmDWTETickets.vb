@@ -190,6 +190,7 @@ Public Class frmDWTETickets
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
     End Sub
 
 End Class

@@ -185,6 +185,7 @@ Public Class frmDWTETicketsUnused
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
     End Sub
 
 End Class

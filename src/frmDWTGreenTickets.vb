@@ -379,5 +379,6 @@ Public Class frmDWTGreenTickets
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
     End Sub
 End Class

@@ -225,6 +225,7 @@ Public Class frmDWTLimousineTickets
         cmdCancel.Enabled = True
         frmMain.stopProgressBar()
         Me.Cursor = Cursors.Default
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
     End Sub
 
 End Class
