@@ -134,6 +134,10 @@ Public Class frmDWTContacts
         If web.result = False Then
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            comSuburb.SelectedIndex = comSuburb.Items.IndexOf("Select One")
+            comState.SelectedIndex = comState.Items.IndexOf("Select One")
+            comCountry.SelectedIndex = comCountry.Items.IndexOf("Select One")
+            comCategory.SelectedIndex = comCategory.Items.IndexOf("Select One")
             Exit Sub
         End If
 
@@ -160,6 +164,10 @@ Public Class frmDWTContacts
         If web.result = False Then
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            comSuburb.SelectedIndex = comSuburb.Items.IndexOf("Select One")
+            comState.SelectedIndex = comState.Items.IndexOf("Select One")
+            comCountry.SelectedIndex = comCountry.Items.IndexOf("Select One")
+            comCategory.SelectedIndex = comCategory.Items.IndexOf("Select One")
             Exit Sub
         End If
 

@@ -73,6 +73,10 @@ Public Class frmDWTEMVDaily
         If w.result = False Then
             MsgBox(w.serverMessage, MsgBoxStyle.Exclamation)
             w = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
             Exit Sub
         End If
 

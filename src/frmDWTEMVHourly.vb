@@ -69,7 +69,6 @@ Public Class frmDWTEMVHourly
 		If web.result = False Then
 			Call MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
 			web = Nothing
-			Exit Sub
 		Else
 			Dim listArray As String() = web.serverMessage.Split(vbLf)
 			Dim dataArray As String()

@@ -48,6 +48,10 @@ Public Class frmDWTEMVListing
         If oWeb.result = False Then
             MsgBox(oWeb.serverMessage, MsgBoxStyle.Exclamation)
             oWeb = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
             Exit Sub
         End If
 

@@ -81,6 +81,10 @@ Public Class frmDWTEMVMonthly
         If w.result = False Then
             MsgBox(w.serverMessage, MsgBoxStyle.Exclamation)
             w = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
             Exit Sub
 
         Else

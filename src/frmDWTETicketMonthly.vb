@@ -84,6 +84,10 @@ Public Class frmDWTETicketMonthly
         If myWeb.result = False Then
             MsgBox(myWeb.serverMessage, vbExclamation)
             myWeb = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
             Exit Sub
         End If
 

@@ -55,6 +55,10 @@ Public Class frmDWTGoListing
             'dont destroy the object so that we can report the error
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
         Else
 
             Dim rows() As String = web.serverMessage.Split(ControlChars.Lf)
