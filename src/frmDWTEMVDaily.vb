@@ -312,13 +312,13 @@ Public Class frmDWTEMVDaily
         End If
 
         ' Any "&" in a value is sent as "|" because "&" separates the arguments.
-        If comSuburbanLine.Text <> "Select One" Then cmd &= "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
-        If comTicketClass.Text <> "Select One" Then cmd &= "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
-        If comPassengerType.Text <> "Select One" Then cmd &= "&PassengerType=" & comPassengerType.Text
-        If comOriginStation.Text <> "Select One" Then cmd &= "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
-        If comDestinationStation.Text <> "Select One" Then cmd &= "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
+        If comSuburbanLine.Enabled AndAlso comSuburbanLine.Text <> "Select One" Then cmd &= "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
+        If comTicketClass.Enabled AndAlso comTicketClass.Text <> "Select One" Then cmd &= "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
+        If comPassengerType.Enabled AndAlso comPassengerType.Text <> "Select One" Then cmd &= "&PassengerType=" & comPassengerType.Text
+        If comOriginStation.Enabled AndAlso comOriginStation.Text <> "Select One" Then cmd &= "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
+        If comDestinationStation.Enabled AndAlso comDestinationStation.Text <> "Select One" Then cmd &= "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
         ' Only the first letter is sent, "A" or "S".
-        If comTravelDirection.Text <> "Select One" Then cmd &= "&TravelDirection=" & comTravelDirection.Text.Substring(0, 1)
+        If comTravelDirection.Enabled AndAlso comTravelDirection.Text <> "Select One" Then cmd &= "&TravelDirection=" & comTravelDirection.Text.Substring(0, 1)
 
         ' Every day from start to end inclusive, joined by "|".
         Dim day As Date = CDate(txtTravelDate1.Text)

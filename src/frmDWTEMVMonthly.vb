@@ -304,15 +304,15 @@ Public Class frmDWTEMVMonthly
 
 
         ' fields to search on
-        If comSuburbanLine.Text <> "Select One" Then cmd += "&SuburbanLine=" + comSuburbanLine.Text.Replace("&", "|")
+        If comSuburbanLine.Enabled AndAlso comSuburbanLine.Text <> "Select One" Then cmd += "&SuburbanLine=" + comSuburbanLine.Text.Replace("&", "|")
         ' Any "&" in a value is changed to "|" because "&" separates the arguments in cmd.
-        If comTicketClass.Text <> "Select One" Then cmd += "&TicketClass=" + comTicketClass.Text.Replace("&", "|")
+        If comTicketClass.Enabled AndAlso comTicketClass.Text <> "Select One" Then cmd += "&TicketClass=" + comTicketClass.Text.Replace("&", "|")
         ' Passenger type values are sent unchanged. The fixed items contain no "&".
-        If comPassengerType.Text <> "Select One" Then cmd += "&PassengerType=" + comPassengerType.Text
-        If comOriginStation.Text <> "Select One" Then cmd += "&OriginStation=" + comOriginStation.Text.Replace("&", "|")
-        If comDestinationStation.Text <> "Select One" Then cmd += "&DestinationStation=" + comDestinationStation.Text.Replace("&", "|")
+        If comPassengerType.Enabled AndAlso comPassengerType.Text <> "Select One" Then cmd += "&PassengerType=" + comPassengerType.Text
+        If comOriginStation.Enabled AndAlso comOriginStation.Text <> "Select One" Then cmd += "&OriginStation=" + comOriginStation.Text.Replace("&", "|")
+        If comDestinationStation.Enabled AndAlso comDestinationStation.Text <> "Select One" Then cmd += "&DestinationStation=" + comDestinationStation.Text.Replace("&", "|")
         ' Only the first letter is sent, "A" or "S".
-        If comTravelDirection.Text <> "Select One" Then cmd += "&TravelDirection=" + comTravelDirection.Text.Substring(0, 1)
+        If comTravelDirection.Enabled AndAlso comTravelDirection.Text <> "Select One" Then cmd += "&TravelDirection=" + comTravelDirection.Text.Substring(0, 1)
 
         ' current month as a continuous number that can be incremented, by dropping any years in between start and end dates
         Dim thisMonth As Integer = (udStartYear.Value * 12) + comStartMonth.SelectedIndex
@@ -515,7 +515,7 @@ Public Class frmDWTEMVMonthly
     End Sub
 
     ''' <summary>
-    ''' Disabling a combo doesn't reset it. cmdOK_Click reads Text whatever Enabled is.
+    ''' Disabling a combo doesn't reset it; cmdOK_Click skips the filter of any disabled combo.
     ''' </summary>
     Private Sub rbSuburbanLine_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSuburbanLine.CheckedChanged
         If rbSuburbanLine.Checked Then

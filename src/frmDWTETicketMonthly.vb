@@ -339,36 +339,36 @@ Public Class frmDWTETicketMonthly
         End If
 
 
-        If comSuburbanLine.Text <> "Select One" Then
+        If comSuburbanLine.Enabled AndAlso comSuburbanLine.Text <> "Select One" Then
             ' "&" separates parameters in the request string, so an "&" in a name is sent as "|".
             ' Left raw, it would cut the value short and start a new parameter. Ticket and
             ' passenger types come from fixed lists without "&" and are sent as they are.
             strSQLCriteria = strSQLCriteria & "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
         End If
 
-        If comTicketClass.Text <> "Select One" Then
+        If comTicketClass.Enabled AndAlso comTicketClass.Text <> "Select One" Then
             strSQLCriteria = strSQLCriteria & "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
         End If
 
-        If comTicketType.Text <> "Select One" Then
+        If comTicketType.Enabled AndAlso comTicketType.Text <> "Select One" Then
             strSQLCriteria = strSQLCriteria & "&TicketType=" & comTicketType.Text
         End If
 
-        If comPassengerType.Text <> "Select One" Then
+        If comPassengerType.Enabled AndAlso comPassengerType.Text <> "Select One" Then
             strSQLCriteria = strSQLCriteria & "&PassengerType=" & comPassengerType.Text
         End If
 
-        If comOriginStation.Text <> "Select One" Then
+        If comOriginStation.Enabled AndAlso comOriginStation.Text <> "Select One" Then
             strSQLCriteria = strSQLCriteria & "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
         End If
 
-        If comDestinationStation.Text <> "Select One" Then
+        If comDestinationStation.Enabled AndAlso comDestinationStation.Text <> "Select One" Then
             strSQLCriteria = strSQLCriteria & "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
         End If
 
         ' Index 0 is "Select One" and adds no direction filter. Indexes 1 and 2 follow the item
         ' order set in the designer.
-        Select Case comTravelDirection.SelectedIndex
+        Select Case If(comTravelDirection.Enabled, comTravelDirection.SelectedIndex, 0)
             Case 1
                 strSQLCriteria = strSQLCriteria & "&TravelDirection=A"
             Case 2
