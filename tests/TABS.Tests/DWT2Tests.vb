@@ -382,6 +382,10 @@ Public Class DWT2Tests
                 green.txtEndTicket.Text = "503"
                 Assert.Empty(DWTTests.Save(green.cmdOK))
                 Assert.Equal("The start ticket number is higher than the end ticket number!", UI.Messages.Last())
+                green.txtStartTicket.Text = "3000000001"
+                green.txtEndTicket.Text = "3000000000"
+                Assert.Empty(DWTTests.Save(green.cmdOK))
+                Assert.Equal("The start ticket number is higher than the end ticket number!", UI.Messages.Last())
 
                 main.DailyTakingsToolStripMenuItem1.PerformClick()
                 Dim takings = Global.TABS.My.MyProject.Forms.frmDWTDailyTakings
@@ -456,6 +460,10 @@ Public Class DWT2Tests
                 form.txtCreationDate1.Text = "31/02/2024"
                 Assert.Empty(DWTTests.Save(form.cmdOK))
                 Assert.Equal("Invalid creation start date entered!", UI.Messages.Last())
+                ' A phone number's leading zero is kept.
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Bay Co&LimousineCompany=1&BASuburb=Ascot&Phone=0732223333")
+                form.txtCreationDate1.Text = ""
+                Assert.Equal({"Bay Co|Ascot|0732223333|Yes", "Acme Limos|Zillmere|3211 1111|Yes"}, DWTTests.Save(form.cmdOK).Skip(1))
             End Sub)
     End Sub
 End Class
