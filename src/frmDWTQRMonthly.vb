@@ -99,6 +99,13 @@ Public Class frmDWTQRMonthly
         If Not web.result Then
             MsgBox(web.serverMessage, MsgBoxStyle.Exclamation)
             web = Nothing
+            ' The "Select One" entries that resetGUI added, as at the end of a successful load.
+            comSuburbanLine.SelectedIndex = 0
+            comTicketClass.SelectedIndex = 0
+            comOriginStation.SelectedIndex = 0
+            comDestinationStation.SelectedIndex = 0
+            comSellingStation.SelectedIndex = 0
+            comStaff.SelectedIndex = 0
             Exit Sub
         End If
 
@@ -397,23 +404,23 @@ Public Class frmDWTQRMonthly
             monthStr = monthStr & "|GST on Jalnonia Fare Component"
         End If
 
-        'Add the criteria fields
-        If comSuburbanLine.Text <> "Select One" Then url = url & "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
+        'Add the criteria fields; a combo that the grouping has disabled sends no filter
+        If comSuburbanLine.Enabled AndAlso comSuburbanLine.Text <> "Select One" Then url = url & "&SuburbanLine=" & comSuburbanLine.Text.Replace("&", "|")
         ' An & in a value would start a new query parameter, so it is sent as | instead, as on the
         ' line above. The fixed-list filters are sent as they stand.
-        If comTicketClass.Text <> "Select One" Then url = url & "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
-        If comTicketType.Text <> "Select One" Then url = url & "&TicketType=" & comTicketType.Text
-        If comPassengerType.Text <> "Select One" Then url = url & "&PassengerType=" & comPassengerType.Text
+        If comTicketClass.Enabled AndAlso comTicketClass.Text <> "Select One" Then url = url & "&TicketClass=" & comTicketClass.Text.Replace("&", "|")
+        If comTicketType.Enabled AndAlso comTicketType.Text <> "Select One" Then url = url & "&TicketType=" & comTicketType.Text
+        If comPassengerType.Enabled AndAlso comPassengerType.Text <> "Select One" Then url = url & "&PassengerType=" & comPassengerType.Text
         ' The station and staff combos are editable, so Text may be any typed value, not only a
         ' listed one. Only the exact text "Select One" means no filter.
-        If comOriginStation.Text <> "Select One" Then url = url & "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
-        If comDestinationStation.Text <> "Select One" Then url = url & "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
-        If comSellingStation.Text <> "Select One" Then url = url & "&SellingStation=" & comSellingStation.Text.Replace("&", "|")
+        If comOriginStation.Enabled AndAlso comOriginStation.Text <> "Select One" Then url = url & "&OriginStation=" & comOriginStation.Text.Replace("&", "|")
+        If comDestinationStation.Enabled AndAlso comDestinationStation.Text <> "Select One" Then url = url & "&DestinationStation=" & comDestinationStation.Text.Replace("&", "|")
+        If comSellingStation.Enabled AndAlso comSellingStation.Text <> "Select One" Then url = url & "&SellingStation=" & comSellingStation.Text.Replace("&", "|")
         ' Only the first letter is sent: A for "Airport to Station" and S for "Station to
         ' Airport".
-        If comTravelDirection.Text <> "Select One" Then url = url & "&TravelDirection=" & comTravelDirection.Text.Substring(0, 1)
-        If comMachineType.Text <> "Select One" Then url = url & "&MachineType=" & comMachineType.Text
-        If comSalePoint.Text <> "Select One" Then url = url & "&SalePoint=" & comSalePoint.Text
+        If comTravelDirection.Enabled AndAlso comTravelDirection.Text <> "Select One" Then url = url & "&TravelDirection=" & comTravelDirection.Text.Substring(0, 1)
+        If comMachineType.Enabled AndAlso comMachineType.Text <> "Select One" Then url = url & "&MachineType=" & comMachineType.Text
+        If comSalePoint.Enabled AndAlso comSalePoint.Text <> "Select One" Then url = url & "&SalePoint=" & comSalePoint.Text
         If comStaff.Text <> "Select One" Then url = url & "&Staff=" & comStaff.Text.Replace("&", "|")
         ' The case numbers follow the item order of comTicketPrice in the designer. Index 0 is the
         ' "Select One" placeholder and sends nothing.
@@ -837,7 +844,7 @@ Public Class frmDWTQRMonthly
             comSalePoint.Enabled = True
             comPassengerType.Enabled = True
             ' The combo is reset to the placeholder before it is disabled, because cmdOK sends any
-            ' non-placeholder Text whether or not the combo is enabled.
+            ' non-placeholder staff Text whether or not the combo is enabled.
             comStaff.SelectedIndex = 0
             comStaff.Enabled = False
         End If
