@@ -331,7 +331,7 @@ Public Class frmDWTQRCancelledTickets
 
         Dim ex As New Excel
         If ex.OpenSpreadsheet(params(2)) = False Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         End If
 
         ex.PrintGridLines(False)

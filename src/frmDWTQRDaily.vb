@@ -631,10 +631,10 @@ Public Class frmDWTQRDaily
 
         ' Open a new Excel spreadsheet
         xlsApp = New Excel
-        ' If the file cannot be opened, the method returns without a message. The completed
-        ' handler still re-enables the form.
+        ' If the file cannot be opened, the method ends with this error, which the completed
+        ' handler shows after it re-enables the form.
         If Not xlsApp.OpenSpreadsheet(parameters(2)) Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         End If
 
         ' Set print options

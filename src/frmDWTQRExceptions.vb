@@ -384,9 +384,10 @@ Public Class frmDWTQRExceptions
 
         ' Create the spreadsheet
         Dim excel As New Excel
-        ' If the file cannot be opened, nothing is written and the file is not launched.
+        ' If the file cannot be opened, nothing is written and the completed handler shows the
+        ' error.
         If excel.OpenSpreadsheet(arrArgs(2)) = False Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         Else
             ' Hide gridlines
             excel.PrintGridLines(False)

@@ -357,9 +357,9 @@ Public Class frmDWTQRListing
 
                 Dim xls As New Excel
 
-                ' If the file cannot be opened, nothing is written. RunWorkerCompleted still runs
-                ' and re-enables the buttons.
-                If xls.OpenSpreadsheet(args(2)) = False Then Exit Sub
+                ' If the file cannot be opened, nothing is written. RunWorkerCompleted still runs,
+                ' re-enables the buttons and shows the error.
+                If xls.OpenSpreadsheet(args(2)) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
                 xls.PrintGridLines(False)
                 xls.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)
                 xls.SetMargin(Excel.MarginTypes.xlsLeftMargin, 1.5)

@@ -585,7 +585,7 @@ Public Class frmDWTQRMonthly
         Dim xls As New Excel
 
         'Open spreadsheet
-        If xls.OpenSpreadsheet(arguments(2)) = False Then Exit Sub
+        If xls.OpenSpreadsheet(arguments(2)) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
 
         'Sets options
         xls.PrintGridLines(False)

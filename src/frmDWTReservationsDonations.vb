@@ -155,7 +155,7 @@ Public Class frmDWTReservationsDonations
         Dim excelFile As New Excel
 
         If Not excelFile.OpenSpreadsheet(args(2)) Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         Else
             excelFile.PrintGridLines(False)
             excelFile.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)

@@ -1372,9 +1372,9 @@ Public Class frmDWTReservationsItemised
 
         'load excel
         spr = New Excel
-        ' If the file cannot be opened the export ends without a message; the completion handler
-        ' still resets the form.
-        If spr.OpenSpreadsheet(CStr(args(2))) = False Then Exit Sub
+        ' If the file cannot be opened the export ends with this error; the completion handler
+        ' resets the form and shows it.
+        If spr.OpenSpreadsheet(CStr(args(2))) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
         'set things up
         spr.PrintGridLines(False)
         spr.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)

@@ -216,7 +216,7 @@ Public Class frmDWTSpecial
         Dim xls As New Excel
 
         If xls.OpenSpreadsheet(args(2)) = False Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         End If
 
         xls.PrintGridLines(False)

@@ -241,9 +241,9 @@ Public Class frmDWTTBTickets
             'build the resulting spreadsheet
             Dim sp As New Excel
             Dim open As Boolean = sp.OpenSpreadsheet(args(2))
-            ' If the file cannot be opened, the work ends with no message, and RunWorkerCompleted
-            ' still restores the form.
-            If Not open Then Exit Sub
+            ' If the file cannot be opened, the work ends with this error, and RunWorkerCompleted
+            ' restores the form and shows it.
+            If Not open Then Throw New IO.IOException("The spreadsheet file could not be opened!")
 
             'create the spreadsheet header
             sp.PrintGridLines(False)

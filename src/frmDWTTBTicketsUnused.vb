@@ -110,8 +110,9 @@ Public Class frmDWTTBTicketsUnused
 
         Dim ex As Excel = New Excel
 
-        ' Returning here still raises RunWorkerCompleted, which restores the buttons and cursor.
-        If Not ex.OpenSpreadsheet(argument(2)) Then Return
+        ' This error still raises RunWorkerCompleted, which restores the buttons and cursor and
+        ' shows it.
+        If Not ex.OpenSpreadsheet(argument(2)) Then Throw New IO.IOException("The spreadsheet file could not be opened!")
 
         ex.PrintGridLines(False)
 

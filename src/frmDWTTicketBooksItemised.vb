@@ -918,8 +918,8 @@ Public Class frmDWTTicketBooksItemised
 
         '//Create excel spreadsheet, fill in header & specs
         spreadSheet = New Excel
-        ' If the file cannot be opened, the worker ends with nothing written.
-        If spreadSheet.OpenSpreadsheet(parameters(2)) = False Then Return
+        ' If the file cannot be opened, the worker ends with this error and nothing written.
+        If spreadSheet.OpenSpreadsheet(parameters(2)) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
 
         spreadSheet.PrintGridLines(False)
         spreadSheet.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)

@@ -252,9 +252,9 @@ Public Class frmDWTTranslinkGoExplore
         'Open the spreadsheet
         xls = New Excel
         ' If the file cannot be opened nothing is written, and the form is still restored by
-        ' RunWorkerCompleted.
+        ' RunWorkerCompleted, which shows this error.
         If Not xls.OpenSpreadsheet(arr(2)) Then
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
         End If
 
         'Setup and write the headers

@@ -258,7 +258,7 @@ Public Class frmDWTWebRTDaily
         'create a new instance of the excel class
         Dim excel As New Excel
         ' If the file cannot be opened, nothing is written and the sheet is not launched.
-        If excel.OpenSpreadsheet(params(2)) = False Then Exit Sub
+        If excel.OpenSpreadsheet(params(2)) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
 
         'set the page properties
         excel.PrintGridLines(False)

@@ -287,7 +287,7 @@ Public Class frmDWTWebRTMonthly
 
         If xlsApp.OpenSpreadsheet(MyArgs(2)) = False Then
 
-            Exit Sub
+            Throw New IO.IOException("The spreadsheet file could not be opened!")
 
         End If
 
