@@ -948,10 +948,10 @@ Public Class frmDWTReservationsItemised
         End If
 
         'section 6: Criteria
-        If comTravelAgent.Text <> "Select One" Then saveString = saveString & "&TravelAgent=" & comTravelAgent.Text.Replace("&", "|")
+        If comTravelAgent.Text <> "Select One" Then saveString = saveString & "&TravelAgent=" & Uri.EscapeDataString(comTravelAgent.Text.Replace("&", "|"))
         ' An "&" in a name would start a new argument in the query string, so it is sent as "|".
         ' The travel agent line above does the same.
-        If comAffiliate.Text <> "Select One" Then saveString = saveString & "&Affiliate=" & comAffiliate.Text.Replace("&", "|")
+        If comAffiliate.Text <> "Select One" Then saveString = saveString & "&Affiliate=" & Uri.EscapeDataString(comAffiliate.Text.Replace("&", "|"))
         ' The fixed designer lists hold no "&", so these values go as they stand.
         If comProduct.Text <> "Select One" Then saveString = saveString & "&Product=" & comProduct.Text
         If comMethod.Text <> "Select One" Then saveString = saveString & "&SaleMethod=" & comMethod.Text

@@ -182,7 +182,7 @@ Public Class frmDWTTBTickets
         ' An "&" in the customer name would be read as the start of a new argument, so it is sent
         ' as "|" instead. While the placeholder is still shown, no Customer argument is sent at
         ' all.
-        If comCustomer.Text <> "Select One" Then boxString += "&Customer=" + comCustomer.Text.Replace("&", "|")
+        If comCustomer.Text <> "Select One" Then boxString += "&Customer=" + Uri.EscapeDataString(comCustomer.Text.Replace("&", "|"))
         boxString += "&StartDate=" + txtTravelDate1.Text
         boxString += "&EndDate=" + txtTravelDate2.Text
 

@@ -708,7 +708,7 @@ Public Class frmDWTTicketBooksItemised
         End If
 
         If Me.comContactName.Text <> "Select One" Then
-            params &= "&ContactName=" & Me.comContactName.Text.Replace("&", "|")
+            params &= "&ContactName=" & Uri.EscapeDataString(Me.comContactName.Text.Replace("&", "|"))
         End If
         If Me.comSuburb.Text <> "Select One" Then
             params &= "&Suburb=" & Me.comSuburb.Text.Replace("&", "|")
