@@ -184,6 +184,11 @@ Public Class DWT2Tests
 
                 form.comTravelAgent.Text = "No Travel Agent"
                 Assert.Equal({"1000002|None|Single E-Ticket Airport to Station||Jones||21/05/2024|20|0|20"}, DWTTests.Save(form.cmdOK).Skip(1))
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Alpha Tours&TravelAgent=1")
+                Book("&ServiceType=31&Method=0&TravelAgent=Alpha Tours&PartyName=Zed&Adults=1&Amount=20&Nett=18&TravelDate1=22/05/2024")
+                form.comTravelAgent.Text = "Select One"
+                form.comSort1.Text = "Travel Agent / Affiliate"
+                Assert.Equal({"Zed", "Jones", "Smith"}, DWTTests.Save(form.cmdOK).Skip(1).Select(Function(r) r.Split("|"c)(4)))
                 form.txtTravelDate1.Text = "32/05/2024"
                 Assert.Empty(DWTTests.Save(form.cmdOK))
                 Assert.Equal("Invalid travel start date entered!", UI.Messages.Last())
@@ -339,10 +344,14 @@ Public Class DWT2Tests
                 Assert.Empty(DWTTests.Save(scans.cmdOK))
                 Assert.Equal("There are no matching rows in the database!", UI.Messages.Last())
 
+                UI.Send("Contacts", "&ContactAction=Add&ContactName=Jack%2BJill Cars&Corporate=1")
+                UI.Send("TicketBooks", "&SubAction=SaveSale&TicketType=0&ContactID=3&Method=Phone&StartTicket=300001&EndTicket=300002&Amount=18.00&PaymentStatus=Paid")
                 main.UnusedTicketsToolStripMenuItem.PerformClick()
                 Dim unused = Global.TABS.My.MyProject.Forms.frmDWTTBTicketsUnused
                 unused.comCustomer.Text = "Acme Limos"
                 Assert.Equal({"Customer|Sale ID|Ticket ID", "Acme Limos|1|100001", "Acme Limos|1|100002", "Acme Limos|1|100005"}, DWTTests.Save(unused.cmdOK))
+                unused.comCustomer.Text = "Jack+Jill Cars"
+                Assert.Equal({"Jack+Jill Cars|3|300001", "Jack+Jill Cars|3|300002"}, DWTTests.Save(unused.cmdOK).Skip(1))
 
                 main.LimousineTicketsToolStripMenuItem.PerformClick()
                 Dim limousines = Global.TABS.My.MyProject.Forms.frmDWTLimousineTickets
