@@ -113,13 +113,13 @@ Public Class frmGreenTickets
             Dim flgNotSequential As Boolean = False
             Dim i As Integer = 0
             Dim iCount As Integer = 1
-            Dim iTicketNumber As Integer = ticketNumber
+            Dim iTicketNumber As Long = ticketNumber
 
             ' Each following row must be exactly one more than the selected number. For example,
             ' 1200 needs 1201 to 1209 in the next rows. This relies on the server returning
             ' tickets in ascending order.
             For i = Me.lv.SelectedItems(0).Index + 1 To Me.lv.SelectedItems(0).Index + 9
-                If CInt(Me.lv.Items(i).Text) <> iTicketNumber + iCount Then
+                If CLng(Me.lv.Items(i).Text) <> iTicketNumber + iCount Then
                     flgNotSequential = True
                 End If
                 iCount = iCount + 1
@@ -145,10 +145,10 @@ Public Class frmGreenTickets
                 Dim flgNotSequential As Boolean = False
                 Dim i As Integer = 0
                 Dim iCount As Integer = 1
-                Dim iTicketNumber As Integer = ticketNumber
+                Dim iTicketNumber As Long = ticketNumber
 
                 For i = Me.lv.SelectedItems(0).Index + 1 To Me.lv.SelectedItems(0).Index + iNoTickets - 1
-                    If CInt(Me.lv.Items(i).Text) <> iTicketNumber + iCount Then
+                    If CLng(Me.lv.Items(i).Text) <> iTicketNumber + iCount Then
                         flgNotSequential = True
                     End If
                     iCount = iCount + 1
