@@ -22,7 +22,7 @@ Public Class frmDRADETOUnscheduledTransfers
 
         Dim aDate As Date = Today
         aDate = aDate.AddDays(daysMoved)
-        Dim stringDate As String = aDate.ToString("dd/MM/yyyy")
+        Dim stringDate As String = aDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         Me.Cursor = Cursors.WaitCursor
         Dim oWeb As New Web

@@ -114,7 +114,7 @@ Partial Public Class frmDRADETOWalkUp
 
         Dim myWeb As New Web
         myWeb.Action = "JalnoniaConnectFares"
-        myWeb.ExtraArgs = "&ACAction=WalkUpFares&TravelDate=" & Today.ToString("dd/MM/yyyy") & _
+        myWeb.ExtraArgs = "&ACAction=WalkUpFares&TravelDate=" & Today.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & _
                           "&Suburb1=" & comSuburb1.Text.Replace("&", "|") & _
                           "&Suburb2=" & suburb2.Replace("&", "|") & _
                           "&FareID=" & fareID
