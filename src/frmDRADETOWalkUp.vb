@@ -142,8 +142,8 @@ Partial Public Class frmDRADETOWalkUp
 
         Dim adults As Integer = 0
         Dim children As Integer = 0
-        If txtAdults.Text <> "" Then adults = CInt(txtAdults.Text)
-        If txtChildren.Text <> "" Then children = CInt(txtChildren.Text)
+        If txtAdults.Text <> "" Then Integer.TryParse(txtAdults.Text, adults)
+        If txtChildren.Text <> "" Then Integer.TryParse(txtChildren.Text, children)
 
         Dim fare As Double
         If myJourneyType = JourneyType.JalnoniaConnectReturnAirport Then
