@@ -232,7 +232,7 @@ Public Class frmFaresZonesSliding
     End Sub
 
     Public Sub remoteDeleteZone(ByVal zoneID As String, ByVal zoneName As String)
-        Dim rootNode As Integer
+        Dim rootNode As Integer = -1
         'Find the zone
         For i As Integer = 0 To tv.Nodes(0).Nodes.Count - 1
             If tv.Nodes(0).Nodes(i).Tag = zoneID Then
@@ -240,6 +240,7 @@ Public Class frmFaresZonesSliding
                 Exit For
             End If
         Next
+        If rootNode < 0 Then Exit Sub
         'If the zone currently showing
         If IsNothing(tv.SelectedNode) = False Then
             ' Fares are cleared only when the deleted zone is the one on show.
