@@ -227,7 +227,7 @@ Public Class frmFaresStations
         Dim zoneID As String = e.Node.Tag
         Dim objWeb As New Web
         objWeb.Action = "QRStations"
-        objWeb.ExtraArgs = "&QRAction=RenameZone&Zone=" & zoneID & "&ZoneName=" & e.Label
+        objWeb.ExtraArgs = "&QRAction=RenameZone&Zone=" & zoneID & "&ZoneName=" & Uri.EscapeDataString(e.Label)
         objWeb.ConnectToWebServer()
         If Not objWeb.result Then
             MsgBox(objWeb.serverMessage, MsgBoxStyle.Exclamation)
