@@ -85,7 +85,9 @@ Public Class frmQRLines
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim strName As String = qrLines.Add().Replace("Zone", "Line")
+        Dim strName As String = qrLines.Add()
+        qrLines.RenameZone(strName, strName.Replace("Zone", "Line"))
+        strName = strName.Replace("Zone", "Line")
         Dim web As New Web
         web.Action = "QRStations"
         web.ExtraArgs = "&QRAction=NewLine&Line=" & strName
