@@ -341,7 +341,7 @@ Public Class frmFaresZonesSliding
         wb.Action = "QRFares"
         ' The & in the fare name is swapped for | so it does not split the query string into extra
         ' arguments.
-        wb.ExtraArgs = "&QRAction=SlidingUpdateFare&Fare=" & remoteID & "&FareName=" & strName.Trim.Replace("&", "|") & _
+        wb.ExtraArgs = "&QRAction=SlidingUpdateFare&Fare=" & remoteID & "&FareName=" & Uri.EscapeDataString(strName.Trim.Replace("&", "|")) & _
         "&StartDate=" & strStartDate & "&EndDate=" & strEndDate & "&Adult1Single=" & strA1Single & "&Adult1Return=" & strA1Return & _
         "&Adult2Single=" & strA2Single & "&Adult2Return=" & strA2Return & "&Adult3Single=" & strA3Single & "&Adult3Return=" & strA3Return & _
         "&Adult4Single=" & strA4Single & "&Adult4Return=" & strA4Return & "&Child1Single=" & strC1Single & "&Child1Return=" & strC1Return & _
@@ -487,7 +487,7 @@ Public Class frmFaresZonesSliding
         wb.Action = "QRFares"
         ' The fare name gets the same &-to-| swap as in updateFare. The zone id comes from the
         ' selected node's Tag.
-        wb.ExtraArgs = "&QRAction=SlidingAddFare&Zone=" & tv.SelectedNode.Tag & "&FareName=" & strName.Trim.Replace("&", "|") & "&StartDate=" & strStartDate & _
+        wb.ExtraArgs = "&QRAction=SlidingAddFare&Zone=" & tv.SelectedNode.Tag & "&FareName=" & Uri.EscapeDataString(strName.Trim.Replace("&", "|")) & "&StartDate=" & strStartDate & _
         "&EndDate=" & strEndDate & "&Adult1Single=" & strA1Single & "&Adult1Return=" & strA1Return & "&Adult2Single=" & strA2Single & "&Adult2Return=" & strA2Return & _
         "&Adult3Single=" & strA3Single & "&Adult3Return=" & strA3Return & "&Adult4Single=" & strA4Single & "&Adult4Return=" & strA4Return & "&Child1Single=" & strC1Single & _
         "&Child1Return=" & strC1Return & "&Child2Single=" & strC2Single & "&Child2Return=" & strC2Return & "&Child3Single=" & strC3Single & "&Child3Return=" & strC3Return & _
