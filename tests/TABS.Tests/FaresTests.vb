@@ -129,6 +129,11 @@ Public Class FaresTests
                    fares.cmdDelete.PerformClick()
                    Assert.Equal(1, fares.lv.Items.Count)
                    Assert.Equal("1|1|Zone 1", UI.Send("QRFares", "&QRAction=BaseListZones"))
+                   ' A zone renamed here or on the Station List keeps the & or + typed in its name.
+                   Rename(fares.tv.Nodes(0).Nodes(0), "Inner & Outer")
+                   Assert.Equal("1|1|Inner & Outer", UI.Send("QRFares", "&QRAction=BaseListZones"))
+                   Rename(Forms.frmFaresStations.tv.Nodes(0).Nodes(0), "Inner + Bay")
+                   Assert.Equal("1|1|Inner + Bay", UI.Send("QRFares", "&QRAction=BaseListZones"))
 
                    ' A zone deleted here takes its fares with it and frees its stations.
                    Raise(fares, "tv_KeyDown", fares.tv, New KeyEventArgs(Keys.Delete))
@@ -252,6 +257,15 @@ Public Class FaresTests
                    specials.cmdDelete.PerformClick()
                    Assert.Equal({"Show & Ride"}, specials.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    Assert.Equal("", UI.Send("QRSpecials", "&SubAction=Touch"))
+                   ' A + in the name is kept as typed.
+                   OnDialog(Of frmQRSpecialsAdd)(Sub(d)
+                                                     d.txtName.Text = "Park + Ride"
+                                                     d.txtStartDate.Text = Shown(Today)
+                                                     d.txtEndDate.Text = ""
+                                                     d.cmdOK.PerformClick()
+                                                 End Sub)
+                   specials.cmdNew.PerformClick()
+                   Assert.EndsWith("|Park + Ride", UI.Send("QRSpecials", "&SubAction=Touch"))
                End Sub)
     End Sub
 
@@ -471,6 +485,8 @@ Public Class FaresTests
                    fares.lv.Items(0).Selected = True
                    Drop(fares, "lvTravelAgents_DragDrop", fares.lvTravelAgents, "ContactSearch|" & sunny & "|Sunny Tours|" & blue & "|Blue Sky Travel")
                    Drop(fares, "lvTravelAgents_DragDrop", fares.lvTravelAgents, "Buckets|" & sunny & "|Sunny Tours")
+                   ' A file dropped on the list is not text, and is refused.
+                   Raise(fares, "lvTravelAgents_DragDrop", fares.lvTravelAgents, New DragEventArgs(New DataObject(DataFormats.FileDrop, {"agents.txt"}), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy))
                    Assert.Equal({"Blue Sky Travel", "Sunny Tours"}, fares.lvTravelAgents.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    fares.lvTravelAgents.Items(0).Selected = True
                    Raise(fares, "lvTravelAgents_KeyDown", fares.lvTravelAgents, New KeyEventArgs(Keys.Delete))
@@ -479,14 +495,18 @@ Public Class FaresTests
                    fares.lv.Items(0).Selected = True
                    OnDialog(Of frmFaresZonesSlidingAdd)(Sub(f)
                                                             Assert.Equal("Groups & Families", f.txtName.Text)
+                                                            f.txtName.Text = "Groups + Families"
                                                             f.txtC4Return.Text = "1.50"
                                                             f.cmdOK.PerformClick()
                                                         End Sub)
                    fares.cmdEdit.PerformClick()
                    Assert.Equal("$ 1.50", fares.lv.Items(0).SubItems(18).Text)
+                   Assert.Equal("Groups + Families", UI.Send("QRFares", "&QRAction=SlidingFareDetails&Fare=" & fares.lv.Items(0).Tag).Split(CChar(vbLf))(0))
                    fares.lv.Items(0).Selected = True
                    fares.cmdDelete.PerformClick()
                    Assert.Equal("0|1|Zone 1", UI.Send("QRFares", "&QRAction=SlidingListZones"))
+                   Rename(fares.tv.Nodes(0).Nodes(0), "Coast & Hinterland")
+                   Assert.Equal("0|1|Coast & Hinterland", UI.Send("QRFares", "&QRAction=SlidingListZones"))
                End Sub)
     End Sub
 
@@ -515,10 +535,14 @@ Public Class FaresTests
                    Raise(lines, "lvZone_KeyDown", lines.lvLine, New KeyEventArgs(Keys.Delete))
                    Assert.Equal({"Central"}, lines.lvLine.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
                    Assert.Equal(first.Tag & "|Northern|1|Central", UI.Send("QRStations", "&QRAction=ListLines").Split(CChar(vbLf))(2))
+                   Rename(first, "Northern & Coast")
+                   Assert.Equal(first.Tag & "|Northern & Coast|1|Central", UI.Send("QRStations", "&QRAction=ListLines").Split(CChar(vbLf))(2))
 
                    main.mnuQRStationClasses.PerformClick()
                    Dim classes = Forms.frmQRClasses
                    classes.cmdNewClass.PerformClick()
+                   Rename(classes.tv.Nodes(0).Nodes(0), "Gold + Silver")
+                   Assert.EndsWith("|Gold + Silver", UI.Send("QRStations", "&QRAction=ListClasses").Split(CChar(vbLf))(1))
                    classes.tv.SelectedNode = classes.tv.Nodes(0).Nodes(0)
                    classes.lvAvailable.Items(0).Selected = True
                    Drop(classes, "lvClass_DragDrop", classes.lvClass, "StationsAvailable|4|" & classes.lvAvailable.Items(0).Text)
