@@ -403,6 +403,9 @@ Public Class FinanceTests
                    Assert.Equal({"The start ticket number is higher than the end ticket number!"}, UI.Messages.Select(Function(m) m.Trim()))
                    Assert.Empty(Forms.frmManageGreenTickets.lv.Items)
                    Assert.False(Takes(Forms.frmManageGreenTicketsAdd.txtStartTicket, "x"c))
+                   ' Ten-digit ticket numbers are taken.
+                   AddGreenTickets("3000000000", "3000000009")
+                   Assert.Equal(1, Forms.frmManageGreenTickets.lv.Items.Count)
                End Sub)
     End Sub
 

@@ -179,6 +179,15 @@ Public Class Resv2Tests
                                        d.comNumber.SelectedItem = "3"
                                    End Sub)
                    Assert.Equal("In order to process 3 tickets, there must be 3 sequential tickets available!", UI.Messages.Last())
+                   ' One ticket of that type as the dialog opens, with a + in the comments.
+                   process("5000", Sub(d) d.txtComments.Text = "Mum + 2 kids")
+                   Assert.Equal({"5001"}, screen.lv.Items.Cast(Of ListViewItem).Select(Function(l) l.Text))
+                   Assert.Equal("Y|N|5551|Mum + 2 kids", String.Join("|", UI.Send("GreenTickets", "&SubAction=LoadTicket&TicketType=2&TicketNumber=5000").Split("|"c).Skip(4)))
+                   ' A book of 10 of ten-digit ticket numbers.
+                   UI.Send("GreenTickets", "&SubAction=AddGroup&SalePoint=1&TicketType=1&StartTicket=3000000000&EndTicket=3000000009")
+                   screen.comTicketType.SelectedIndex = 1
+                   process("3000000000", Sub(d) d.rbBookof10.Checked = True)
+                   Assert.Empty(screen.lv.Items)
                End Sub)
     End Sub
 
