@@ -14,8 +14,9 @@ Public Class frmPrebookedSingleQR
 
         labBookingNumber.Text = remoteID
 
-        ' Starts empty so that Accept after a failed fetch sends an empty ID rather than a stale one.
+        ' Starts empty so that no stale ID from an earlier booking is kept.
         tripID = ""
+        cmdOK.Enabled = True
 
         Dim Web As New Web
         Web.Action = "Prebook"
@@ -24,6 +25,8 @@ Public Class frmPrebookedSingleQR
 
         If Web.result = False Then
             MsgBox(Web.serverMessage, MsgBoxStyle.Exclamation)
+            ' Without the trip there is nothing to confirm.
+            cmdOK.Enabled = False
 
         Else
 

@@ -6,6 +6,7 @@ Public Class frmPrebookedSingleTransfer
 
         labBookingNumber.Text = remoteID
         tripID = ""
+        cmdOK.Enabled = True
 
         Dim remoteData As New Web
         remoteData.Action = "Prebook"
@@ -14,6 +15,8 @@ Public Class frmPrebookedSingleTransfer
         remoteData.ConnectToWebServer()
         If remoteData.result = False Then
             MsgBox(remoteData.serverMessage, MsgBoxStyle.Exclamation)
+            ' Without the trip there is nothing to confirm.
+            cmdOK.Enabled = False
         Else
             ' Fields are read by position from the newline-separated reply, starting at index 1; a
             ' reply with fewer than eight lines throws here.
