@@ -14,10 +14,12 @@ Public Class frmPrebookedTravel
         secondCount = secondCount + 1
         ' Timer1 ticks every 1000 ms, so 300 ticks is a refresh every 5 minutes.
         If secondCount >= 300 Then
+            Timer1.Stop()
             Cursor = Cursors.WaitCursor
             loadBookings()
             Cursor = Cursors.Default
             secondCount = 0
+            Timer1.Start()
         End If
     End Sub
 
