@@ -279,7 +279,7 @@ Partial Public Class frmMonthlySummary
         labCBDActual.Text = workingAmount.ToString("#,###,##0")
         labCBDTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labCBDDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labCBDPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labCBDPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         ' The Gold Coast balance gets back the GC portions of pass sales from both the walkup and
         ' offline splits.
@@ -288,14 +288,14 @@ Partial Public Class frmMonthlySummary
         labGoldCoastActual.Text = workingAmount.ToString("#,###,##0")
         labGoldCoastTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labGoldCoastDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labGoldCoastPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labGoldCoastPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         workingAmount = totalWalkupInBoundSubAFare + totalWalkupOutBoundSubAFare + totalOfflineSubAFare - totalAgentSubFare - (totalSQSubFare * discountPercentage)
         workingAmountTarget = targetWalkupSuburban + targetOfflineSuburban
         labSuburbanActual.Text = workingAmount.ToString("#,###,##0")
         labSuburbanTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labSuburbanDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labSuburbanPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labSuburbanPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         ' Qantas and Virgin fares are counted as terminal transfer revenue.
         workingAmount = totalWalkupTransfersAFare + totalOfflineTransfersAFare + totalQantasFare + totalVirginFare - totalAgentTransfersFare - (totalSQTransfersFare * discountPercentage)
@@ -303,7 +303,7 @@ Partial Public Class frmMonthlySummary
         labTransfersActual.Text = workingAmount.ToString("#,###,##0")
         labTransfersTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labTransfersDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labTransfersPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labTransfersPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         workingAmount = totalWalkupWeeklyAFare
         workingAmountTarget = targetWalkupWeeklies
@@ -313,7 +313,7 @@ Partial Public Class frmMonthlySummary
         labWalkupWeeklyTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labWeeklyDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
         labWalkupWeeklyDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labWeeklyPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labWeeklyPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         workingAmount = totalWalkupTouristFare
         workingAmountTarget = targetWalkupTouristCard
@@ -323,7 +323,7 @@ Partial Public Class frmMonthlySummary
         labWalkupTouristTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labTouristDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
         labWalkupTouristDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labTouristPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labTouristPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         ' The Jalnonia Connect balance carries limousine, operator, Conxion and the whole
         ' gcoTotal, plus both AC portions of pass sales.
@@ -332,7 +332,7 @@ Partial Public Class frmMonthlySummary
         labJalnoniaConnectActual.Text = workingAmount.ToString("#,###,##0")
         labJalnoniaConnectTarget.Text = workingAmountTarget.ToString("#,###,##0")
         labJalnoniaConnectDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
-        labJalnoniaConnectPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labJalnoniaConnectPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
         labTotalActual.Text = grandTotal.ToString("#,###,##0")
         labTotalTarget.Text = targetTotal.ToString("#,###,##0")
@@ -340,8 +340,10 @@ Partial Public Class frmMonthlySummary
         Dim percent_difference As Double
 
         ' Same as (grandTotal - targetTotal) / targetTotal * 100, e.g. 110000 against 100000 gives
-        ' 10.00 %.
-        percent_difference = ((grandTotal / targetTotal) * 100) - 100
+        ' 10.00 %. With no target it stays 0.
+        If targetTotal <> 0 Then
+            percent_difference = ((grandTotal / targetTotal) * 100) - 100
+        End If
 
         labTotalPercentage.Text = percent_difference.ToString("0.00") & " %"
 
@@ -514,13 +516,13 @@ Partial Public Class frmMonthlySummary
         labJDifference.Text = (totalJetStar - targetJetStar).ToString("#,###,##0")
         labSPDifference.Text = (workingAmount - workingAmountTarget).ToString("#,###,##0")
 
-        labDPercentage.Text = ((totalDomestic - targetDomestic) / targetDomestic * 100).ToString("0.00") & " %"
-        labQPercentage.Text = ((totalQantas - targetQantas) / targetQantas * 100).ToString("0.00") & " %"
-        labVPercentage.Text = ((totalVirgin - targetVirgin) / targetVirgin * 100).ToString("0.00") & " %"
-        labIPercentage.Text = ((totalInternational - targetInternational) / targetInternational * 100).ToString("0.00") & " %"
-        labCPercentage.Text = ((totalCounter - targetCounter) / targetCounter * 100).ToString("0.00") & " %"
-        labJPercentage.Text = ((totalJetStar - targetJetStar) / targetJetStar * 100).ToString("0.00") & " %"
-        labSPPercentage.Text = ((workingAmount - workingAmountTarget) / workingAmountTarget * 100).ToString("0.00") & " %"
+        labDPercentage.Text = targetPercentage(totalDomestic, targetDomestic)
+        labQPercentage.Text = targetPercentage(totalQantas, targetQantas)
+        labVPercentage.Text = targetPercentage(totalVirgin, targetVirgin)
+        labIPercentage.Text = targetPercentage(totalInternational, targetInternational)
+        labCPercentage.Text = targetPercentage(totalCounter, targetCounter)
+        labJPercentage.Text = targetPercentage(totalJetStar, targetJetStar)
+        labSPPercentage.Text = targetPercentage(workingAmount, workingAmountTarget)
 
 
         ' Calculate the daily average
@@ -590,6 +592,13 @@ Partial Public Class frmMonthlySummary
         Cursor = Cursors.Default
     End Sub
 
+
+    ' The actual's difference from its target as a percentage. With no target it shows 0.00 %,
+    ' as the guarded figures do.
+    Private Function targetPercentage(ByVal actual As Double, ByVal target As Double) As String
+        If target = 0 Then Return "0.00 %"
+        Return ((actual - target) / target * 100).ToString("0.00") & " %"
+    End Function
 
     Private Sub comPrediction_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comPrediction.SelectedIndexChanged
         ' With no month selected there is nothing to summarise, and DateTime.DaysInMonth would
