@@ -260,10 +260,8 @@ Partial Public Class frmMonthlySummary
         totalAgentACFare = 0
         runningDate = startDate
         For count = 0 To daysInMonth - 1
-            ' Here only a positive value counts as recorded, whereas the first pass accepted any
-            ' nonzero value. A day with a negative value is therefore averaged above but estimated
-            ' here.
-            If walkupInBoundCBDAFare(count) > 0 Then
+            ' Any nonzero value counts as recorded, as in the first pass.
+            If walkupInBoundCBDAFare(count) <> 0 Then
                 totalWalkupLimoFare += walkupLimoFare(count)
                 totalOfflineLimoFare += offlineLimoFare(count)
                 totalWalkupSmartPassFare += walkupSmartPassFare(count)
@@ -623,9 +621,8 @@ Partial Public Class frmMonthlySummary
         totalAgentACFare = 0
         runningDate = startDate
         For count = 0 To daysInMonth - 1
-            ' Only a positive value counts as recorded here, while the first pass accepted any
-            ' nonzero value.
-            If walkupInBoundCBDAFare(count) > 0 Then
+            ' Any nonzero value counts as recorded, as in the first pass.
+            If walkupInBoundCBDAFare(count) <> 0 Then
                 totalWalkupLimoFare += walkupLimoFare(count)
                 totalOfflineLimoFare += offlineLimoFare(count)
                 totalWalkupSmartPassFare += walkupSmartPassFare(count)

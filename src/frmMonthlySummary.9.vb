@@ -469,9 +469,9 @@ Partial Public Class frmMonthlySummary
             offlineTripsItem = lvOfflineTrips.Items.Add(tempDate2)
             offlineTripsItem.SubItems.Add(tempDate3)
 
-            ' Only a positive value here makes the row show actual figures. Any other day goes to
-            ' the estimate branch and is greyed.
-            If walkupInBoundCBDAFare(counter2) > 0 Then
+            ' A nonzero value here, as in the first pass, makes the row show actual figures. A day
+            ' without one goes to the estimate branch and is greyed.
+            If walkupInBoundCBDAFare(counter2) <> 0 Then
                 ' The day total includes AC, nominal and tourist, so it equals the sum of the
                 ' eleven value columns that follow.
                 totalSales = walkupInBoundCBDAFare(counter2) + _
