@@ -313,7 +313,7 @@ Partial Public Class frmMonthlySummary
                     ' as a percentage. Example: 110 with min 80 and range 40 gives (110 - 80) / 40
                     ' * 100 = 75. A figure outside min to max gives a value below 0 or above 100,
                     ' and the estimate then falls outside the band.
-                    percentageMonth = ((lastMonthFigures(count) - lastMonthMinimum) / standardDeviationLastMonth) * 100
+                    percentageMonth = ((If(lastMonthFigures(count) = 0, lastMonthAverage, lastMonthFigures(count)) - lastMonthMinimum) / standardDeviationLastMonth) * 100
                     percentageFiguresAdd = 0
 
 
@@ -673,7 +673,7 @@ Partial Public Class frmMonthlySummary
                     ' This is the position of last year's same-day figure within its min to max.
                     ' Example: 275 with min 200 and range 100 gives 75. A figure outside that span
                     ' gives a percentage outside 0 to 100.
-                    percentageYear = ((lastYearFigures(count) - lastYearMinimum) / standardDeviationLastYear) * 100
+                    percentageYear = ((If(lastYearFigures(count) = 0, lastYearAverage, lastYearFigures(count)) - lastYearMinimum) / standardDeviationLastYear) * 100
                     percentageFiguresAdd = 0
 
 

@@ -531,7 +531,7 @@ Partial Public Class frmMonthlySummary
                     ' of 500 give 50. The value is not clamped, so a figure outside the
                     ' minimum-to-maximum range gives a percentage below 0 or above 100. The
                     ' forecast then falls outside the range from base to base plus scaled value.
-                    Dim percentage As Double = ((lastMonthFigures(day) - lastMonthMinimum) / scaleOfficeSales * 100)
+                    Dim percentage As Double = ((If(lastMonthFigures(day) = 0, lastMonthWorkingDays, lastMonthFigures(day)) - lastMonthMinimum) / scaleOfficeSales * 100)
 
 
                     Dim percentageAdjustment As Double = 0

@@ -644,7 +644,7 @@ Partial Public Class frmMonthlySummary
                     ' year's minimum (0) and maximum (100). Example: a min of 8,000, a max of
                     ' 12,000 and a figure of 9,000 give 25. The ratio stays within 0 to 100 only
                     ' for figures inside that range.
-                    lastYearMaxMinRatio = (lastYearFigures(counter2) - lastYearMinimum) / lastYearMaxMin * 100
+                    lastYearMaxMinRatio = (If(lastYearFigures(counter2) = 0, averageOfData, lastYearFigures(counter2)) - lastYearMinimum) / lastYearMaxMin * 100
 
                     ' Daily Sales
                     averageWalkupInBoundCBDAFareDaily = averageWalkupInBoundCBDAFareAdjusted + lastYearMaxMinRatio * averageWalkupInBoundCBDAFareTemp / 100
