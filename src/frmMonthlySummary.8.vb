@@ -98,8 +98,8 @@ Partial Public Class frmMonthlySummary
         Dim offlineCBDAFareTotal, offlineGCAFareTotal, offlineSubAFareTotal, offlineTransfersAFareTotal As Double
         Dim workdayOfflineCBDTripsScaled, workdayOfflineGCTripsScaled, workdayOfflineSubTripsScaled, workdayOfflineTransfersTripsScaled As Double
         Dim offlineCBDTripsTotal, offlineGCTripsTotal, offlineSubTripsTotal, offlineTransfersTripsTotal As Double
-        Dim workdayDomesticScaled, workdayQantasScaled, workdayVirginScaled, workdayInternationalScaled, workdayCounterScaled As Double
-        Dim workdayDomesticTotal, workdayQantasTotal, workdayVirginTotal, workdayInternationalTotal, workdayCounterTotal As Double
+        Dim workdayDomesticScaled, workdayQantasScaled, workdayVirginScaled, workdayInternationalScaled, workdayCounterScaled, workdayJetStarScaled As Double
+        Dim workdayDomesticTotal, workdayQantasTotal, workdayVirginTotal, workdayInternationalTotal, workdayCounterTotal, workdayJetStarTotal As Double
         Dim kidsTravelFreeTripsAverage, kidsTravelFreeTripsScaled, kidsTravelFreeTripsTotal As Double
         Dim scaleOfficeSales As Double
         workdayOfflineTripTotal = 0
@@ -312,18 +312,18 @@ Partial Public Class frmMonthlySummary
                 offlineSubTripsTotal = workdayOfflineSubTrips - (workdayOfflineSubTripsScaled / 2)
                 offlineTransfersTripsTotal = workdayOfflineTransfersTrips - (workdayOfflineTransfersTripsScaled / 2)
 
-                ' JetStar has an average but no scaled value or base. Forecast days set it to 0
-                ' below.
                 workdayDomesticScaled = scaleOfficeSales / lastMonthWorkingDays * workdayDomestic
                 workdayQantasScaled = scaleOfficeSales / lastMonthWorkingDays * workdayQantas
                 workdayVirginScaled = scaleOfficeSales / lastMonthWorkingDays * workdayVirgin
                 workdayInternationalScaled = scaleOfficeSales / lastMonthWorkingDays * workdayInternational
                 workdayCounterScaled = scaleOfficeSales / lastMonthWorkingDays * workdayCounter
+                workdayJetStarScaled = scaleOfficeSales / lastMonthWorkingDays * workdayJetStar
                 workdayDomesticTotal = workdayDomestic - (workdayDomesticScaled / 2)
                 workdayQantasTotal = workdayQantas - (workdayQantasScaled / 2)
                 workdayVirginTotal = workdayVirgin - (workdayVirginScaled / 2)
                 workdayInternationalTotal = workdayInternational - (workdayInternationalScaled / 2)
                 workdayCounterTotal = workdayCounter - (workdayCounterScaled / 2)
+                workdayJetStarTotal = workdayJetStar - (workdayJetStarScaled / 2)
 
                 ' Kids-travel-free trips get a base and scaled value like the fare types, so their
                 ' forecast uses the same percentage of the spread.
@@ -669,17 +669,15 @@ Partial Public Class frmMonthlySummary
                     totalOfflineACTrips += offlineACTripsAmount
 
 
-                    ' Domestic, Qantas, Virgin, international and counter forecasts only feed the
-                    ' class-level totals and are not shown in the lists.
+                    ' Domestic, Qantas, Virgin, international, counter and JetStar forecasts only
+                    ' feed the class-level totals and are not shown in the lists.
                     domesticAmount = workdayDomesticTotal + (percentage * workdayDomesticScaled / 100)
 
                     qantasAmount = workdayQantasTotal + (percentage * workdayQantasScaled / 100)
                     virginAmount = workdayVirginTotal + (percentage * workdayVirginScaled / 100)
                     internationalAmount = workdayInternationalTotal + (percentage * workdayInternationalScaled / 100)
                     counterAmount = workdayCounterTotal + (percentage * workdayCounterScaled / 100)
-
-                    ' Forecast days add nothing to JetStar. Only actual days feed totalJetStar.
-                    jetStarAmount = 0
+                    jetStarAmount = workdayJetStarTotal + (percentage * workdayJetStarScaled / 100)
 
                     totalDomestic += domesticAmount
                     totalQantas += qantasAmount
