@@ -132,9 +132,8 @@ Public Class frmPreGCTravel
         ' date; labDate is set here so it always shows the date that was loaded.
         th = th.AddDays(daysMoved)
         labDate.Text = th.ToLongDateString
-        ' The "/" in a custom format is the current culture's date separator, so the server
-        ' receives day, month, year in that order with whatever separator the machine uses.
-        d = th.ToString("dd/MM/yyyy")
+        ' The invariant culture keeps "/" as the separator whatever the regional settings.
+        d = th.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
 
         Cursor = Cursors.WaitCursor
 

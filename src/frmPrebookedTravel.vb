@@ -28,8 +28,9 @@ Public Class frmPrebookedTravel
         lv.Items.Clear()
         lv.ListViewItemSorter = Nothing
 
-        ' The date is sent as day/month/year, the same format the TTSegment request uses.
-        Dim tday As String = Today.ToString("dd/MM/yyyy")
+        ' The date is sent as day/month/year with "/" whatever the regional settings, the same
+        ' format the TTSegment request uses.
+        Dim tday As String = Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
 
         Cursor = Cursors.WaitCursor
 
@@ -467,7 +468,7 @@ Public Class frmPrebookedTravel
                 ' Ask them whether to generate 2 vouchers, or a return voucher
                 Dim web As New Web
                 web.Action = "Prebook"
-                web.ExtraArgs = "&SubAction=TTSegment&BookingNumber=" & resNo & "&TravelDate=" & Today.ToString("dd/MM/yyyy")
+                web.ExtraArgs = "&SubAction=TTSegment&BookingNumber=" & resNo & "&TravelDate=" & Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
                 web.ConnectToWebServer()
 
                 If web.result = False Then

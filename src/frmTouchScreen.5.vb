@@ -367,8 +367,8 @@ Partial Public Class frmTouchScreen
         ' way.
         Me.Cursor = Cursors.WaitCursor
         myWeb.Action = "ReservationUtils"
-        ' The date goes to the server as day/month/year.
-        myWeb.ExtraArgs = "&SubAction=CheckStopSell&StopSellDate=" + Today.ToString("dd/MM/yyyy")
+        ' The date goes to the server as day/month/year, with "/" whatever the regional settings.
+        myWeb.ExtraArgs = "&SubAction=CheckStopSell&StopSellDate=" + Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
         myWeb.ConnectToWebServer()
 
         If myWeb.result = False Then

@@ -457,7 +457,7 @@ Partial Public Class frmTouchScreen
     Private Sub showLuggagePanel(ByVal fromPanel As Panel)
         Dim myWeb As New Web
         myWeb.Action = "Timetable"
-        myWeb.ExtraArgs = "&SubAction=TodaysDepartures&TravelDate=" & Today.ToString("dd/MM/yyyy") & "&DisplayMode=24"
+        myWeb.ExtraArgs = "&SubAction=TodaysDepartures&TravelDate=" & Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture) & "&DisplayMode=24"
         myWeb.ConnectToWebServer()
         If myWeb.result = False Then
             MsgBox(myWeb.serverMessage, MsgBoxStyle.Exclamation)

@@ -60,7 +60,7 @@ Public Class frmTouchScreenSpecials
         Me.Cursor = Cursors.WaitCursor
         Dim myWeb As New Web
         myWeb.Action = "QRSpecials"
-        myWeb.ExtraArgs = "&SubAction=TouchSale&SpecialID=" & remoteID & "&Passengers=" & paxCount.ToString & "&TravelDate=" & DateAndTime.Today.ToString("dd/MM/yyyy")
+        myWeb.ExtraArgs = "&SubAction=TouchSale&SpecialID=" & remoteID & "&Passengers=" & paxCount.ToString & "&TravelDate=" & DateAndTime.Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
         myWeb.ConnectToWebServer()
         Me.Cursor = Cursors.Default
 
