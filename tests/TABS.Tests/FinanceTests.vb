@@ -151,8 +151,14 @@ Public Class FinanceTests
 
                    ' The ticket offices' sales reach the data warehouse from the ticket system.
                    UI.Server.Seed("dwt-seed.sql")
+                   ' Tour East sold on the Gold Coast only that month.
+                   UI.Send("Finance", "&SubAction=SaveTourEast&TourEastMonths=01/05/2024&TourEastCBD=&TourEastCBDTrips=&TourEastGoldCoast=500&TourEastGoldCoastTrips=10")
                    screen = Summary(main, 2024, 5)
                    Assert.Equal({"7", "49", "0"}, {screen.labInboundCBD.Text, screen.labOutboundCBD.Text, screen.labOfflineCBD.Text})
+                   Dim total = screen.lvTransfers.Items(screen.lvTransfers.Items.Count - 1)
+                   Assert.Equal({"10", "500", "10", "500"}, {total.SubItems(2).Text, total.SubItems(3).Text, total.SubItems(4).Text, total.SubItems(5).Text})
+                   ' No target entered for the month.
+                   Assert.Equal({"0.00 %", "0.00 %", "0.00 %"}, {screen.labGrandPercentage.Text, screen.labCBDPercentage.Text, screen.labTotalPercentage.Text})
                    Dim day = screen.lvDailySales.Items(12)
                    Assert.Equal({"Monday", "13/05/2024", "7", "49"}, {day.Text, day.SubItems(1).Text, day.SubItems(3).Text, day.SubItems(4).Text})
 
