@@ -90,7 +90,11 @@ Public Class TouchTests
                    WithKiosk(main, Sub(kiosk)
                        ' The customer before leaves at the luggage with both flags on: they start again with the sheet.
                        kiosk.cmdStartPB1.PerformClick()
+                       ' A mobile of the international prefix alone leaves no number.
+                       kiosk.txtMobile.Text = "0011"
                        kiosk.Button51.PerformClick()
+                       Assert.True(kiosk.panelPax.Visible)
+                       Assert.Equal("", kiosk.txtMobile.Text)
                        kiosk.cmdPaxNoReturn.PerformClick()
                        UI.Dialogs(GetType(frmTouchScreenSeats)) = Sub(f) CType(f, frmTouchScreenSeats).cmdOK.PerformClick()
                        kiosk.Button8.PerformClick()
