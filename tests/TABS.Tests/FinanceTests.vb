@@ -196,6 +196,9 @@ Public Class FinanceTests
                    Dim day = screen.lvTrips.Items(Today.Day - 1)
                    Assert.Equal({"15", "2", "1", "1", "10", "1"}, {day.SubItems(2).Text, day.SubItems(3).Text, day.SubItems(5).Text, day.SubItems(8).Text,
                                                                  day.SubItems(9).Text, day.SubItems(10).Text})
+                   ' A machine that writes dates with a dash gets the same figures.
+                   screen.Close()
+                   UI.WithDateSeparator("-", Sub() Assert.Equal("15", Summary(main).labInboundGoldCoast.Text))
                End Sub)
     End Sub
 

@@ -79,6 +79,8 @@ Public Class TouchTests
                        Assert.False(kiosk.cmdStartPB3.Visible)
                        Assert.True(kiosk.cmdPreviousPrebooked.Visible)
                    End Sub)
+                   ' A machine that writes dates with a dash lists the same trips.
+                   UI.WithDateSeparator("-", Sub() WithKiosk(main, Sub(kiosk) Assert.Equal("Party 1", kiosk.labStartName1.Text)))
                End Sub)
     End Sub
 

@@ -97,6 +97,20 @@ Public Class UI
         Return Global.TABS.My.MyProject.Forms.frmMain
     End Function
 
+    ' Runs the body under regional settings that write dates with another separator, as some
+    ' machines' do.
+    Public Shared Sub WithDateSeparator(ByVal separator As String, ByVal body As Action)
+        Dim before = Thread.CurrentThread.CurrentCulture
+        Dim culture = CType(before.Clone(), Globalization.CultureInfo)
+        culture.DateTimeFormat.DateSeparator = separator
+        Thread.CurrentThread.CurrentCulture = culture
+        Try
+            body()
+        Finally
+            Thread.CurrentThread.CurrentCulture = before
+        End Try
+    End Sub
+
     ' Pumps events until the condition holds, or fails after the timeout.
     Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20)
         Dim until = DateTime.Now.AddSeconds(seconds)
