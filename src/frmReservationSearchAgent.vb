@@ -49,9 +49,10 @@ Public Class frmReservationSearchAgent
 
         entry = New Web
         entry.Action = "Reservations"
-        ' The server reads arguments split on "&", so any "&" in an agent name is sent as "|".
+        ' The server reads arguments split on "&", so any "&" in an agent name is sent as "|", and the
+        ' name is percent-encoded so that a "+" stays a "+".
         ' Empty dates are sent as empty values, which leaves that end of the range open.
-        entry.ExtraArgs = "&ResAction=SearchAgent&TravelAgent=" & comTravelAgent.Text.Replace("&", "|") & "&StartDate=" & txtStartDate.Text & "&EndDate=" & txtEndDate.Text
+        entry.ExtraArgs = "&ResAction=SearchAgent&TravelAgent=" & Uri.EscapeDataString(comTravelAgent.Text.Replace("&", "|")) & "&StartDate=" & txtStartDate.Text & "&EndDate=" & txtEndDate.Text
         entry.ConnectToWebServer()
 
         If entry.result = False Then
