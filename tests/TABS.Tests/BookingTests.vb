@@ -400,6 +400,20 @@ Public Class BookingTests
                    Dim sent = IO.Directory.GetDirectories(mail).Single()
                    Assert.StartsWith("To: hal@example.com" & vbLf & "Subject: Tax Invoice R1000001", IO.File.ReadAllText(IO.Path.Combine(sent, "message.txt")))
                    Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(sent, "Invoice R1000001.pdf")))
+
+                   ' Invoiced again with MYOB out of reach, the invoice waits in an alert as it was typed.
+                   UI.Dialogs(GetType(frmReservationInvoice)) = Sub(f)
+                                                                    Dim again = CType(f, frmReservationInvoice)
+                                                                    again.chkMYOB.Checked = False
+                                                                    again.txtOrderNumber.Text = "PO 7+8"
+                                                                    again.txtDescription.Text = "Airport transfer, 2 adults + 1 child"
+                                                                    again.cmdOK.PerformClick()
+                                                                End Sub
+                   PrintOnOK()
+                   booking.cmdInvoice.PerformClick()
+                   UI.WaitFor(Function() Not booking.myob.IsBusy)
+                   Dim kept = UI.Send("MYOB", "&SubAction=InvoiceDetails&AlertID=1").Split(CChar(vbLf))
+                   Assert.Equal({"PO 7+8", "R1000001", "Airport transfer, 2 adults + 1 child"}, {kept(6), kept(7), kept(8)})
                End Sub)
     End Sub
 
@@ -435,6 +449,15 @@ Public Class BookingTests
                    booking = Opened()
                    Assert.Equal("Sent on " & Today.ToString("dd/MM/yyyy"), booking.labConEmailConfirmation.Text)
                    Assert.Equal("Confirmation emailed to eve@example.com", History(booking).Last())
+
+                   ' A "+" in the address goes as typed.
+                   booking.txtEmail.Text = "eve+rail@example.com"
+                   booking.cmdEmailConfirmation.PerformClick()
+                   UI.WaitFor(Function() Not booking.thread.IsBusy)
+                   booking.Close()
+                   UI.WaitFor(Function() booking.IsDisposed)
+                   main.mnuReloadReservation.PerformClick()
+                   Assert.Equal("Confirmation emailed to eve+rail@example.com", History(Opened()).Last())
                End Sub)
     End Sub
 
@@ -453,7 +476,7 @@ Public Class BookingTests
                    UI.Dialogs(GetType(frmReservationCancel)) = Sub(f)
                                                                    Dim dialog = CType(f, frmReservationCancel)
                                                                    dialog.rbRefunded.Checked = True
-                                                                   dialog.txtComments.Text = "Flight cancelled & refunded"
+                                                                   dialog.txtComments.Text = "Flight cancelled & refunded + 10% fee"
                                                                    dialog.cmdOK.PerformClick()
                                                                End Sub
                    booking.cmdDelete.PerformClick()
@@ -464,7 +487,7 @@ Public Class BookingTests
                    Assert.True(booking.labCancelledBooking.Visible)
                    Assert.True(booking.rbRefunded.Checked)
                    Assert.False(booking.rbPaid.Enabled Or booking.rbUnpaid.Enabled)
-                   Assert.Equal("Flight cancelled & refunded", booking.txtCancellationComments.Text)
+                   Assert.Equal("Flight cancelled & refunded + 10% fee", booking.txtCancellationComments.Text)
                    Assert.Equal({"Booking made", "Booking cancelled (Refunded)"}, History(booking))
                End Sub)
     End Sub
