@@ -299,13 +299,21 @@ Public Class BookingTests
                    Assert.True(booking.groupCreditCard.Enabled)
                    Assert.False(booking.rbPaid.Checked)
 
+                   ' The bank can't be reached: the payment fails with a message and the card may be tried again.
+                   Global.TABS.My.MySettings.Default.paymentGateway = "http://localhost:1/vpcdps"
+                   booking.cmdPay.PerformClick()
+                   UI.WaitFor(Function() UI.Messages.Count = 4)
+                   Assert.True(booking.groupCreditCard.Enabled)
+                   Assert.False(booking.rbPaid.Checked)
+                   Global.TABS.My.MySettings.Default.paymentGateway = UI.ServerAddress & "/vpcdps"
+
                    ' The bank approves: the booking is paid, its receipt kept and the payment listed.
                    TabsServer.Gateway.Approving = True
                    Try
                        Type(booking.txtCardExpiry, "1299")
                        booking.cmdPay.PerformClick()
                        UI.WaitFor(Function() booking.rbPaid.Checked)
-                       Assert.Equal("Credit card payment was accepted!", UI.Messages(3))
+                       Assert.Equal("Credit card payment was accepted!", UI.Messages(4))
                        Assert.Equal("", booking.txtCardNumber.Text)
                        Assert.StartsWith("ANZ Online Payment - Received By: Alice Admin", booking.txtPaymentComments.Text)
                        Assert.Contains("Card Type: Visa", booking.txtPaymentComments.Text)
