@@ -80,7 +80,7 @@ Public Class frmUserKeywords
 
         Dim webCall As New Web
         webCall.Action = "Contacts"
-        webCall.ExtraArgs = "&ContactAction=DeleteKeyword&ContactID=" + contactID + "&Keyword=" + lbKeywords.SelectedItem.ToString
+        webCall.ExtraArgs = "&ContactAction=DeleteKeyword&ContactID=" + contactID + "&Keyword=" + Uri.EscapeDataString(lbKeywords.SelectedItem.ToString)
         webCall.ConnectToWebServer()
         If webCall.result = False Then
             MsgBox(webCall.serverMessage, MsgBoxStyle.Exclamation)
