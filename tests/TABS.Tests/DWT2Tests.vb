@@ -63,14 +63,14 @@ Public Class DWT2Tests
                              Cells(Report(main, main.TravelByStationToolStripMenuItem)))
                 Assert.Equal(2, Application.OpenForms.OfType(Of frmReports)().Count())
 
-                ' The month range dialog takes no year after 2025.
+                ' The month range dialog takes its default, this month.
                 UI.Dialogs(GetType(frmMonthRangeSelect)) = Sub(f)
                                                                Dim range = CType(f, frmMonthRangeSelect)
                                                                range.cmdOK.PerformClick()
-                                                               range.cmdCancel.PerformClick()
+                                                               If range.Visible Then range.cmdCancel.PerformClick()
                                                            End Sub
-                main.TravelByLineToolStripMenuItem.PerformClick()
-                Assert.Equal("Year values must be in the range 2001-2025!", UI.Messages.Last())
+                Assert.Equal("TABS Reports: Travel By Line - " & Today.ToString("MMMM yyyy", CultureInfo.InvariantCulture),
+                             Report(main, main.TravelByLineToolStripMenuItem).Text)
                 Assert.False(main.thread.IsBusy)
             End Sub)
     End Sub

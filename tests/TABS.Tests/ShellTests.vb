@@ -500,13 +500,12 @@ Public Class ShellTests
                                                                   range.cmdOK.PerformClick()
                                                                   range.udEndYear.Value = 2026
                                                                   range.cmdOK.PerformClick()
-                                                                  range.udEndYear.Value = 2025
-                                                                  range.cmdOK.PerformClick()
+                                                                  If range.Visible Then range.cmdCancel.PerformClick()
                                                               End Sub
                    Assert.Equal(DialogResult.OK, Forms.frmMonthRangeSelect.ShowDialog())
                    Assert.Equal({"The start date is after the end date!", "Invalid end date entered!" & vbCrLf & "Dates must be entered in dd/mm/yyyy format",
                                  "Invalid year entered!" & vbCrLf & "Years must be entered as four digits, e.g. " & Today.Year,
-                                 "The start month is after the end month!", "Year values must be in the range 2001-2025!"}, UI.Messages.ToArray())
+                                 "The start month is after the end month!"}, UI.Messages.ToArray())
                    PickDate(New Date(2026, 3, 4))
                    Assert.Equal(DialogResult.OK, Forms.frmDate.ShowDialog())
                    Assert.Equal("04/03/2026", remoteName)
