@@ -484,6 +484,16 @@ Public Class ShellTests
                                                        End Sub
                    Assert.Equal(DialogResult.OK, Forms.frmDateRange.ShowDialog())
                    Assert.Equal("31/05/2026", Forms.frmDateRange.txtTravelDate2.Text)
+                   ' "1/05/26" is written out in full.
+                   UI.Dialogs(GetType(frmDateRange)) = Sub(f)
+                                                           Dim range = CType(f, frmDateRange)
+                                                           range.txtTravelDate1.Text = "1/05/26"
+                                                           range.txtTravelDate2.Text = "31/05/2026"
+                                                           range.cmdOK.PerformClick()
+                                                           If range.Visible Then range.cmdCancel.PerformClick()
+                                                       End Sub
+                   Assert.Equal(DialogResult.OK, Forms.frmDateRange.ShowDialog())
+                   Assert.Equal("01/05/2026", Forms.frmDateRange.txtTravelDate1.Text)
                    UI.Dialogs(GetType(frmMonthSelect)) = Sub(f)
                                                              Dim month = CType(f, frmMonthSelect)
                                                              month.txtYear.Text = "26"
