@@ -456,6 +456,20 @@ Public Class ContactsTests
                    Assert.Equal({"Golf"}, keywords.lbKeywords.Items.Cast(Of String)())
                    Assert.Equal("", Contacts("SearchName&Contact=coaches"))
                    Assert.Equal("Golf", Contacts("ListKeywords"))
+
+                   ' An alias or key word with "&" is kept and deleted whole.
+                   aliases.txtAlias.Text = "Sun & Surf Tours"
+                   aliases.cmdOK.PerformClick()
+                   keywords.txtKeyword.Text = "Bed & Breakfast"
+                   keywords.cmdOK.PerformClick()
+                   Assert.Equal("Sun & Surf Tours" & vbLf & "Sunset Tours", Contacts("Aliases&ContactID=1"))
+                   Assert.Equal("Bed & Breakfast|Golf", Contacts("ListKeywords"))
+                   aliases.lbAlias.SelectedItem = "Sun & Surf Tours"
+                   PressDelete(aliases, "lbAlias")
+                   keywords.lbKeywords.SelectedItem = "Bed & Breakfast"
+                   PressDelete(keywords, "lbKeywords")
+                   Assert.Equal("Sunset Tours", Contacts("Aliases&ContactID=1"))
+                   Assert.Equal("Golf", Contacts("ListKeywords"))
                End Sub)
     End Sub
 
@@ -588,6 +602,17 @@ Public Class ContactsTests
                    Assert.Equal("1|bookings@sunset.example|Winter specials" & vbLf & "2|stay@coral.example|Winter specials",
                                 Kept("SELECT contact_id, email_address, title FROM contact_mail ORDER BY contact_id"))
                    Assert.Contains("Half price in June", Kept("SELECT message FROM contact_mail WHERE contact_id = 2"))
+
+                   ' A title and message with "&" and "<" reach the server whole, the message as HTML.
+                   main.mnuBulkEmail.PerformClick()
+                   Dim mail = Global.TABS.My.MyProject.Forms.frmUserEmail
+                   Drop(mail, mail.lv, "ContactSearch|2|Coral Motel")
+                   mail.txtTitle.Text = "Sun & surf"
+                   mail.txtMessage.Text = "Rooms < $99 & breakfast"
+                   mail.cmdOK.PerformClick()
+                   UI.WaitFor(Function() mail.IsDisposed)
+                   Assert.Equal("Sun & surf", Kept("SELECT title FROM contact_mail WHERE mail_id = 3"))
+                   Assert.Contains("Rooms &lt; $99 &amp; breakfast", Kept("SELECT message FROM contact_mail WHERE mail_id = 3"))
                End Sub)
     End Sub
 

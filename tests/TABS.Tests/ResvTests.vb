@@ -473,6 +473,12 @@ Public Class ResvTests
                    form.cmdOK.PerformClick()
                    form.cmdSendSMS.PerformClick()
                    Assert.Equal({"An SMS has been successfully sent!", "Invalid mobile number: 12"}, UI.Messages.ToArray())
+                   ' A message with "&" and "+" is sent whole.
+                   form.txtNumber.Text = smith
+                   form.cmdOK.PerformClick()
+                   form.txtSMS.Text = "Gate 2 & 3, 1+1 seats"
+                   form.cmdSendSMS.PerformClick()
+                   Assert.Equal("Gate 2 & 3, 1+1 seats", ContactsTests.Kept("SELECT message FROM smsmessages ORDER BY id DESC LIMIT 1"))
                End Sub)
     End Sub
 
