@@ -449,6 +449,9 @@ Public Class ResvTests
                    form.txtSMS.Text = "Trains are running late today"
                    form.cmdSendSMS.PerformClick()
                    Assert.Equal({"1 text messages were successfully sent" & vbCrLf & "1 messages failed to send"}, UI.Messages.ToArray())
+                   ' Clear Selection leaves no booking to send to.
+                   form.cmdClearSelection.PerformClick()
+                   Assert.Empty(form.lvBookings.Items)
                End Sub)
     End Sub
 
