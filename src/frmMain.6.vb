@@ -373,7 +373,7 @@ Public Class Web
 
         ' This holds the form body, not an address. ExtraArgs is added straight after Action, so
         ' it must start with "&".
-        tabs_URL = "UserName=" & tabsUserName & "&Password=" & tabsPassword & _
+        tabs_URL = "UserName=" & System.Net.WebUtility.UrlEncode(tabsUserName) & "&Password=" & System.Net.WebUtility.UrlEncode(tabsPassword) & _
                    "&UserID=" & tabsUserID & _
                    "&Action=" & tabs_Action & tabs_ExtraArgs
 
