@@ -1,5 +1,5 @@
 ' Action=DRADETO: the kiosk's question about a booking's station, and the timetabler's trains
-' (DRADETO.booking.vb).
+' (DRADETO.FlightTrains.vb).
 Partial Public Class DRADETO
     Public Shared Function Handle(ByVal req As Request) As String
         Select Case req("SubAction")

@@ -1,7 +1,7 @@
 ' Action=DWTReservations: the data warehouse's listings of the bookings that the reservation window
 ' keeps (Reservations.vb): the itemised listing, the monthly totals, arrivals, the web mailing list,
 ' donations and SmartPass vouchers; also external product sales (Finance.vb), the postcode captures
-' (ReservationUtils.touch.vb) by month, and the staff names the green ticket listing offers. What the
+' (ReservationUtils.Postcodes.vb) by month, and the staff names the green ticket listing offers. What the
 ' web booking site adds to a booking (its promo code, a donation and how it was paid) reaches the
 ' real server from that site, and here comes from webbookings.sql.
 Public Module DWTReservations

@@ -1,5 +1,5 @@
 ' Action=DWTTBTicket: the tickets of the ticket books sold (TicketBooks.vb) as the station gates scan
-' them (dwt_ticket_scans, ReservationUtils.resv2.vb): each customer's scans in a date range, the
+' them (dwt_ticket_scans, ReservationUtils.TicketQueries.vb): each customer's scans in a date range, the
 ' limousine companies' scans, and the tickets no gate has scanned yet.
 Public Module DWTTBTicket
     ' A scan of a sold ticket, with the sale and its customer.

@@ -1,6 +1,6 @@
 ' Action=GreenTickets: the green ticket stock of each sale point. Finance adds a group (a run of
 ' ticket numbers of one ticket type), completes it (what was not processed goes missing) or deletes
-' it; the sale points process its tickets (ListTickets, ProcessTicket in GreenTickets.resv2.vb).
+' it; the sale points process its tickets (ListTickets, ProcessTicket in GreenTickets.Processing.vb).
 Partial Public Class GreenTickets
     ' Sale points and ticket types are the positions of the client's lists. A group is active ('Y')
     ' until completed. Each ticket of a group has a row: processed 'Y' once a sale point used it

@@ -169,7 +169,7 @@ Partial Public Class Reservations
 #Region "Lists"
 
     ' Each list is one line, its items joined with "|": the contacts of a class (Contacts.vb), the
-    ' conferences (Reservations.resv.vb), the stations and suburbs (QRStations.vb, Suburbs.vb).
+    ' conferences (Reservations.Searches.vb), the stations and suburbs (QRStations.vb, Suburbs.vb).
     Private Shared Function TravelAgents(ByVal req As Request) As String
         Return "None" & ContactNames(req, "travel_agent = 1")
     End Function

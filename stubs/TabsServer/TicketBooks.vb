@@ -1,4 +1,4 @@
-' Action=TicketBooks: ticket book sales, the Workers Book of 20 books, and (TicketBooks.fares.vb) the
+' Action=TicketBooks: ticket book sales, the Workers Book of 20 books, and (TicketBooks.BookFares.vb) the
 ' ticket book fares.
 Partial Public Class TicketBooks
     ' A sale, under the column names the data warehouse's ticket book report sorts by: its book type
