@@ -1,4 +1,4 @@
-'' Action=Finance, the sub-actions of the fares screens: airline (terminal) transfer fares and
+' Action=Finance, the sub-actions of the fares screens: airline (terminal) transfer fares and
 ' external product commissions (kept in Finance.vb's external_commissions). The travel agents'
 ' monthly rebates are Finance.vb's monthly figures of the kind "Rebate".
 Partial Public Class Finance
