@@ -5,7 +5,7 @@ Imports System.IO
 ' and table listings, each saved as a spreadsheet, and the Tools > Reports pages. Bookings, sales
 ' and contacts are made with the calls the program's screens send; the card, ticket, e-ticket and
 ' web booking site rows are the stand-in server's seed files.
-Public Class DWT2Tests
+Public Class DWTListingTests
 
     ' Logs in with the e-ticket and web booking seed rows loaded too.
     Private Shared Sub Run(ByVal body As Action(Of frmMain))
