@@ -1,8 +1,8 @@
 Imports System.Reflection
 
-' Part resv, second half: ticket books, green tickets, workers book of 20, postcode capture, the QR
-' fare calculator and e-tickets, each opened from the main window after a login.
-Public Class Resv2Tests
+' The ticket jobs: ticket books, green tickets, workers book of 20, postcode capture, the QR fare
+' calculator and e-tickets, each opened from the main window after a login.
+Public Class TicketTests
 
     Private Shared ReadOnly Property Forms As Global.TABS.My.MyProject.MyForms
         Get
