@@ -1,6 +1,6 @@
-' Part resv: the reservation searches, manifest, conferences, end of month, SMS, stop-sell and
-' trackwork screens, each opened from the main window after a login.
-Public Class ResvTests
+' The reservation searches, manifest, conferences, end of month, SMS, stop-sell and trackwork
+' screens, each opened from the main window after a login.
+Public Class ReservationToolsTests
 
     Private Shared ReadOnly Day1 As String = Today.AddDays(3).ToString("dd/MM/yyyy")
     Private Shared ReadOnly Day2 As String = Today.AddDays(5).ToString("dd/MM/yyyy")
