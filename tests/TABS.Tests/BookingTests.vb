@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Part booking: the reservation window (frmReservation) and the dialogs only it opens, from the
+' The reservation window (frmReservation) and the dialogs only it opens, from the
 ' main window's Reservations menu after a login.
 Public Class BookingTests
 
