@@ -1374,7 +1374,7 @@ Public Class frmDWTReservationsItemised
         spr = New Excel
         ' If the file cannot be opened the export ends with this error; the completion handler
         ' resets the form and shows it.
-        If spr.OpenSpreadsheet(CStr(args(2))) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
+        If spr.OpenSpreadsheet(args(2)) = False Then Throw New IO.IOException("The spreadsheet file could not be opened!")
         'set things up
         spr.PrintGridLines(False)
         spr.SetMargin(Excel.MarginTypes.xlsTopMargin, 1.5)
@@ -1392,7 +1392,7 @@ Public Class frmDWTReservationsItemised
         'write headers first
         For cOffset = 0 To dataString.GetUpperBound(0)
             'work out what type of data we are writing
-            spr.WriteValue(Excel.ValueTypes.xlsText, Excel.CellFont.xlsFont1, Excel.CellAlignment.xlsCentreAlign, Excel.CellHiddenLocked.xlsNormal, 1, cOffset + 1, CStr(dataString(cOffset)))
+            spr.WriteValue(Excel.ValueTypes.xlsText, Excel.CellFont.xlsFont1, Excel.CellAlignment.xlsCentreAlign, Excel.CellHiddenLocked.xlsNormal, 1, cOffset + 1, dataString(cOffset))
         Next
         'save all rows to spreadsheet
         For rOffset = 0 To rows.GetUpperBound(0)
@@ -1406,9 +1406,9 @@ Public Class frmDWTReservationsItemised
                 'work out what type of data we are writing
                 If IsNumeric(cols(cOffset)) = True Then
                     'numeric type
-                    spr.WriteValue(Excel.ValueTypes.xlsNumber, Excel.CellFont.xlsFont0, Excel.CellAlignment.xlsLeftAlign, Excel.CellHiddenLocked.xlsNormal, rOffset + 3, cOffset + 1, CStr(cols(cOffset)))
+                    spr.WriteValue(Excel.ValueTypes.xlsNumber, Excel.CellFont.xlsFont0, Excel.CellAlignment.xlsLeftAlign, Excel.CellHiddenLocked.xlsNormal, rOffset + 3, cOffset + 1, cols(cOffset))
                 Else
-                    spr.WriteValue(Excel.ValueTypes.xlsText, Excel.CellFont.xlsFont0, Excel.CellAlignment.xlsLeftAlign, Excel.CellHiddenLocked.xlsNormal, rOffset + 3, cOffset + 1, CStr(cols(cOffset)))
+                    spr.WriteValue(Excel.ValueTypes.xlsText, Excel.CellFont.xlsFont0, Excel.CellAlignment.xlsLeftAlign, Excel.CellHiddenLocked.xlsNormal, rOffset + 3, cOffset + 1, cols(cOffset))
                 End If
             Next
         Next
