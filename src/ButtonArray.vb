@@ -1,3 +1,5 @@
+Imports TABS.Utility.Constants
+
 ''' <summary>
 ''' Holds touch-screen buttons and wires each one's Click to a form handler chosen by a type number.
 ''' </summary>
@@ -15,41 +17,41 @@ Public Class ButtonArray
         ' click action. Adding the same button twice attaches its handler twice, so one click runs
         ' it twice.
         Select Case buttonType
-            Case 0 : AddHandler myButton.Click, AddressOf frmTouchScreen.StartButton
-            Case 1 : AddHandler myButton.Click, AddressOf frmTouchScreen.UpgradeButton
-            Case 2 : AddHandler myButton.Click, AddressOf frmTouchScreen.NumberButton1
-            Case 3 : AddHandler myButton.Click, AddressOf frmTouchScreen.LetterButton1
-            Case 4 : AddHandler myButton.Click, AddressOf frmTouchScreen.AdultButton1
-            Case 5 : AddHandler myButton.Click, AddressOf frmTouchScreen.ChildButton1
-            Case 6 : AddHandler myButton.Click, AddressOf frmTouchScreen.InfantButton1
-            Case 7 : AddHandler myButton.Click, AddressOf frmTouchScreen.ReturnButton1
-            Case 8 : AddHandler myButton.Click, AddressOf frmTouchScreen.AccomodationLetter
-            Case 9 : AddHandler myButton.Click, AddressOf frmTouchScreen.AccomodationSelected
-            Case 10 : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageLargeButton
-            Case 11 : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageMediumButton
-            Case 12 : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageSmallButton
-            Case 13 : AddHandler myButton.Click, AddressOf frmTouchScreen.TrainSelected
-            Case 14 : AddHandler myButton.Click, AddressOf frmTouchScreen.LetterButton2
-            Case 15 : AddHandler myButton.Click, AddressOf frmTouchScreen.SuburbLetter
-            Case 16 : AddHandler myButton.Click, AddressOf frmTouchScreen.SuburbSelected
-            Case 17 : AddHandler myButton.Click, AddressOf frmTouchScreen.ReturnButton2
-            Case 18 : AddHandler myButton.Click, AddressOf frmTouchScreen.SpecialButton
-            Case 19 : AddHandler myButton.Click, AddressOf frmTouchScreen.PostButton
-            Case 20 : AddHandler myButton.Click, AddressOf frmTouchScreen.OCTTR
-            Case 21 : AddHandler myButton.Click, AddressOf frmTouchScreen.OCRTTR
-            Case 22 : AddHandler myButton.Click, AddressOf frmTouchScreen.OCTT
-            Case 23 : AddHandler myButton.Click, AddressOf frmTouchScreen.OCSQR
-            Case 25 : AddHandler myButton.Click, AddressOf frmTouchScreen.OCAC
-            Case 26 : AddHandler myButton.Click, AddressOf frmTouchScreen.OCRQR
-            Case 27 : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.ChildButton
-            Case 28 : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.InfantButton1
-            Case 29 : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.InfantButton2
-            Case 30 : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.OldButton
-            Case 31 : AddHandler myButton.Click, AddressOf frmTouchScreenSpecials.PaxButton
-            Case 32 : AddHandler myButton.Click, AddressOf frmTouchScreen.QRSpecialButton
-            Case 33 : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageOversizeButton
+            Case start_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.StartButton
+            Case upgrade_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.UpgradeButton
+            Case number1_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.NumberButton1
+            Case letter1_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.LetterButton1
+            Case adult_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.AdultButton1
+            Case child_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.ChildButton1
+            Case infant_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.InfantButton1
+            Case return_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.ReturnButton1
+            Case accomodationLetters_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.AccomodationLetter
+            Case accom_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.AccomodationSelected
+            Case large_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageLargeButton
+            Case medium_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageMediumButton
+            Case small_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageSmallButton
+            Case return_Train : AddHandler myButton.Click, AddressOf frmTouchScreen.TrainSelected
+            Case post_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.LetterButton2
+            Case suburb_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.SuburbLetter
+            Case suburbCode_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.SuburbSelected
+            Case tripType_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.ReturnButton2
+            Case postSaveType_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.SpecialButton
+            Case postFlight_Number : AddHandler myButton.Click, AddressOf frmTouchScreen.PostButton
+            Case OC_TTR_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.OCTTR
+            Case OC_Return_TTR_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.OCRTTR
+            Case OC_TT_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.OCTT
+            Case OC_SQR_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.OCSQR
+            Case OCSuburbCode_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.OCAC
+            Case OC_RQR_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.OCRQR
+            Case childSeat_Button : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.ChildButton
+            Case infantSeat1_Button : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.InfantButton1
+            Case infantSeat2_Button : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.InfantButton2
+            Case oldSeat_Button : AddHandler myButton.Click, AddressOf frmTouchScreenSeats.OldButton
+            Case pax_Button : AddHandler myButton.Click, AddressOf frmTouchScreenSpecials.PaxButton
+            Case qrSpecial_Letter : AddHandler myButton.Click, AddressOf frmTouchScreen.QRSpecialButton
+            Case oversize_Button : AddHandler myButton.Click, AddressOf frmTouchScreen.LuggageOversizeButton
             Case 34 : AddHandler myButton.Click, AddressOf frmTouchScreenLuggage.LuggageButton
-            Case 35 : AddHandler myButton.Click, AddressOf frmTouchScreen.ScanButton
+            Case trip_Scan : AddHandler myButton.Click, AddressOf frmTouchScreen.ScanButton
         End Select
 
     End Sub
