@@ -235,7 +235,6 @@ Public Class frmDWTEMVHourly
 
 		' NOW GOT A VALID DATE AND FILENAME, SO LET'S GO AND CALCULATE THE WORLD!
 
-		Dim webProcedureReport As String = cardAction
 		Dim webArgs As String = "&SubAction=" & cardSubAction
 		' The headings must follow the server's column order: Time, then the grouping column if
 		' any, then the checked totals in T1 to T9 order.
@@ -339,7 +338,7 @@ Public Class frmDWTEMVHourly
 
 		' DoWork reads this array by position: 0 is the web args, 1 the headings, 2 the file name
 		' and 3 the action. Keep both sides in step if the order changes.
-		Call thread.RunWorkerAsync(New String() {webArgs, CStr(reportHeadings), sd.FileName, webProcedureReport})
+		Call thread.RunWorkerAsync(New String() {webArgs, CStr(reportHeadings), sd.FileName, cardAction})
 
 	End Sub
 

@@ -144,7 +144,6 @@ Public Class frmDWTEMVNominal
 
         ' Return transaction data into the selected spreadsheet
         frmMain.startProgressBar("Saving Data Warehouse results to spreadsheet ...")
-        Dim ActionInformation As String = cardAction
         Dim ExtraArguments As String = "&SubAction=" & cardSubAction
         Dim ColumnNames As String = "Tap Date|Tap Time|Passenger Type|Fare Instrument ID|Jalnonia Revenue|Trip Count"
 
@@ -153,7 +152,7 @@ Public Class frmDWTEMVNominal
 
         ' DoWork reads this array by position: 0 extra query arguments, 1 column headings, 2 file
         ' path, 3 action. Keep the two in step.
-        thread.RunWorkerAsync(New String() {ExtraArguments, ColumnNames, sd.FileName, ActionInformation})
+        thread.RunWorkerAsync(New String() {ExtraArguments, ColumnNames, sd.FileName, cardAction})
     End Sub
 
     Private Sub thread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles thread.DoWork

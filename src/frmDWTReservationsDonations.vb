@@ -106,7 +106,6 @@ Public Class frmDWTReservationsDonations
 
         Dim args As String = "&SubAction=" & listSubAction
         Dim fileData As String = ""
-        Dim fileHeaders As String = listHeadings
 
         ' A date left empty omits its parameter, leaving the range open on that side.
         If txtBookingDate1.Text <> "" Then args &= "&BookingDate1=" & txtBookingDate1.Text
@@ -115,7 +114,7 @@ Public Class frmDWTReservationsDonations
         ' run the query in another thread so the GUI isn't blocked
         Dim args2(2) As String
         args2(0) = args
-        args2(1) = fileHeaders
+        args2(1) = listHeadings
         args2(2) = sd.FileName
 
         ' DoWork reads this array by position: 0 is the query arguments, 1 the pipe-separated
