@@ -172,11 +172,7 @@ Partial Public Class frmMonthlySummary
         labTotalSales.Text = grandTotal.ToString("#,###,##0")
         labFlyerSales.Text = grandFlyerTotal.ToString("#,###,##0")
         labGrandTarget.Text = targetTotal.ToString("#,###,##0")
-        If targetTotal <> 0 Then
-            labGrandPercentage.Text = ((grandFlyerTotal - targetTotal) / targetTotal * 100).ToString("0.00") & " %"
-        Else
-            labGrandPercentage.Text = "0.00 %"
-        End If
+        labGrandPercentage.Text = targetPercentage(grandFlyerTotal, targetTotal)
         labGrandDifference.Text = (grandFlyerTotal - targetTotal).ToString("#,###,##0")
 
         ' A zero prior-year figure shows "0 %" instead of dividing by zero.
