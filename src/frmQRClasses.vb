@@ -87,10 +87,8 @@ Public Class frmQRClasses
         ' The name from Add has "Zone" replaced by "Class" before it is sent and shown. On failure
         ' the store entry is removed again.
         Dim name As String = qrClasses.Add
-        If name.Contains("Zone") Then
-            qrClasses.RenameZone(name, name.Replace("Zone", "Class"))
-            name = name.Replace("Zone", "Class")
-        End If
+        qrClasses.RenameZone(name, name.Replace("Zone", "Class"))
+        name = name.Replace("Zone", "Class")
         Dim objWeb As New Web
         objWeb.Action = "QRStations"
         objWeb.ExtraArgs = "&QRAction=NewClass&Class=" + name
