@@ -703,7 +703,7 @@ Public Class frmDWTATCTrips
             delimit = "|"
         End If
         If lbDRADETO4.GetItemChecked(9) = True Then
-            body &= "&F46=Y"
+            body &= "&F49=Y"
             headers &= delimit & "Passenger Comments"
             delimit = "|"
         End If
